@@ -1,0 +1,63 @@
+Partial Public Class frmGraphBP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBoxMinBPScale As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxMaxBPScale As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_hb_MaxBPX1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPX2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPX3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPX4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPY1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPY2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPY3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MaxBPX5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPY3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPY2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPY1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPX1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPX2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPX3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPX4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_MinBPX5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseY3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseY2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseY1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseX1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseX2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseX3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseX4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_hb_PulseX5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_CMT_W7 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_MESa_Scale As System.Windows.Forms.PictureBox
+    Friend WithEvents lbl_MESa_X1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MESa_X2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MESa_X3 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents imgBtnGraph4 As System.Windows.Forms.ImageList
+    Friend WithEvents lblAMEX1 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX2 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX3 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX4 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX5 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX6 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX7 As System.Windows.Forms.Label
+    Friend WithEvents lblAMEX8 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblYX0 As System.Windows.Forms.Label
+    Friend WithEvents lblYX99 As System.Windows.Forms.Label
+    Friend WithEvents PanelIchiran As System.Windows.Forms.Panel
+    Friend WithEvents bpDataList As lorvanex.DataGridEx
+    Friend WithEvents lbl_MESa_BPY2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MESa_BPY3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_MESa_BPY5 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmGraphNP
+    Inherits System.Windows.Forms.Form
+
+End Class
