@@ -1,0 +1,20 @@
+# Builds the program, the native stand-ins and the tests, and runs the tests under Mono and Xvfb.
+OUT := 001_lorvanex/src/bin/Debug/net48
+TESTOUT := 001_lorvanex/tests/bin/Debug/net48
+RUNNER := $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe
+
+.PHONY: build test start
+build:
+	dotnet build -nologo -v q 001_lorvanex/tests/lorvanex.Tests.vbproj
+	for s in $(wildcard stubs/*.c); do n=$$(basename $$s .c); \
+	  gcc -shared -fPIC -O2 -o $(OUT)/lib$$n.so $$s && cp $(OUT)/lib$$n.so $(TESTOUT)/; done
+
+test: build
+	MONO_IOMAP=all xvfb-run -a mono $(RUNNER) $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow > test-output.txt 2>&1; \
+	cat test-output.txt; \
+	python3 -c "import re,sys; t=open('test-output.txt').read(); m=re.findall(r'Total: (\d+), Errors: (\d+), Failed: (\d+), Skipped: (\d+)', t); \
+	tot=sum(int(x[0]) for x in m); err=sum(int(x[1]) for x in m); f=sum(int(x[2]) for x in m); s=sum(int(x[3]) for x in m); \
+	print(f'{tot-f-s} passed, {f+err} failed, {s} skipped'); sys.exit(1 if (f+err or not m) else 0)"
+
+start: build
+	MONO_IOMAP=all mono $(OUT)/lorvanex.exe
