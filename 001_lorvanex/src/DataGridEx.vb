@@ -1,0 +1,167 @@
+''' <summary>
+''' DataGrid that hands every command key to its form first (CmdKeyEvent); the form may cancel it.
+''' </summary>
+Public Class DataGridEx
+    Inherits DataGrid
+
+    Public Event CmdKeyEvent(ByRef keyData As System.Windows.Forms.Keys, ByRef Cancel As Boolean)
+
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        Dim cancel As Boolean = False
+        RaiseEvent CmdKeyEvent(keyData, cancel)
+        If cancel Then
+            Return True
+        End If
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
+    ''' <summary>
+    ''' 1 starts editing the current cell, so typing goes straight into the new-row line.
+    ''' </summary>
+    Public Sub SetEditFlg(ByVal flg As Integer)
+        If flg = 1 Then
+            BeginEdit(TableStyles(0).GridColumnStyles(CurrentCell.ColumnNumber), CurrentCell.RowNumber)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the cursor back on the cell whose value was refused.
+    ''' </summary>
+    Public Sub SetErrCell(ByVal row As Integer, ByVal col As Integer)
+        CurrentCell = New DataGridCell(row, col)
+    End Sub
+
+    ''' <summary>
+    ''' 1 shows the hand cursor over the rows, which are clicked to choose.
+    ''' </summary>
+    Public Sub SetOnCursor(ByVal flg As Integer)
+        If flg = 1 Then
+            Cursor = Cursors.Hand
+        Else
+            Cursor = Cursors.Default
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Scrolls so that the row is in view.
+    ''' </summary>
+    Public Sub SetTopRow(ByVal row As Integer)
+        CurrentCell = New DataGridCell(row, CurrentCell.ColumnNumber)
+    End Sub
+End Class
+
+''' <summary>
+''' Text column that paints the rows holding a stored reading (add) on a tinted background,
+''' so they stand apart from the new-row line.
+''' </summary>
+Public Class MyDataGridTextBoxColumn
+    Inherits DataGridTextBoxColumn
+
+    Private rows As New ArrayList
+
+    Public Sub clear()
+        rows.Clear()
+    End Sub
+
+    Public Sub add(ByVal row As Integer)
+        rows.Add(row)
+    End Sub
+
+    Protected Overloads Overrides Sub Paint(ByVal g As Graphics, ByVal bounds As Rectangle, ByVal source As CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As Brush, ByVal foreBrush As Brush, ByVal alignToRight As Boolean)
+        If rows.Contains(rowNum) Then
+            backBrush = Brushes.Honeydew
+        End If
+        MyBase.Paint(g, bounds, source, rowNum, backBrush, foreBrush, alignToRight)
+    End Sub
+End Class
+
+''' <summary>
+''' Check box column with the same stored-row marking as MyDataGridTextBoxColumn.
+''' </summary>
+Public Class MyDataGridBoolColumn
+    Inherits DataGridBoolColumn
+
+    Private rows As New ArrayList
+
+    Public Sub clear()
+        rows.Clear()
+    End Sub
+
+    Public Sub add(ByVal row As Integer)
+        rows.Add(row)
+    End Sub
+
+    Protected Overloads Overrides Sub Paint(ByVal g As Graphics, ByVal bounds As Rectangle, ByVal source As CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As Brush, ByVal foreBrush As Brush, ByVal alignToRight As Boolean)
+        If rows.Contains(rowNum) Then
+            backBrush = Brushes.Honeydew
+        End If
+        MyBase.Paint(g, bounds, source, rowNum, backBrush, foreBrush, alignToRight)
+    End Sub
+End Class
+
+''' <summary>
+''' Column that shows the display text of its value and edits it with a drop-down list
+''' taken from a DataView (displayMember shown, valueMember stored).
+''' </summary>
+Public Class DataGridComboBoxColumn
+    Inherits MyDataGridTextBoxColumn
+
+    Private WithEvents combo As New ComboBox
+    Private editRow As Integer = -1
+    Private editSource As CurrencyManager
+
+    Public Sub New(ByVal dataSource As DataView, ByVal displayMember As String, ByVal valueMember As String)
+        combo.DropDownStyle = ComboBoxStyle.DropDownList
+        combo.DataSource = dataSource
+        combo.DisplayMember = displayMember
+        combo.ValueMember = valueMember
+        combo.Visible = False
+    End Sub
+
+    Protected Overrides Function GetColumnValueAtRow(ByVal source As CurrencyManager, ByVal rowNum As Integer) As Object
+        Dim value As Object = MyBase.GetColumnValueAtRow(source, rowNum)
+        Dim view As DataView = combo.DataSource
+        For Each r As DataRowView In view
+            If CStr(r(combo.ValueMember)) = CStr(value) Then
+                Return r(combo.DisplayMember)
+            End If
+        Next
+        Return value
+    End Function
+
+    Protected Overloads Overrides Sub Edit(ByVal source As CurrencyManager, ByVal rowNum As Integer, ByVal bounds As Rectangle, ByVal [readOnly] As Boolean, ByVal instantText As String, ByVal cellIsVisible As Boolean)
+        If combo.Parent Is Nothing Then
+            DataGridTableStyle.DataGrid.Controls.Add(combo)
+        End If
+        editSource = source
+        editRow = rowNum
+        Dim value As Object = MyBase.GetColumnValueAtRow(source, rowNum)
+        If Not IsDBNull(value) Then
+            combo.SelectedValue = value
+        End If
+        combo.Bounds = bounds
+        combo.Visible = cellIsVisible And Not [readOnly]
+        If combo.Visible Then
+            combo.BringToFront()
+            combo.Focus()
+        End If
+    End Sub
+
+    Protected Overrides Function Commit(ByVal dataSource As CurrencyManager, ByVal rowNum As Integer) As Boolean
+        If combo.Visible Then
+            combo.Visible = False
+            If combo.SelectedValue IsNot Nothing Then
+                SetColumnValueAtRow(dataSource, rowNum, combo.SelectedValue)
+            End If
+        End If
+        Return True
+    End Function
+
+    Protected Overrides Sub Abort(ByVal rowNum As Integer)
+        combo.Visible = False
+    End Sub
+
+    Private Sub combo_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles combo.SelectionChangeCommitted
+        ColumnStartedEditing(combo)
+    End Sub
+End Class
