@@ -8,43 +8,6 @@ Partial Public Class frmGraphBP
     Inherits System.Windows.Forms.Form
 
 
-    ' 画面内変数定義
-    '   1.制御用領域	
-    Private pgw As sBpPgWork
-    '   2.グラフデータ
-    Private bpgrpData() As sBpDispGraph                 ' グラフデータ：当日データ
-    ''' <summary>
-    ''' Filled by the type 1 and average loads. For the average type, the line graphs read sleep and
-    ''' wake sums and counts from it.
-    ''' </summary>
-    Private bpMEgrpData() As sBpMeDispGraph             ' グラフデータ：Me単位のグラフデータ
-    Private bpMEAvegrpData() As sBpMeAveDispGraph       ' グラフデータ：Me単位の平均値グラフデータ
-    ''' <summary>
-    ''' Filled only by the weekly, monthly and yearly loads of type 0.
-    ''' </summary>
-    Private bpIrregularHeartgrpData() As sBpIrregularHeartDispGraph     ' グラフデータ：不整脈の有無データ
-    ''' <summary>
-    ''' Values 0, 1 and 2 show the single matching measure_type, 3 shows types 0 to 2 together, and
-    ''' 4 shows only type 4.
-    ''' </summary>
-    Private BpGraphTimeZoneFlg As Integer               ' 測定場所フラグ
-    ''' <summary>
-    ''' Filled only by the weekly load of type 0, together with BpCommentDataCnt.
-    ''' </summary>
-    Private BpGetCommentDateNum() As Integer            ' コメントデータ該当月(週)を求める配列
-    Private BpCommentDataCnt As Integer                 ' コメントデータ数
-
-    '   7.共有フラグ
-    Private BpAllLastFlg As Integer                     ' 全件時、全件表示完了フラグ(1:完了)
-
-    ''' <summary>
-    ''' The texts of these labels fix the vertical scales of both graphs and must hold whole
-    ''' numbers.
-    ''' </summary>
-    Friend WithEvents lblBPY1 As System.Windows.Forms.Label
-    Friend WithEvents lblBPY6 As System.Windows.Forms.Label
-    Friend WithEvents lblPLSY1 As System.Windows.Forms.Label
-    Friend WithEvents lblPLSY5 As System.Windows.Forms.Label
 
 #Region "折れ線グラフ描画処理"
     '********************************************************************************

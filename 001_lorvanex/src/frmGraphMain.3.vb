@@ -518,12 +518,6 @@ Partial Public Class frmGraphMain
 
     End Sub
 
-    <System.Runtime.InteropServices.DllImportAttribute("gdi32.dll")> _
-    Private Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer,
-       ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer,
-       ByVal nYSrc As Integer, ByVal dwRop As Integer) As Boolean
-    End Function
-
     '印刷ドキュメントのイベント
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' The captured image is drawn at the page origin and then disposed. This means every Print
