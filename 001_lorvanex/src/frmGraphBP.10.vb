@@ -25,7 +25,7 @@ Partial Public Class frmGraphBP
 
         ' The month length, 28 to 31, drives both the column width and how many of the last three
         ' markers can appear. It comes from bpcurDate alone, so leap-year Februaries give 29.
-        MonthDays = DateTime.DaysInMonth(bpcurDate.Year, bpcurDate.Month)
+        MonthDays = DateTime.DaysInMonth(pgw.bpcurDate.Year, pgw.bpcurDate.Month)
 
         ' The loop runs to MonthDays inclusive, because n days need n + 1 boundaries. The last
         ' boundary is always 689, whatever the month length.
