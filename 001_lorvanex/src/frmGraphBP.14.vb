@@ -109,6 +109,32 @@ Partial Public Class frmGraphBP
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Columns of the week (Sunday on), month (day 1 on) and year (January on) ranges: returns their
+    ''' number and puts the first column's date in first. Column i is BpGetRangeDay(first, i).
+    ''' </summary>
+    Private Function BpGetRangeFirstDay(ByRef first As Date) As Integer
+        Select Case modBpDefine.BpGraphRangeFlg
+            Case 0
+                first = pgw.bpcurDate.AddDays(-pgw.bpcurDate.DayOfWeek)
+                Return 7
+            Case 1
+                first = New Date(pgw.bpcurDate.Year, pgw.bpcurDate.Month, 1)
+                Return System.DateTime.DaysInMonth(pgw.bpcurDate.Year, pgw.bpcurDate.Month)
+            Case 2
+                first = New Date(pgw.bpcurDate.Year, 1, 1)
+                Return 12
+        End Select
+        Return 0
+    End Function
+
+    Private Function BpGetRangeDay(ByVal first As Date, ByVal i As Integer) As Date
+        If modBpDefine.BpGraphRangeFlg = 2 Then
+            Return first.AddMonths(i)
+        End If
+        Return first.AddDays(i)
+    End Function
+
     '''
     '''   不整脈・朝夕の差：frmCombBpNpのBiSetIHData/BiSetIHFlg/BiSetMEAveData/BiSetOverMEFlgと同じ処理
     '''**************************************************************************/
@@ -129,24 +155,10 @@ Partial Public Class frmGraphBP
             bpIrregularHeartData(i).irregular_cnt = 0
         Next
 
-        Select Case modBpDefine.BpGraphRangeFlg
-            Case 1
-                target_min = System.DateTime.DaysInMonth(pgw.bpcurDate.Year, pgw.bpcurDate.Month)
-                bufferDate = New Date(pgw.bpcurDate.Year, pgw.bpcurDate.Month, 1)
-            Case 0
-                target_min = 7
-                bufferDate = pgw.bpcurDate.AddDays(-pgw.bpcurDate.DayOfWeek)
-            Case 2
-                target_min = 12
-                bufferDate = New Date(pgw.bpcurDate.Year, 1, 1)
-        End Select
+        target_min = BpGetRangeFirstDay(bufferDate)
 
         For i = 0 To target_min - 1
-            If ((modBpDefine.BpGraphRangeFlg = 0) Or (modBpDefine.BpGraphRangeFlg = 1)) Then
-                targetDay = bufferDate.AddDays(i)
-            Else
-                targetDay = bufferDate.AddMonths(i)
-            End If
+            targetDay = BpGetRangeDay(bufferDate, i)
             bpIrregularHeartData(i).target_date = targetDay
 
             For loopd = 0 To pgw.bpgraphDataCnt - 1
@@ -195,27 +207,12 @@ Partial Public Class frmGraphBP
             bpMEAveData(i).input_type = 0
         Next
 
-        Select Case modBpDefine.BpGraphRangeFlg
-            Case 1
-                target_min = System.DateTime.DaysInMonth(pgw.bpcurDate.Year, pgw.bpcurDate.Month)
-                buf_date = New Date(pgw.bpcurDate.Year, pgw.bpcurDate.Month, 1)
-            Case 0
-                target_min = 7
-                buf_date = pgw.bpcurDate.AddDays(-pgw.bpcurDate.DayOfWeek)
-            Case 2
-                target_min = 12
-                buf_date = New Date(pgw.bpcurDate.Year, 1, 1)
-        End Select
+        target_min = BpGetRangeFirstDay(buf_date)
 
         For i = 0 To target_min - 1
             rBPflg = 0
             jBPflg = 0
-
-            If ((modBpDefine.BpGraphRangeFlg = 0) Or (modBpDefine.BpGraphRangeFlg = 1)) Then
-                target_date = buf_date.AddDays(i)
-            Else
-                target_date = buf_date.AddMonths(i)
-            End If
+            target_date = BpGetRangeDay(buf_date, i)
 
             ' 朝(0)と夜(2)の平均がそろった日だけ差と平均を持つ
             For loopd = 0 To pgw.bpgraphDataCnt - 1
