@@ -1,7 +1,7 @@
 # Builds the program, the native stand-ins and the tests, and runs the tests under Mono and Xvfb.
 OUT := 001_lorvanex/src/bin/Debug/net48
 TESTOUT := 001_lorvanex/tests/bin/Debug/net48
-RUNNER := $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe
+RUNNER := $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net452
 
 .PHONY: build test start
 build:
@@ -9,8 +9,11 @@ build:
 	for s in $(wildcard stubs/*.c); do n=$$(basename $$s .c); \
 	  gcc -shared -fPIC -O2 -o $(OUT)/lib$$n.so $$s && cp $(OUT)/lib$$n.so $(TESTOUT)/; done
 
+# The runner runs from the tests' folder, so Application.StartupPath is that folder (with its System/),
+# as it is the program's own folder when the program runs.
 test: build
-	MONO_IOMAP=all xvfb-run -a mono $(RUNNER) $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow > test-output.txt 2>&1; \
+	cp $(RUNNER)/xunit.console.exe* $(RUNNER)/xunit.runner.*.dll $(TESTOUT)/
+	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow > test-output.txt 2>&1; \
 	cat test-output.txt; \
 	python3 -c "import re,sys; t=open('test-output.txt').read(); m=re.findall(r'Total: (\d+), Errors: (\d+), Failed: (\d+), Skipped: (\d+)', t); \
 	tot=sum(int(x[0]) for x in m); err=sum(int(x[1]) for x in m); f=sum(int(x[2]) for x in m); s=sum(int(x[3]) for x in m); \

@@ -63,13 +63,22 @@ Public Class libDB
         Return rtn
     End Function
 
-    Public Function get_count(ByVal sql As Object) As Integer
+    ' Values in args are bound in order to the ? placeholders of sql.
+    Private Sub setParams(ByVal args() As Object)
+        dbCmd.Parameters.Clear()
+        For Each v As Object In args
+            dbCmd.Parameters.AddWithValue("?", v)
+        Next
+    End Sub
+
+    Public Function get_count(ByVal sql As Object, ByVal ParamArray args() As Object) As Integer
         Dim cnt As Integer
 
         Try
             ' The caller's SELECT becomes a subquery. Any error gives 0, so 0 does not prove an
             ' empty result.
             dbCmd.CommandText = "SELECT count(*) From ( " & sql & ")"
+            setParams(args)
             cnt = CInt(dbCmd.ExecuteScalar())
         Catch ex As Exception
             cnt = 0
@@ -78,11 +87,12 @@ Public Class libDB
         Return cnt
     End Function
 
-    Public Function query(ByVal sql As Object) As Object
+    Public Function query(ByVal sql As Object, ByVal ParamArray args() As Object) As Object
         Dim rtn As Object
 
         Try
             dbCmd.CommandText = CStr(sql)
+            setParams(args)
             ' Returns the reader, or an empty string on error. The connection allows one open
             ' reader at a time, and nextDB closes it.
             dbReader = dbCmd.ExecuteReader()
@@ -94,10 +104,11 @@ Public Class libDB
         Return rtn
     End Function
 
-    Public Function execute(ByVal sql As Object) As Object
+    Public Function execute(ByVal sql As Object, ByVal ParamArray args() As Object) As Object
         Dim ret As Integer = 0
 
         dbCmd.CommandText = CStr(sql)
+        setParams(args)
         ret = dbCmd.ExecuteNonQuery()
 
         Return ret
