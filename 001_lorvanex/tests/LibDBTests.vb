@@ -1,7 +1,12 @@
 ' libDB through the Jet stand-in, on a fresh database made from the schema file in System/.
 ' The statements are the program's own SQL (file:line of 001_lorvanex/src) with values filled in.
 Public Class LibDBTests
+    Implements IDisposable
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+    End Sub
 
     ' A database that does not exist yet, beside a copy of the schema of the same name; the path
     ' has backslashes as the program's paths do.
@@ -77,7 +82,7 @@ Public Class LibDBTests
         For Each n As String In {"32769", "5", "40000"}
             db.execute("INSERT INTO WeeklyBPData ( USER_ID, WEEK_DATE, TOTAL_MEASURE_CNT, MEASURE_NUMBER ) VALUES (1, #2024/01/07#, 3, " & n & ")")
         Next
-        ' modBpDB.vb:272-274 and 138-143
+        ' modBpDB.vb:272-274 and 138-143 (TOP 2 for its TOP 9)
         Assert.Equal("40000", Rows(db, "SELECT TOP 1 * FROM (SELECT TOP 9 * FROM WeeklyBPData WHERE WeeklyBPData.USER_ID=1 AND WeeklyBPData.MEASURE_NUMBER >= 10 ORDER BY WeeklyBPData.MEASURE_NUMBER ASC ) ORDER BY WeeklyBPData.MEASURE_NUMBER DESC", "MEASURE_NUMBER"))
         Assert.Equal("32769,5", Rows(db, "SELECT TOP 2 * FROM ( SELECT * FROM WeeklyBPData WHERE WeeklyBPData.USER_ID=1 AND WeeklyBPData.MEASURE_NUMBER <= 32769 ORDER BY WeeklyBPData.MEASURE_NUMBER DESC )", "MEASURE_NUMBER"))
         ' modBpDB.6.vb:57-63
