@@ -1,0 +1,149 @@
+Option Strict Off
+Option Explicit On
+
+''' <summary>
+''' The CSV import that frmImportProgress runs on its worker thread. It reads the files the program
+''' writes (modBpDB.BpMakeFile, libCsv.muMakeBpCSV): blood-pressure rows of 14 columns and
+''' pedometer rows of 7 + 4 x 24 columns, each starting with a date. User lines, blank lines and
+''' column titles are passed over. Every row goes to the user given to ImportCSV.
+''' </summary>
+Module modImportData
+
+	Dim parent_form As frmImportProgress
+	' 0 while no row has been read, 1 blood pressure, 2 pedometer (the titles ImportMes1 to 3).
+	Dim import_mode As Integer
+	Dim import_cnt As Integer
+	Dim cur_import_cnt As Integer
+	Dim abort_flg As Boolean
+
+	Public Sub ImportSetParentForm(ByVal frm As frmImportProgress)
+		parent_form = frm
+	End Sub
+
+	Public Sub ImportAbort()
+		abort_flg = True
+	End Sub
+
+	Public Function GetImportMode() As Integer
+		Return import_mode
+	End Function
+
+	' The lines of the file, and the lines read so far.
+	Public Function GetImportDataCnt() As Integer
+		Return import_cnt
+	End Function
+
+	Public Function GetCurImportDataCnt() As Integer
+		Return cur_import_cnt
+	End Function
+
+	' 0 when done, -1 when the file can't be read, 1 on any other error. data_cnt counts the
+	' readings and days stored.
+	Public Function ImportCSV(ByVal user_id As Integer, ByVal file_name As String, ByRef data_cnt As Integer) As Integer
+		Dim lines() As String
+		Dim f() As String
+		Dim sep As String = libLocalize.GetListSep()
+		Dim yes_text As String = libLocalize.GetResourceString("BpListArthYes")
+		Dim conf As sNPUserConf
+		Dim bpdata As sBpData
+		Dim npday As sNpDay
+		Dim bpsum As sBpSumData
+		Dim weekly_data(500) As String
+		Dim monthly_data(200) As String
+		Dim cnt As Integer
+		Dim sdate As Date
+		Dim day As Date
+		Dim i, h As Integer
+
+		data_cnt = 0
+		import_mode = 0
+		cur_import_cnt = 0
+		abort_flg = False
+		Try
+			lines = System.IO.File.ReadAllLines(file_name, System.Text.Encoding.Default)
+		Catch ex As Exception
+			Return -1
+		End Try
+		import_cnt = lines.Length
+
+		Try
+			conf.user_id = user_id
+			Call GetUserConf(conf)
+			Call modBpDB.SetDBuser(user_id)
+			Call BpWsdateClear(weekly_data)
+			Call BpMsdateClear(monthly_data)
+			For i = 0 To lines.Length - 1
+				If abort_flg Then Exit For
+				cur_import_cnt = i + 1
+				f = lines(i).Split(sep)
+				Try
+					day = libLocalize.ChangeDateFormat(f(0))
+				Catch ex As Exception
+					Continue For
+				End Try
+
+				If f.Length = 7 + 4 * 24 Then
+					import_mode = 2
+					npday.ndate = day.ToString("yyyy/MM/dd")
+					npday.nwalk = StringToInt(f(1))
+					npday.nwalks = StringToInt(f(2))
+					npday.twalks = StringToInt(f(3))
+					npday.carorie = StringToInt(f(4))
+					npday.distance = CInt(CDbl(f(5)) * 100)
+					npday.fat_burn = CInt(CDbl(f(6)) * 10)
+					npday.time_nwalk = New Short(23) {}
+					npday.time_nwalks = New Short(23) {}
+					npday.armsflg = New Byte(23) {}
+					npday.eventflg = New Byte(23) {}
+					For h = 0 To 23
+						npday.time_nwalk(h) = StringToInt(f(7 + h))
+						npday.time_nwalks(h) = StringToInt(f(31 + h))
+						npday.armsflg(h) = StringToInt(f(55 + h))
+						npday.eventflg(h) = StringToInt(f(79 + h))
+					Next
+					Call NpRegistData(npday)
+				ElseIf f.Length >= 14 Then
+					' The comment in the last column is not read.
+					import_mode = 1
+					bpdata.bp_date = day.ToString("yyyy/MM/dd")
+					bpdata.bp_time = DateTime.Parse(f(1), libLocalize.CulInfo.culture).ToString("HH:mm:ss")
+					bpdata.sys = StringToInt(f(2))
+					bpdata.dia = StringToInt(f(3))
+					bpdata.pulse = StringToInt(f(4))
+					bpdata.fpulse_flg = IIf(f(5) = yes_text, 1, 0)
+					bpdata.move_flg = IIf(f(6) = yes_text, 1, 0)
+					bpdata.memo = IIf(f(7) = yes_text, 1, 0)
+					bpdata.ms_setcnt = StringToInt(f(8))
+					bpdata.ms_cnt = StringToInt(f(9))
+					bpdata.ms_number = StringToInt(f(10))
+					bpdata.bpkbn = StringToInt(f(12)) + 1
+					Call modBpDB.BpRegistData(bpdata)
+					Call BpMakeWsdate(weekly_data, bpdata)
+					Call BpMakeMsdate(monthly_data, bpdata)
+				Else
+					Continue For
+				End If
+				data_cnt = data_cnt + 1
+			Next
+
+			' The weekly and monthly sums of the weeks and months read, built from BPData the way
+			' SetDataList builds them for a monitor that keeps none.
+			If weekly_data(0) <> "" Then
+				Call BpGetWeekCnt(cnt, sdate, weekly_data)
+				For i = 0 To cnt - 1
+					Call BpGetWeekData(weekly_data(i), bpsum)
+					Call BpRegistWeekData(bpsum)
+				Next
+				Call BpGetMonthCnt(cnt, sdate, monthly_data)
+				For i = 0 To cnt - 1
+					Call BpGetMonthData(monthly_data(i), bpsum)
+					Call BpRegistMonthData(bpsum)
+				Next
+			End If
+		Catch ex As Exception
+			Return 1
+		End Try
+		Return 0
+	End Function
+
+End Module

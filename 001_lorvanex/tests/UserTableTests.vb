@@ -1,0 +1,39 @@
+' The user table helpers of libMasterTable, on the program's own database file.
+Public Class UserTableTests
+
+    <Fact>
+    Public Sub AddedUserIsFoundWithBothSettingsRows()
+        Dim id As Integer = TestUsers.NewUser("Ada Lovelace")
+        Dim db As New libDB
+        db.openDB()
+        Assert.Equal(id, SearchUser(db, "Ada Lovelace"))
+        Assert.Equal(-1, SearchUser(db, "Ada"))
+        Assert.Equal(1, db.get_count("SELECT * FROM PersonalConfBP WHERE USER_ID = ?", id))
+        Assert.Equal(1, db.get_count("SELECT * FROM PersonalConfNP WHERE USER_ID = ?", id))
+        db.closeDB()
+    End Sub
+
+End Class
+
+' The program's own database, System\omron.mdb in the tests' folder, is made anew from the schema
+' beside it once per run; each test works on users of its own.
+Friend Module TestUsers
+    Private made As Boolean
+
+    Friend Function NewUser(ByVal name As String) As Integer
+        If Not made Then
+            File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "System", "omron.mdb"))
+            libLocalize.InitLanguage(1)
+            made = True
+        End If
+        Dim db As New libDB
+        Dim udata As libDefine.sUserData
+        udata.user_name = name
+        udata.memo1 = "m1"
+        udata.memo2 = "m2"
+        db.openDB()
+        Dim id As Integer = AddUserInfo(db, udata)
+        db.closeDB()
+        Return id
+    End Function
+End Module
