@@ -46,7 +46,10 @@ CREATE TABLE PersonalConfNP (
     TARGET_TNS        INTEGER DEFAULT 0,   -- aerobic minutes
     TARGET_CNS        INTEGER DEFAULT 0,   -- kcal
     TARGET_DISTANCE   INTEGER DEFAULT 0,   -- distance * 100 (written as CStr(CDbl(..)*100))
-    TARGET_FATBURN    INTEGER DEFAULT 0    -- grams * 10
+    TARGET_FATBURN    INTEGER DEFAULT 0,   -- grams * 10
+    STRIDE            INTEGER DEFAULT 0,   -- sNPUserConf.Stride
+    CONNECT_MODEL     TEXT COLLATE NOCASE DEFAULT '',  -- the pedometer this user downloads from
+    CONNECT_SERIAL    TEXT COLLATE NOCASE DEFAULT ''
 );
 
 CREATE TABLE ConfigTbl (
