@@ -82,14 +82,14 @@ Module modNpDB
 	' One day: its totals in wl and its 24 hours in wdg(0..23).
 	Public Sub GetDayData(ByRef pw As sPgWork, ByRef wl As sWalkList, ByRef wdg() As sWalkDispGraph)
 		Dim rs As Object
+		Dim sum As New sWalkDispGraph
 		Dim h As Integer
 
-		Call NpClearList(wl)
 		Call InitDispGraph(wdg)
 		Db.openDB()
 		rs = Db.query("SELECT * FROM NPData WHERE USER_ID = ? AND REGIST_DATE = ?", npuser_id, pw.curDate.Date)
 		Do While Not Db.nextDB(rs)
-			Call NpAddDay(wl, NpReadDay(rs))
+			sum = NpReadDay(rs)
 			For h = 0 To 23
 				wdg(h).walk = StringToInt(Db.result(rs, "NS" & h))
 				wdg(h).swalk = StringToInt(Db.result(rs, "SNS" & h))
@@ -98,7 +98,7 @@ Module modNpDB
 			Next
 		Loop
 		Db.closeDB()
-		Call NpSetAverage(wl, 1)
+		Call NpSetList(wl, sum, 1)
 	End Sub
 
 	' The week that holds curDate, starting on start_dayweek (0 = Sunday), one bar a day.
@@ -257,15 +257,15 @@ Module modNpDB
 	Private Sub NpGetRangeData(ByVal d1 As Date, ByVal d2 As Date, ByVal by_month As Boolean, ByRef wl As sWalkList, ByRef wdg() As sWalkDispGraph)
 		Dim rs As Object
 		Dim wd As sWalkDispGraph
+		Dim sum As New sWalkDispGraph
 		Dim i, days As Integer
 
-		Call NpClearList(wl)
 		If wdg IsNot Nothing Then Call InitDispGraph(wdg)
 		Db.openDB()
 		rs = Db.query("SELECT * FROM NPData WHERE USER_ID = ? AND REGIST_DATE >= ? AND REGIST_DATE <= ? ORDER BY REGIST_DATE", npuser_id, d1, d2)
 		Do While Not Db.nextDB(rs)
 			wd = NpReadDay(rs)
-			Call NpAddDay(wl, wd)
+			Call NpAddDay(sum, wd)
 			days = days + 1
 			If wdg IsNot Nothing Then
 				If by_month Then
@@ -273,16 +273,11 @@ Module modNpDB
 				Else
 					i = (CDate(wd.wdate) - d1).Days
 				End If
-				wdg(i).walk += wd.walk
-				wdg(i).swalk += wd.swalk
-				wdg(i).swalk_time += wd.swalk_time
-				wdg(i).calory += wd.calory
-				wdg(i).distance += wd.distance
-				wdg(i).fatburn += wd.fatburn
+				Call NpAddDay(wdg(i), wd)
 			End If
 		Loop
 		Db.closeDB()
-		Call NpSetAverage(wl, days)
+		Call NpSetList(wl, sum, days)
 	End Sub
 
 	Private Function NpReadDay(ByVal rs As Object) As sWalkDispGraph
@@ -298,34 +293,31 @@ Module modNpDB
 		Return wd
 	End Function
 
-	' The targets stay; they come from the settings.
-	Private Sub NpClearList(ByRef wl As sWalkList)
-		wl.total_walk = 0
-		wl.total_swalk = 0
-		wl.total_swalk_time = 0
-		wl.total_calory = 0
-		wl.total_distance = 0
-		wl.total_fatburn = 0
+	Private Sub NpAddDay(ByRef sum As sWalkDispGraph, ByVal wd As sWalkDispGraph)
+		sum.walk += wd.walk
+		sum.swalk += wd.swalk
+		sum.swalk_time += wd.swalk_time
+		sum.calory += wd.calory
+		sum.distance += wd.distance
+		sum.fatburn += wd.fatburn
 	End Sub
 
-	Private Sub NpAddDay(ByRef wl As sWalkList, ByVal wd As sWalkDispGraph)
-		wl.total_walk += wd.walk
-		wl.total_swalk += wd.swalk
-		wl.total_swalk_time += wd.swalk_time
-		wl.total_calory += wd.calory
-		wl.total_distance += wd.distance
-		wl.total_fatburn += wd.fatburn
-	End Sub
-
-	' The day values shown against the daily targets: the totals over days, or 0 with no days.
-	Private Sub NpSetAverage(ByRef wl As sWalkList, ByVal days As Integer)
+	' The totals, and the day values shown against the daily targets: the totals over days, or 0
+	' with no days. The targets stay; they come from the settings.
+	Private Sub NpSetList(ByRef wl As sWalkList, ByVal sum As sWalkDispGraph, ByVal days As Integer)
 		If days = 0 Then days = 1
-		wl.walk = CInt(wl.total_walk / days)
-		wl.swalk = CInt(wl.total_swalk / days)
-		wl.swalk_time = CInt(wl.total_swalk_time / days)
-		wl.calory = CInt(wl.total_calory / days)
-		wl.distance = CInt(wl.total_distance / days)
-		wl.fatburn = CInt(wl.total_fatburn / days)
+		wl.total_walk = sum.walk
+		wl.total_swalk = sum.swalk
+		wl.total_swalk_time = sum.swalk_time
+		wl.total_calory = sum.calory
+		wl.total_distance = sum.distance
+		wl.total_fatburn = sum.fatburn
+		wl.walk = CInt(sum.walk / days)
+		wl.swalk = CInt(sum.swalk / days)
+		wl.swalk_time = CInt(sum.swalk_time / days)
+		wl.calory = CInt(sum.calory / days)
+		wl.distance = CInt(sum.distance / days)
+		wl.fatburn = CInt(sum.fatburn / days)
 	End Sub
 
 	Private Sub NpGetMax(ByVal from As String, ByRef dataMax As sWalkDispGraph)

@@ -23,7 +23,7 @@ Public Class CsvTests
             For Each c As String In cols.Split(","c)
                 v &= db.result(r, c.Trim()) & " "
             Next
-            s.Add(v)
+            s.Add(v.TrimEnd())
         End While
         db.closeDB()
         Return String.Join(vbLf, s)
@@ -55,8 +55,8 @@ Public Class CsvTests
     End Sub
 
     <Fact>
-    Public Sub NpDaysComeBackIntoAnotherUser()
-        Dim conf As sNPUserConf
+    Public Sub NpDaysComeBackIntoAnotherUserThroughTheImportDialog()
+        Dim conf As New sNPUserConf
         conf.user_id = TestUsers.NewUser("csv np a " & Guid.NewGuid().ToString())
         GetUserConf(conf)
         NpRegistData(NpDataTests.NpDay("2024/06/01", 8123, 2100, 31, 250, 567, 123, 6, 1200, 300, 23, 15, 0))
@@ -66,9 +66,11 @@ Public Class CsvTests
 
         modBpDefine.OutPutFormat = 1
         muMakeBpCSV(file, CStr(a), 2)
-        Dim cnt As Integer
-        Assert.Equal(0, ImportCSV(b, file, cnt))
-        Assert.Equal(2, cnt)
+        ' As the user list runs it: the dialog runs ImportCSV on its worker thread.
+        Dim frm As New frmImportProgress
+        frm.SetUserID(b)
+        frm.SetFileName(file, 1)
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.ShowDialog())
         Dim cols As String = "REGIST_DATE, TOTAL_NS, TOTAL_SNS, TOTAL_TNS, TOTAL_CNS, TOTAL_DISTANCE, TOTAL_FATBURN"
         For h As Integer = 0 To 23
             cols &= ", NS" & h & ", SNS" & h & ", EQUIP" & h & ", EVENT" & h
@@ -83,7 +85,7 @@ Public Class CsvTests
         Dim udata As libDefine.sUserData
         udata.user_id = TestUsers.NewUser("csv np item " & Guid.NewGuid().ToString())
         udata.user_name = "item"
-        Dim conf As sNPUserConf
+        Dim conf As New sNPUserConf
         conf.user_id = udata.user_id
         GetUserConf(conf)
         NpRegistData(NpDataTests.NpDay("2024/06/01", 8123, 2100, 31, 250, 567, 123))

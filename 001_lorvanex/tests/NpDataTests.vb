@@ -84,7 +84,7 @@ Public Class NpDataTests
 
     <Fact>
     Public Sub MaximaOfDaysMonthsAndHours()
-        Dim m As sWalkDispGraph
+        Dim m As New sWalkDispGraph
         GetDayMax(m)
         Assert.Equal({3000, 300}, {m.walk, m.distance})
         GetMonthMax(m)
