@@ -117,7 +117,12 @@ Module modImportData
 					bpdata.ms_cnt = StringToInt(f(9))
 					bpdata.ms_number = StringToInt(f(10))
 					bpdata.bpkbn = StringToInt(f(12)) + 1
-					Call modBpDB.BpRegistData(bpdata)
+					If f(11) = "1" Then
+						' A reading typed in by hand goes back as hand entry stores it.
+						Call BpInsertInputData(f(0), bpdata.bp_time, f(2), f(3), f(4), CStr(bpdata.fpulse_flg), "")
+					Else
+						Call modBpDB.BpRegistData(bpdata)
+					End If
 					Call BpMakeWsdate(weekly_data, bpdata)
 					Call BpMakeMsdate(monthly_data, bpdata)
 				Else

@@ -37,16 +37,17 @@ Public Class CsvTests
         modBpDB.SetDBuser(a)
         modBpDB.BpRegistData(Bp("2024/05/06", "07:15:00", 131, 84, 66, 0, 1))
         modBpDB.BpRegistData(Bp("2024/05/07", "02:30:00", 142, 91, 70, 1, 3))
+        modBpDB.BpInsertInputData("5/08/2024", "18:45:00", "118", "77", "65", "0", "")
         modBpDB.SetDBuser(c)
         modBpDB.BpRegistData(Bp("2024/05/20", "21:00:00", 120, 80, 60, 0, 0))
         Dim list As String = a & "," & c
-        Assert.Equal(3L, muGetDataCnt(list, 1))
+        Assert.Equal(4L, muGetDataCnt(list, 1))
 
         modBpDefine.OutPutFormat = 1
         muMakeBpCSV(file, list, 1)
         Dim cnt As Integer
         Assert.Equal(0, ImportCSV(b, file, cnt))
-        Assert.Equal(3, cnt)
+        Assert.Equal(4, cnt)
 
         Const sql As String = "SELECT * FROM BPData WHERE USER_ID = ? ORDER BY MEASURE_DATE, MEASURE_TIME"
         Assert.Equal(Rows(sql, BpCols, a) & vbLf & Rows(sql, BpCols, c), Rows(sql, BpCols, b))

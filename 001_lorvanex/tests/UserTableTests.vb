@@ -23,9 +23,10 @@ Friend Module TestUsers
     Friend Function NewUser(ByVal name As String) As Integer
         If Not made Then
             File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "System", "omron.mdb"))
-            libLocalize.InitLanguage(1)
             made = True
         End If
+        ' Other tests set other languages; these work in US formats (M/dd/yyyy, 12-hour, ",").
+        libLocalize.InitLanguage(1)
         Dim db As New libDB
         Dim udata As libDefine.sUserData
         udata.user_name = name
