@@ -1,9 +1,9 @@
-Public Enum GraphType
-    DAY = 0
-    WEEK = 1
-    MONTH = 2
-    YEAR = 3
-    TOTAL = 4
+Public Enum DispRangeDef
+    DISP_DAY = 0
+    DISP_WEEK = 1
+    DISP_MONTH = 2
+    DISP_YEAR = 3
+    DISP_TOTAL = 4
 End Enum
 
 Public Enum GraphParam

@@ -12,7 +12,7 @@ Partial Public Class frmNpConfig
         TabControl1.SelectedIndex = opentab
 
         ' Text Label Config Pedometer
-        If libLocalize.GetDistanceType() = libDefine.Distance_Type.distanceMiles Then
+        If libLocalize.GetDistanceType() = libLocalize.DISTANCE_TYPE.MILE Then
             lblDistanceName.Text = libLocalize.GetResourceString("NpOptionDistance1") & ":"
         Else
             lblDistanceName.Text = libLocalize.GetResourceString("NpOptionDistance2") & ":"
@@ -128,7 +128,7 @@ Partial Public Class frmNpConfig
         If sel_user_conf.Stride <> 0 Then
             Dim DistanceDoc As Decimal = CDec(CDbl(txtSteps.Text) * sel_user_conf.Stride)
 
-            If libLocalize.GetDistanceType() = libDefine.Distance_Type.distanceMiles Then
+            If libLocalize.GetDistanceType() = libLocalize.DISTANCE_TYPE.MILE Then
                 lblDistance.Text = String.Format("{0:##0.00}", CDec(DistanceDoc / 633600))
             Else 'km
                 lblDistance.Text = String.Format("{0:##0.00}", CDec(DistanceDoc / 1000000))

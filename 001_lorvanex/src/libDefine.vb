@@ -78,6 +78,10 @@ Public Module libDefine
         MOUSE_OVER = 1
         MOUSE_DOWN = 2
         DISABLE = 3
+        ''' <summary>
+        ''' The date-search bar (Label10) is live while it shows image 0; 3 is its disabled image.
+        ''' </summary>
+        RANGE_BAR = 0
     End Enum
 
     Public Structure sBP_MODEL_INFO
