@@ -3,6 +3,10 @@
 Public Class CsvTests
     Private ReadOnly file As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".csv")
 
+    Public Sub New()
+        TestUsers.FreshDb()
+    End Sub
+
     Private Shared Function Bp(ByVal d As String, ByVal t As String, ByVal sys As Integer, ByVal dia As Integer, ByVal pulse As Integer, ByVal arth As Integer, ByVal kbn As Integer) As sBpData
         Dim b As sBpData
         b.bp_date = d : b.bp_time = t : b.sys = sys : b.dia = dia : b.pulse = pulse
@@ -31,9 +35,9 @@ Public Class CsvTests
 
     <Fact>
     Public Sub BpReadingsOfTwoUsersComeBackIntoAnother()
-        Dim a As Integer = TestUsers.NewUser("csv a " & Guid.NewGuid().ToString())
-        Dim c As Integer = TestUsers.NewUser("csv c " & Guid.NewGuid().ToString())
-        Dim b As Integer = TestUsers.NewUser("csv b " & Guid.NewGuid().ToString())
+        Dim a As Integer = TestUsers.NewUser("csv a")
+        Dim c As Integer = TestUsers.NewUser("csv c")
+        Dim b As Integer = TestUsers.NewUser("csv b")
         modBpDB.SetDBuser(a)
         modBpDB.BpRegistData(Bp("2024/05/06", "07:15:00", 131, 84, 66, 0, 1))
         modBpDB.BpRegistData(Bp("2024/05/07", "02:30:00", 142, 91, 70, 1, 3))
@@ -58,12 +62,12 @@ Public Class CsvTests
     <Fact>
     Public Sub NpDaysComeBackIntoAnotherUserThroughTheImportDialog()
         Dim conf As New sNPUserConf
-        conf.user_id = TestUsers.NewUser("csv np a " & Guid.NewGuid().ToString())
+        conf.user_id = TestUsers.NewUser("csv np a")
         GetUserConf(conf)
         NpRegistData(NpDataTests.NpDay("2024/06/01", 8123, 2100, 31, 250, 567, 123, 6, 1200, 300, 23, 15, 0))
         NpRegistData(NpDataTests.NpDay("2024/06/03", 10, 0, 0, 1, 1, 0))
         Dim a As Integer = conf.user_id
-        Dim b As Integer = TestUsers.NewUser("csv np b " & Guid.NewGuid().ToString())
+        Dim b As Integer = TestUsers.NewUser("csv np b")
 
         modBpDefine.OutPutFormat = 1
         muMakeBpCSV(file, CStr(a), 2)
@@ -84,7 +88,7 @@ Public Class CsvTests
     <Fact>
     Public Sub NpExportByItemHasOneRowPerItem()
         Dim udata As libDefine.sUserData
-        udata.user_id = TestUsers.NewUser("csv np item " & Guid.NewGuid().ToString())
+        udata.user_id = TestUsers.NewUser("csv np item")
         udata.user_name = "item"
         Dim conf As New sNPUserConf
         conf.user_id = udata.user_id
@@ -103,7 +107,7 @@ Public Class CsvTests
 
     <Fact>
     Public Sub EmptyFileImportsNothingAndMissingFileIsAReadError()
-        Dim b As Integer = TestUsers.NewUser("csv empty " & Guid.NewGuid().ToString())
+        Dim b As Integer = TestUsers.NewUser("csv empty")
         Dim cnt As Integer = -1
         IO.File.WriteAllText(file, "")
         Assert.Equal(0, ImportCSV(b, file, cnt))

@@ -24,12 +24,13 @@ Public Class NpDataTests
     ' Another user's day comes first, so every read below must keep to the user whose settings
     ' were read.
     Public Sub New()
-        conf.user_id = TestUsers.NewUser("np other " & Guid.NewGuid().ToString())
+        TestUsers.FreshDb()
+        conf.user_id = TestUsers.NewUser("np other")
         GetUserConf(conf)
         NpRegistData(NpDay("2024/03/04", 99999, 1, 1, 1, 1, 1, 8, 9999, 1))
 
         conf = New sNPUserConf
-        conf.user_id = TestUsers.NewUser("np " & Guid.NewGuid().ToString())
+        conf.user_id = TestUsers.NewUser("np")
         GetNpConfigData(conf, wl)
         NpRegistData(NpDay("2023/12/31", 2500, 800, 15, 70, 200, 20, 7, 2500, 800))
         NpRegistData(NpDay("2024/03/04", 1000, 400, 10, 50, 120, 15, 8, 600, 300, 9, 400, 100))
@@ -114,7 +115,7 @@ Public Class NpDataTests
         Assert.True(NpCheckOtherUser(dev))
 
         conf = New sNPUserConf
-        conf.user_id = TestUsers.NewUser("np second " & Guid.NewGuid().ToString())
+        conf.user_id = TestUsers.NewUser("np second")
         GetUserConf(conf)
         Assert.False(NpCheckOtherUser(dev))
         NpDelInstrumentName(dev.device_name, dev.serial)

@@ -1,6 +1,10 @@
 ' The user table helpers of libMasterTable, on the program's own database file.
 Public Class UserTableTests
 
+    Public Sub New()
+        TestUsers.FreshDb()
+    End Sub
+
     <Fact>
     Public Sub AddedUserIsFoundWithBothSettingsRows()
         Dim id As Integer = TestUsers.NewUser("Ada Lovelace")
@@ -15,18 +19,16 @@ Public Class UserTableTests
 
 End Class
 
-' The program's own database, System\omron.mdb in the tests' folder, is made anew from the schema
-' beside it once per run; each test works on users of its own.
+' The program's own database is System\omron.mdb in the tests' folder; FreshDb makes it anew from
+' the schema beside it. Other tests set other languages; these work in US formats (M/dd/yyyy,
+' 12-hour, ",").
 Friend Module TestUsers
-    Private made As Boolean
+    Friend Sub FreshDb()
+        File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "System", "omron.mdb"))
+        libLocalize.InitLanguage(1)
+    End Sub
 
     Friend Function NewUser(ByVal name As String) As Integer
-        If Not made Then
-            File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "System", "omron.mdb"))
-            made = True
-        End If
-        ' Other tests set other languages; these work in US formats (M/dd/yyyy, 12-hour, ",").
-        libLocalize.InitLanguage(1)
         Dim db As New libDB
         Dim udata As libDefine.sUserData
         udata.user_name = name
