@@ -453,12 +453,6 @@ Partial Public Class frmUserManagement
         srch_memo1 = txtMemo1.Text
         srch_memo2 = txtMemo2.Text
 
-        ' Each single quote is doubled, so O'Neil becomes O''Neil and can sit inside a
-        ' single-quoted literal. The text boxes keep the raw text.
-        srch_name = srch_name.Replace("'", "''")
-        srch_memo1 = srch_memo1.Replace("'", "''")
-        srch_memo2 = srch_memo2.Replace("'", "''")
-
         Call SetUserList()
         Call IconInit()
     End Sub
@@ -703,7 +697,12 @@ Partial Public Class frmUserManagement
             Else
                 ' With a single row, ConfirmPassword is called whether or not the user has a
                 ' password.
-                If ConfirmPassword(GetSelectUserData()) = True Then
+                ' The password is checked for the highlighted row, the one DeleteUserData removes.
+                Dim selrow As Integer = gridUserList.CurrentRowIndex
+                For i = 0 To UserList.count - 1
+                    If gridUserList.IsSelected(i) Then selrow = i
+                Next
+                If ConfirmPassword(GetUserData(selrow)) = True Then
                     DeleteUserData()
                     Call SetUserList()
                     Call IconInit()

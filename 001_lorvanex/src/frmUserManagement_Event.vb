@@ -31,7 +31,11 @@ Partial Public Class frmUserManagement
         If libDefine.appConf.user_list_view = 0 Or libDefine.appConf.user_list_view_flg = 1 Then
 
             ' Wrapping %, & and _ in brackets makes each match literally inside LIKE. This runs
-            ' before quotes are doubled, so a typed ' still reaches the query as ''.
+            ' before quotes are doubled, so a typed ' still reaches the query as ''. The brackets
+            ' go into local copies, so the search terms kept for the next reload stay as typed.
+            Dim srch_name As String = Me.srch_name
+            Dim srch_memo1 As String = Me.srch_memo1
+            Dim srch_memo2 As String = Me.srch_memo2
             srch_name = srch_name.Replace("%", "[%]")
             srch_name = srch_name.Replace("&", "[&]")
             srch_name = srch_name.Replace("_", "[_]")

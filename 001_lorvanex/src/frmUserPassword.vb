@@ -22,7 +22,7 @@ Public Class frmUserPassword
     End Sub
 #End Region
 
-    Private Sub txtUserName_Changeed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtUserName_Changeed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUserName.TextChanged
         UserNameCheck()
     End Sub
 
