@@ -26,7 +26,7 @@ Public Class BpDataTests
         Device("2024/03/04", "07:00:00", 200, 100, 90, 1)
     End Sub
 
-    Private Sub Device(ByVal d As String, ByVal t As String, ByVal sys As Integer, ByVal dia As Integer, ByVal pulse As Integer, ByVal arth As Integer)
+    Friend Shared Sub Device(ByVal d As String, ByVal t As String, ByVal sys As Integer, ByVal dia As Integer, ByVal pulse As Integer, ByVal arth As Integer)
         Dim r As New sBpData
         r.bp_date = d : r.bp_time = t : r.sys = sys : r.dia = dia : r.pulse = pulse : r.fpulse_flg = arth
         modBpDB.BpRegistData(r)
