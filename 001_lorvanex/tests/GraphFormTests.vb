@@ -1,7 +1,150 @@
+Imports System.Linq
+Imports System.Reflection
 Imports System.Windows.Forms
 
 ' The graph window's children and the grid control they list readings in.
 Public Class GraphFormTests
+    Implements IDisposable
+
+    ' The views open on today, so the readings are today's; last year's and another user's must
+    ' stay out of the week, month and year ranges.
+    Private ReadOnly today As Date = Date.Today
+    Private ReadOnly user As Integer
+    Private main As frmGraphMain
+
+    Public Sub New()
+        TestPrinter.Ready()
+        TestUsers.FreshDb()
+        appConf.user_set_name1 = "Name" : appConf.user_set_name2 = "Memo 1" : appConf.user_set_name3 = "Memo 2"
+        Dim conf As New sNPUserConf
+        modBpDB.SetDBuser(TestUsers.NewUser("other"))
+        BpDataTests.Device(Ymd(today), "07:00:00", 180, 110, 99, 0)
+        user = TestUsers.NewUser("graph")
+        modBpDB.SetDBuser(user)
+        BpDataTests.Device(Ymd(today), "07:00:00", 120, 80, 60, 1)
+        BpDataTests.Device(Ymd(today), "12:00:00", 130, 85, 65, 0)
+        BpDataTests.Device(Ymd(today), "21:00:00", 140, 90, 70, 0)
+        BpDataTests.Device(Ymd(today.AddYears(-1)), "07:00:00", 150, 95, 75, 0)
+        conf.user_id = user
+        GetNpConfigData(conf, New sWalkList)
+        NpRegistData(NpDataTests.NpDay(Ymd(today), 4321, 1000, 30, 150, 300, 40))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If main IsNot Nothing Then main.Dispose()
+    End Sub
+
+    Private Shared Function Ymd(ByVal d As Date) As String
+        Return d.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ' The graph window for the user, showing view 1 (BP), 2 (NP) or 3 (both), as the user list opens it.
+    Private Function Open(ByVal view As Integer) As frmGraphMain
+        Dim u As New libDefine.sUserData
+        u.user_id = user : u.user_name = "graph" : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
+        main = New frmGraphMain
+        main.SetUser(u)
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Private Function Child(Of T As Form)() As T
+        Return main.GraphPanel1.Controls.OfType(Of T)().First()
+    End Function
+
+    Private Shared Function Field(ByVal frm As Object, ByVal name As String) As Object
+        Return frm.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
+    End Function
+
+    ' A menu command of the graph window, and the repaint that follows it.
+    Private Sub Click(ByVal item As MenuItem)
+        item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ' The BP view's readings as its graph holds them: one "type:sys/dia/pulse" per loaded row.
+    Private Shared Function Readings(ByVal bp As frmGraphBP) As String
+        Dim pgw As New sBpPgWork
+        bp.SetBpPgWork(pgw)
+        Dim rows() As sBpDispGraph = Field(bp, "bpgrpData")
+        Return String.Join("|", rows.Take(pgw.bpgraphDataCnt).Select(Function(r) r.measure_type & ":" & r.maxbp & "/" & r.minbp & "/" & r.pulse))
+    End Function
+
+    ' The morning/usual/evening sums of the first period of the comparison and average graphs.
+    Private Shared Function Sums(ByVal bp As frmGraphBP) As String
+        Dim r As sBpMeDispGraph = CType(Field(bp, "bpMEgrpData"), sBpMeDispGraph())(0)
+        Return r.wake_measure_cnt & ":" & r.wake_bpmax_sum & " " & r.usual_measure_cnt & ":" & r.usual_bpmax_sum & " " & r.sleep_measure_cnt & ":" & r.sleep_bpmax_sum
+    End Function
+
+    ' The frequency bars the paint counted (diastolic 50-59, 60-69 ...; pulse the same), cleared
+    ' again so that the next graph has to count them anew.
+    Private Shared Function Frequencies() As String
+        Dim s As String = String.Join(",", New Integer() {BPAllLowCnt3, BPAllLowCnt4, BPAllLowCnt5, BPMorningLowCnt4, BPAllPulseCnt2, BPAllPulseCnt3})
+        BPAllLowCnt4 = 0 : BPAllPulseCnt2 = 0
+        Return s
+    End Function
+
+    <Fact>
+    Public Sub BpViewFollowsEachRangeAndType()
+        Dim w As New sBpSumData
+        modBpDB.BpGetWeekData(Ymd(today), w)
+        modBpDB.BpRegistWeekData(w)
+        Open(1)
+        Dim bp As frmGraphBP = Child(Of frmGraphBP)()
+        Dim day As String = "0:120/80/60|1:130/85/65|2:140/90/70"
+        Dim flags() As Integer = Field(bp, "IrregularHeartbeatFlg")
+
+        Click(main.mnBPGrpW1)
+        Assert.Equal(day, Readings(bp))
+        Assert.Equal(1, flags(today.DayOfWeek))
+        Click(main.mnBPGrpW2)
+        Assert.Equal("1:120 1:130 1:140", Sums(bp))
+        Click(main.mnBPGrpW3)
+        Assert.Equal("0,2,1,1,2,1", Frequencies())
+
+        Click(main.mnBPGrpM1)
+        Assert.Equal(day, Readings(bp))
+        Assert.Equal(1, flags(today.Day - 1))
+        Click(main.mnBPGrpM2)
+        Assert.Equal("1:120 1:130 1:140", Sums(bp))
+        Click(main.mnBPGrpM3)
+        Assert.Equal("0,2,1,1,2,1", Frequencies())
+        Click(main.mnBPGrpM4)
+        Assert.Equal("1:120 1:130 1:140", Sums(bp))
+
+        Click(main.mnBPGrpY1)
+        Assert.Equal(day, Readings(bp))
+        Assert.Equal(1, flags(today.Month - 1))
+        Click(main.mnBPGrpY3)
+        Assert.Equal("0,2,1,1,2,1", Frequencies())
+
+        ' All: the newest 91 readings, last year's included.
+        Click(main.mnBPTotal)
+        Assert.Equal("2:140/90/70|1:130/85/65|0:120/80/60|0:150/95/75", Readings(bp))
+    End Sub
+
+    ' The combined view's BP readings and the steps of the period at index i of its bar graph.
+    Private Shared Function Combined(ByVal bi As frmCombBpNp, ByVal i As Integer) As String
+        Dim pgw As sBpPgWork = Field(bi, "bppgw")
+        Dim rows() As sBpDispGraph = Field(bi, "bpgrpData")
+        Dim steps() As sWalkDispGraph = Field(bi, "grpData")
+        Dim flags() As Integer = Field(bi, "biIrregularHeartbeatFlg")
+        Return String.Join("|", rows.Take(pgw.bpgraphDataCnt).Select(Function(r) r.measure_type & ":" & r.maxbp)) & _
+               " ih" & flags(i) & " steps" & steps(i).walk
+    End Function
+
+    <Fact>
+    Public Sub CombinedViewShowsBothKindsOfDataOfItsRange()
+        Open(3)
+        Dim bi As frmCombBpNp = Child(Of frmCombBpNp)()
+        Assert.Equal("0:120|1:130|2:140 ih1 steps4321", Combined(bi, today.DayOfWeek))
+        Click(main.mnBPNPMonth)
+        Assert.Equal("0:120|1:130|2:140 ih1 steps4321", Combined(bi, today.Day - 1))
+        Click(main.mnBPNPYear)
+        Assert.Equal("0:120|1:130|2:140 ih1 steps4321", Combined(bi, today.Month - 1))
+        Assert.Equal(LocalDateFormat(today.Year & "/01/01", "YMD") & " - " & LocalDateFormat(today.Year & "/12/31", "YMD"), bi.Controls.Find("lblMessage", True)(0).Text)
+    End Sub
 
     Private WithEvents grid As DataGridEx
     Private cancelKey As Keys
@@ -40,3 +183,30 @@ Public Class GraphFormTests
         Return Message.Create(IntPtr.Zero, &H100, New IntPtr(CInt(k)), IntPtr.Zero)
     End Function
 End Class
+
+' The graph window reads the default printer's paper sizes as it opens (frmGraphMain.3.vb:67-92).
+' The printer here is CUPS's PDF queue: the scheduler is started and the queue made the default
+' where there is none.
+Friend Module TestPrinter
+    Friend Sub Ready()
+        If Run("lpstat", "-d").Contains("PDF") Then Return
+        If Not Run("lpstat", "-r").StartsWith("scheduler is running") Then
+            Run("cupsd", "")
+            For i As Integer = 1 To 50
+                If Run("lpstat", "-r").StartsWith("scheduler is running") Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        End If
+        Run("lpadmin", "-p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd")
+        Run("lpoptions", "-d PDF")
+    End Sub
+
+    Private Function Run(ByVal file As String, ByVal args As String) As String
+        Dim p As New Process
+        p.StartInfo = New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        p.Start()
+        Dim out As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return out
+    End Function
+End Module
