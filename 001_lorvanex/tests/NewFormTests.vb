@@ -6,6 +6,11 @@ Public Class NewFormTests
         TestUsers.FreshDb()
     End Sub
 
+    ' Raises a control's Click as a mouse click would (Labels have no PerformClick).
+    Private Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
+        GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
     Private Shared Function Bp(ByVal d As String, ByVal t As String, ByVal sys As Integer, ByVal dia As Integer, ByVal pulse As Integer) As sBpData
         Dim b As sBpData
         b.bp_date = d : b.bp_time = t : b.sys = sys : b.dia = dia : b.pulse = pulse
@@ -81,6 +86,47 @@ Public Class NewFormTests
         frm.Dispose()
         modBpDB.BpGetPersonalInfoTabSetValue(name, birth, height, weight)
         Assert.Equal("1960 170 0", String.Join(" ", birth, height, weight))
+    End Sub
+
+    <Fact>
+    Public Sub BpListDataShowsTheDayAndSavesItsComment()
+        BpUser()
+        modBpDefine.BpSerchDate = #3/5/2024#
+        modBpDefine.BpSerchRangeFlg = 0
+        Dim frm As New frmBpListData
+        frm.Show()
+        Assert.Equal(3, CType(frm.bpDataList.DataSource, DataView).Count)
+        Assert.False(frm.PanelList.Visible)
+        frm.txtComment.Text = "Walked 'far'"
+        ClickOn(frm.lblSave)
+        frm.Close()
+        Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
+
+        Using frm2 As New frmBpListData
+            frm2.Show()
+            Assert.Equal("Walked 'far'", frm2.txtComment.Text)
+            ' An emptied comment is deleted.
+            frm2.txtComment.Text = ""
+            ClickOn(frm2.lblSave)
+        End Using
+        Dim txt As String = "", flg As Integer
+        modBpDB.BpGetIchiranComment(txt, flg)
+        Assert.Equal(0, flg)
+    End Sub
+
+    <Fact>
+    Public Sub BpListDataShowsTheMonthStatistics()
+        BpUser()
+        modBpDefine.BpSerchDate = #3/20/2024#
+        modBpDefine.BpSerchRangeFlg = 2
+        Dim frm As New frmBpListData
+        frm.Show()
+        Assert.Equal(3, CType(frm.bpDataList.DataSource, DataView).Count)
+        Assert.True(frm.PanelList.Visible)
+        Assert.Equal("134 120", frm.lbl_List_SYS_A_Max.Text & " " & frm.lbl_List_SYS_A_Min.Text)
+        Assert.Equal("120", frm.lbl_List_SYS_M_Max.Text)
+        Assert.Equal("", frm.lbl_List_SYS_D_Max.Text)
+        frm.Close()
     End Sub
 
     ' Closes each message box as soon as it shows, keeping its text.
