@@ -6,6 +6,28 @@ Public Class DataGridEx
 
     Public Event CmdKeyEvent(ByRef keyData As System.Windows.Forms.Keys, ByRef Cancel As Boolean)
 
+    ''' <summary>
+    ''' Raised once the grid is drawn, as DataGrid raises Paint on Windows (Mono's draws without
+    ''' raising it); the user list highlights the rows it keeps chosen there.
+    ''' </summary>
+    Public Shadows Event Paint As PaintEventHandler
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        MyBase.OnPaint(e)
+        RaiseEvent Paint(Me, e)
+    End Sub
+
+    ''' <summary>
+    ''' Highlights a listed row not yet highlighted. Mono's DataGrid would draw the row again on every
+    ''' call, and so raise Paint again; and it draws while the user list is read again, when rows that
+    ''' Paint highlights may be gone.
+    ''' </summary>
+    Public Shadows Sub [Select](ByVal row As Integer)
+        If ListManager IsNot Nothing AndAlso row < ListManager.Count AndAlso Not IsSelected(row) Then
+            MyBase.Select(row)
+        End If
+    End Sub
+
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False
         RaiseEvent CmdKeyEvent(keyData, cancel)
