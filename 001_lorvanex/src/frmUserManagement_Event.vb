@@ -105,6 +105,10 @@ Partial Public Class frmUserManagement
             Db.openDB()
             Dim result = Db.query(sql_query)
 
+            ' The rows go in while the grid is unbound, and the cursor is set only on a row that
+            ' exists: Mono's DataGrid would move its cursor onto a row it has no room for yet, fail,
+            ' and never move the cursor again.
+            gridUserList.SetDataBinding(Nothing, "")
             ' The loop runs until nextDB returns True.
             Do While Not Db.nextDB(result)
                 db_user_id = Db.result(result, "USER_ID")
@@ -136,8 +140,11 @@ Partial Public Class frmUserManagement
                 End If
                 i = i + 1
             Loop
+            gridUserList.SetDataBinding(dataTable1.DefaultView, "")
 
-            gridUserList.CurrentRowIndex = setRow
+            If i > 0 Then
+                gridUserList.CurrentRowIndex = setRow
+            End If
 
 
             ' Reloading resets the multi-select state to just the current row. The current row
