@@ -192,6 +192,7 @@ Partial Public Class frmUserManagement
             btnIcon7.Cursor = Cursors.Default
             mnEdit.Enabled = False
             mnDelete.Enabled = False
+            mnCsvImport.Enabled = False
         Else
             btnIcon1.ImageIndex = 0
             btnIcon4.ImageIndex = 0
@@ -203,6 +204,7 @@ Partial Public Class frmUserManagement
             btnIcon7.Cursor = Cursors.Hand
             mnEdit.Enabled = True
             mnDelete.Enabled = True
+            mnCsvImport.Enabled = True
         End If
     End Sub
 

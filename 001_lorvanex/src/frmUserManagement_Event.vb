@@ -772,8 +772,8 @@ Partial Public Class frmUserManagement
 
         If FileName <> "" Then
             impPrg = New frmImportProgress()
-            ' Both imports go to sel_user_data's user, not to the highlighted grid row.
-            impPrg.SetUserID(sel_user_data.user_id)
+            ' Both imports go to the user on the cursor row, the one the list shows as selected.
+            impPrg.SetUserID(GetSelectUserData().user_id)
             impPrg.SetFileName(FileName, 0)
 
             ret = impPrg.ShowDialog()
@@ -793,7 +793,7 @@ Partial Public Class frmUserManagement
         ' chosen. Its result replaces the first one's status.
         If FileName2 <> "" And retStatus <= 0 Then
             impPrg = New frmImportProgress()
-            impPrg.SetUserID(sel_user_data.user_id)
+            impPrg.SetUserID(GetSelectUserData().user_id)
             impPrg.SetFileName(FileName2, 1)
 
             ret = impPrg.ShowDialog()
