@@ -7,7 +7,7 @@ Public Class NewFormTests
     End Sub
 
     ' Raises a control's Click as a mouse click would (Labels have no PerformClick).
-    Private Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
+    Friend Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
@@ -129,8 +129,8 @@ Public Class NewFormTests
         frm.Close()
     End Sub
 
-    ' Closes each message box as soon as it shows, keeping its text.
-    Private Shared Function CloseMessageBoxes() As List(Of String)
+    ' Closes each message box as soon as it shows, keeping its text, until the form is disposed.
+    Private Shared Function CloseMessageBoxes(ByVal frm As System.Windows.Forms.Form) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New System.Windows.Forms.Timer
         t.Interval = 50
@@ -144,6 +144,7 @@ Public Class NewFormTests
                                Next
                            End Sub
         t.Start()
+        AddHandler frm.Disposed, Sub() t.Stop()
         Return texts
     End Function
 
@@ -162,7 +163,7 @@ Public Class NewFormTests
             Assert.Equal(#3/5/2024#, frm.dtpFrom.Value.Date)
             frm.txtOutputFolder.Text = dir
             frm.dtpTo.Value = #3/31/2024#
-            Dim boxes As List(Of String) = CloseMessageBoxes()
+            Dim boxes As List(Of String) = CloseMessageBoxes(frm)
             frm.btnCSVOutput.PerformClick()
             Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
             Assert.Equal(1, boxes.Count)

@@ -28,12 +28,13 @@ Friend Module TestUsers
         libLocalize.InitLanguage(1)
     End Sub
 
-    Friend Function NewUser(ByVal name As String) As Integer
+    Friend Function NewUser(ByVal name As String, Optional ByVal memo1 As String = "m1", Optional ByVal pass As String = "") As Integer
         Dim db As New libDB
         Dim udata As libDefine.sUserData
         udata.user_name = name
-        udata.memo1 = "m1"
+        udata.memo1 = memo1
         udata.memo2 = "m2"
+        udata.pass = pass
         db.openDB()
         Dim id As Integer = AddUserInfo(db, udata)
         db.closeDB()
