@@ -5,15 +5,17 @@ RUNNER := $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net452
 
 .PHONY: build test start
 build:
-	dotnet build -nologo -v q 001_lorvanex/tests/lorvanex.Tests.vbproj
+	dotnet build -nologo -v q -clp:ErrorsOnly 001_lorvanex/tests/lorvanex.Tests.vbproj
 	for s in $(wildcard stubs/*.c); do n=$$(basename $$s .c); \
 	  gcc -shared -fPIC -O2 -o $(OUT)/lib$$n.so $$s && cp $(OUT)/lib$$n.so $(TESTOUT)/; done
 
+# StartTests run in a process of their own: the start's Application.Exit ends every later dialog.
 # The runner runs from the tests' folder, so Application.StartupPath is that folder (with its System/),
 # as it is the program's own folder when the program runs.
 test: build
 	cp $(RUNNER)/xunit.console.exe* $(RUNNER)/xunit.runner.*.dll $(TESTOUT)/
-	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow > test-output.txt 2>&1; \
+	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow -noclass lorvanex.Tests.StartTests > test-output.txt 2>&1; \
+	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -noshadow -class lorvanex.Tests.StartTests >> test-output.txt 2>&1; \
 	cat test-output.txt; \
 	python3 -c "import re,sys; t=open('test-output.txt').read(); m=re.findall(r'Total: (\d+), Errors: (\d+), Failed: (\d+), Skipped: (\d+)', t); \
 	tot=sum(int(x[0]) for x in m); err=sum(int(x[1]) for x in m); f=sum(int(x[2]) for x in m); s=sum(int(x[3]) for x in m); \

@@ -30,6 +30,8 @@ Namespace Global.System.Data.OleDb
             con = New SqliteConnection("Data Source=" & file)
             con.Open()
             Run("PRAGMA busy_timeout = 5000")
+            ' Reading the schema fails at once on a file that is not a database, as Jet's open does.
+            Run("SELECT count(*) FROM sqlite_master")
             If create Then Run(IO.File.ReadAllText(schema))
         End Sub
 
