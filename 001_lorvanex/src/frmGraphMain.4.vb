@@ -183,12 +183,14 @@ LAB_BPDataErr:
 				res = prgfrm.ShowDialog()
 				Me.Refresh()
 				If res = Windows.Forms.DialogResult.Cancel Then
+					OCC_End()
 
 					'メッセージ
 					msg = GetResourceString("BiDataReadCancelMsg")
 					Call subShowMessageBox(msg, 0, res)
 					BpModelInfo = BpModelInfo_Buf
 				ElseIf res = Windows.Forms.DialogResult.Abort Then
+					OCC_End()
 					errno = prgfrm.GetErrNo()
 					' Error number 14 gets a clock-specific message. Every other error number gets
 					' the generic download error.
@@ -304,6 +306,7 @@ LAB_BpDataGetEnd:
 				prgfrm.Owner = Me.Owner
 
 				res = prgfrm.ShowDialog()
+				OCC_End()
 				Me.Refresh()
 
 				If res = Windows.Forms.DialogResult.Cancel Then
