@@ -38,15 +38,20 @@ Public Class GraphFormTests
         Return d.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    ' The graph window for the user, showing view 1 (BP), 2 (NP) or 3 (both), as the user list opens it.
     Private Function Open(ByVal view As Integer) As frmGraphMain
-        Dim u As New libDefine.sUserData
-        u.user_id = user : u.user_name = "graph" : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
-        main = New frmGraphMain
-        main.SetUser(u)
-        main.Show()
-        Application.DoEvents()
+        main = Window(user, "graph", view)
         Return main
+    End Function
+
+    ' The graph window for a user, showing view 1 (BP), 2 (NP) or 3 (both), as the user list opens it.
+    Friend Shared Function Window(ByVal user As Integer, ByVal name As String, ByVal view As Integer) As frmGraphMain
+        Dim u As New libDefine.sUserData
+        u.user_id = user : u.user_name = name : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
+        Dim frm As New frmGraphMain
+        frm.SetUser(u)
+        frm.Show()
+        Application.DoEvents()
+        Return frm
     End Function
 
     Private Function Child(Of T As Form)() As T

@@ -129,8 +129,8 @@ Public Class NewFormTests
         frm.Close()
     End Sub
 
-    ' Closes each message box as soon as it shows, keeping its text.
-    Private Shared Function CloseMessageBoxes() As List(Of String)
+    ' Runs act, closing each message box as soon as it shows, keeping its text.
+    Private Shared Function CloseMessageBoxes(ByVal act As Action) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New System.Windows.Forms.Timer
         t.Interval = 50
@@ -144,6 +144,8 @@ Public Class NewFormTests
                                Next
                            End Sub
         t.Start()
+        act()
+        t.Dispose()
         Return texts
     End Function
 
@@ -162,8 +164,7 @@ Public Class NewFormTests
             Assert.Equal(#3/5/2024#, frm.dtpFrom.Value.Date)
             frm.txtOutputFolder.Text = dir
             frm.dtpTo.Value = #3/31/2024#
-            Dim boxes As List(Of String) = CloseMessageBoxes()
-            frm.btnCSVOutput.PerformClick()
+            Dim boxes As List(Of String) = CloseMessageBoxes(AddressOf frm.btnCSVOutput.PerformClick)
             Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
             Assert.Equal(1, boxes.Count)
         End Using
