@@ -43,10 +43,14 @@ Public Class DataGridEx
     End Sub
 
     ''' <summary>
-    ''' Scrolls so that the row is in view.
+    ''' Scrolls so that the row is in view. A row past the list (the form passes the count once the
+    ''' cursor already stands on the new-row line, which has added a pending row) leaves the cursor
+    ''' where it is.
     ''' </summary>
     Public Sub SetTopRow(ByVal row As Integer)
-        CurrentCell = New DataGridCell(row, CurrentCell.ColumnNumber)
+        If row < BindingContext(DataSource, DataMember).Count Then
+            CurrentCell = New DataGridCell(row, CurrentCell.ColumnNumber)
+        End If
     End Sub
 End Class
 

@@ -925,7 +925,7 @@ Public Class frmBpEditData
 
                 strMeasureDate = CStr(bpDataList.Item(lbpi, 0))
                 inp = CStr(bpDataList.Item(lbpi, 1))
-                s = IIf(CStr(bpDataList.Item(lbpi, 2)) = "2", pmstr, amstr)
+                s = CStr(bpDataList.Item(lbpi, 2))
                 strMaxBP = CStr(bpDataList.Item(lbpi, 3))
                 strMinBP = CStr(bpDataList.Item(lbpi, 4))
                 strPulse = CStr(bpDataList.Item(lbpi, 5))

@@ -10,6 +10,9 @@ Partial Public Class frmGraphBP
     Private Const HINDO_PULSE_BASE As Integer = 50
     Private Const HINDO_STEP As Integer = 10
 
+    ' 最高血圧の頻度 (時間帯 0 朝 1 昼 2 夜 3 全て 4 代表値, 棒 0～7)。最低血圧と脈拍はmodBpDefineのBP...Cnt1～8
+    Dim BpHindoHighCnt(4, 7) As Integer
+
     '''
     '''   ダウンロード・取込み後に、今の範囲と種別のまま全体を表示し直す
     '''**************************************************************************/
@@ -302,18 +305,22 @@ Partial Public Class frmGraphBP
     Private Sub BpSetHindoData()
         Dim low(4, 7) As Integer
         Dim pls(4, 7) As Integer
-        Dim i, zone, lb, pb As Integer
+        Dim i, zone, lb, pb, hb As Integer
 
+        Array.Clear(BpHindoHighCnt, 0, BpHindoHighCnt.Length)
         For i = 0 To pgw.bpgraphDataCnt - 1
             zone = bpgrpData(i).measure_type
             If zone = 0 Or zone = 1 Or zone = 2 Or zone = 4 Then
                 lb = BpGetHindoIndex(bpgrpData(i).minbp, HINDO_MINBP_BASE)
                 pb = BpGetHindoIndex(bpgrpData(i).pulse, HINDO_PULSE_BASE)
+                hb = BpGetHindoIndex(bpgrpData(i).maxbp, HINDO_MAXBP_BASE)
                 low(zone, lb) += 1
                 pls(zone, pb) += 1
+                BpHindoHighCnt(zone, hb) += 1
                 If zone <> 4 Then
                     low(3, lb) += 1
                     pls(3, pb) += 1
+                    BpHindoHighCnt(3, hb) += 1
                 End If
             End If
         Next
@@ -342,7 +349,7 @@ Partial Public Class frmGraphBP
     End Sub
 
     '********************************************************************************
-    '*  機能      : 選択中の時間帯の頻度(最低血圧と脈拍)の最大値 両方の縦軸に同じ値を使う
+    '*  機能      : 選択中の時間帯の頻度(最高血圧・最低血圧・脈拍)の最大値 3つの縦軸に同じ値を使う
     '********************************************************************************
     Private Sub BpGetHindoMaxValue(ByRef max As Integer)
         Dim cnt() As Integer
@@ -370,6 +377,11 @@ Partial Public Class frmGraphBP
         For i = 0 To cnt.Length - 1
             If max < cnt(i) Then
                 max = cnt(i)
+            End If
+        Next
+        For i = 0 To 7
+            If max < BpHindoHighCnt(BpGraphTimeZoneFlg, i) Then
+                max = BpHindoHighCnt(BpGraphTimeZoneFlg, i)
             End If
         Next
     End Sub
@@ -407,6 +419,228 @@ Partial Public Class frmGraphBP
         Next
         reccnt = dataTable1.Rows.Count
         bpDataList.SetDataBinding(dataTable1.DefaultView, "")
+    End Sub
+
+    '''
+    '''   日付ラベル(週・月は日、年は月)とコメント欄のクリック：その日・月の一覧とコメントを開く
+    '''**************************************************************************/
+    Private Sub lbl_day_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblWX1.Click, lblWX2.Click, lblWX3.Click, lblWX4.Click, lblWX5.Click, lblWX6.Click, lblWX7.Click, lblMX1.Click, lblMX2.Click, lblMX3.Click, lblMX4.Click, lblMX5.Click, lblMX6.Click, lblMX7.Click, lblMX8.Click, lblMX9.Click, lblMX10.Click, lblMX11.Click, lblMX12.Click, lblMX13.Click, lblMX14.Click, lblMX15.Click, lblMX16.Click, lblMX17.Click, lblMX18.Click, lblMX19.Click, lblMX20.Click, lblMX21.Click, lblMX22.Click, lblMX23.Click, lblMX24.Click, lblMX25.Click, lblMX26.Click, lblMX27.Click, lblMX28.Click, lblMX29.Click, lblMX30.Click, lblMX31.Click, lblYX1.Click, lblYX2.Click, lblYX3.Click, lblYX4.Click, lblYX5.Click, lblYX6.Click, lblYX7.Click, lblYX8.Click, lblYX9.Click, lblYX10.Click, lblYX11.Click, lblYX12.Click, lbl_CMT_W1.Click, lbl_CMT_W2.Click, lbl_CMT_W3.Click, lbl_CMT_W4.Click, lbl_CMT_W5.Click, lbl_CMT_W6.Click, lbl_CMT_W7.Click
+        Dim first As Date
+        Dim name As String = sender.Name
+
+        If LastClick = MouseButtons.Right Then
+            Exit Sub
+        End If
+
+        ' ラベルの番号(lblWX3, lblMX12, lbl_CMT_W3 ...)が範囲の何列目か
+        Call BpGetRangeFirstDay(first)
+        modBpDefine.BpSerchDate = BpGetRangeDay(first, CInt(name.Substring(name.LastIndexOfAny(New Char() {"X"c, "W"c}) + 1)) - 1)
+        If modBpDefine.BpGraphRangeFlg = 2 Then
+            modBpDefine.BpSerchRangeFlg = 2
+        Else
+            modBpDefine.BpSerchRangeFlg = 0
+        End If
+
+        ' コメントを保存したときは印を描き直す
+        If New frmBpListData().ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Call BpRefreshGraph()
+            Call BpRefreshGraph2()
+        End If
+    End Sub
+
+    '''
+    '''   週間グラフのコメント欄：コメントのある日にだけ印(lbl_CMT_W1～7)を出す
+    '''**************************************************************************/
+    Private Sub pbCommentBG_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbCommentBG.Paint
+        Dim first As Date
+        Dim i As Integer
+        Dim lbl As Control
+
+        Call BpGetRangeFirstDay(first)
+        For i = 0 To 6
+            lbl = panelHendo.Controls("lbl_CMT_W" & (i + 1))
+            lbl.Text = libLocalize.GetResourceString("BiOutPutFileCommentTitle")
+            lbl.Visible = Array.IndexOf(BpGetCommentDateNum, CInt(first.AddDays(i).ToString("yyyyMMdd")), 0, BpCommentDataCnt) >= 0
+        Next
+    End Sub
+
+    '----------------------------------------------------------------------------------------
+    '　最高血圧の頻度グラフ：最低血圧・脈拍(PictureBoxMinBPScale/PulseScale_Paint)と同じ目盛と色
+    '----------------------------------------------------------------------------------------
+    Private Sub PictureBoxMaxBPScale_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxMaxBPScale.Paint
+        Dim colors() As Color = {Color.MediumTurquoise, Color.Orange, Color.BlueViolet, Color.LightGreen, Color.Plum}
+        Dim max, i, cnt As Integer
+        Dim half, top As Single
+
+        If pgw.bpalldatacnt = 0 Or Not panelHindo.Visible Then
+            Exit Sub
+        End If
+
+        Call BpGetHindoMaxValue(max)
+        If max = 0 Then
+            lbl_hb_MaxBPY2.Text = 10
+            lbl_hb_MaxBPY1.Text = 5
+            Exit Sub
+        End If
+        If max Mod 10 <> 0 Then
+            max = Math.Ceiling(max / 10.0) * 10
+        End If
+        lbl_hb_MaxBPY2.Text = max
+        lbl_hb_MaxBPY1.Text = max / 2
+        half = max / 2
+
+        ' 棒の上端: 0～max/2 は y 200～112、max/2～max は y 112～20。棒は x 8～120 に16ドット間隔
+        Using pen As New Pen(colors(BpGraphTimeZoneFlg), 13)
+            For i = 0 To 7
+                cnt = BpHindoHighCnt(BpGraphTimeZoneFlg, i)
+                If cnt < half Then
+                    top = 112 + (half - cnt) * 88 / half
+                Else
+                    top = 20 + (max - cnt) * 92 / half
+                End If
+                e.Graphics.DrawLine(pen, 8 + i * 16, top, 8 + i * 16, 200)
+            Next
+        End Using
+    End Sub
+
+    '''
+    '''   朝・昼・夜の平均 ave(時間帯 0 朝 1 昼 2 夜, 0 最高 1 最低 2 脈拍)。測定のない時間帯は -1
+    '''**************************************************************************/
+    Private Function BpGetMEAverage() As Integer(,)
+        Dim sum(2, 3) As Integer
+        Dim ave(2, 2) As Integer
+        Dim i, j As Integer
+
+        For i = 0 To pgw.bpgraphDataCnt - 1
+            With bpMEgrpData(i)
+                sum(0, 0) += .wake_bpmax_sum : sum(0, 1) += .wake_bpmin_sum : sum(0, 2) += .wake_pulse_sum : sum(0, 3) += .wake_measure_cnt
+                sum(1, 0) += .usual_bpmax_sum : sum(1, 1) += .usual_bpmin_sum : sum(1, 2) += .usual_pulse_sum : sum(1, 3) += .usual_measure_cnt
+                sum(2, 0) += .sleep_bpmax_sum : sum(2, 1) += .sleep_bpmin_sum : sum(2, 2) += .sleep_pulse_sum : sum(2, 3) += .sleep_measure_cnt
+            End With
+        Next
+        For i = 0 To 2
+            For j = 0 To 2
+                If sum(i, 3) = 0 Then
+                    ave(i, j) = -1
+                Else
+                    ave(i, j) = modBpGraph1.ToHalfAdjust(sum(i, j) / sum(i, 3), 0)
+                End If
+            Next
+        Next
+        Return ave
+    End Function
+
+    '''
+    '''   朝夕比較グラフの文字と表 (panelHendo_Paint・panelHindo_Paintと同じく描画のたびに設定)
+    '''   差と平均は朝と夜の最高血圧から求め、差が設定の目標(me_gap)以上なら赤
+    '''**************************************************************************/
+    Private Sub panelMe_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles panelMe.Paint
+        Dim ave(,) As Integer = BpGetMEAverage()
+        Dim rows() As String = {"M", "D", "E"}
+        Dim items() As String = {"MAXBP", "MINBP", "PULSE"}
+        Dim i, j As Integer
+
+        Label15.Text = libLocalize.GetResourceString("BPHendoTitle1")
+        Label16.Text = libLocalize.GetResourceString("BPHendoTitle2")
+        lbl_ME_Title.Text = libLocalize.GetResourceString("BpMETitle")
+        lbl_ME_MAXBP.Text = libLocalize.GetResourceString("BpListColTitle3")
+        lbl_ME_MINBP.Text = libLocalize.GetResourceString("BpListColTitle4")
+        lbl_ME_PULSE.Text = libLocalize.GetResourceString("BpListColTitle5")
+        lbl_ME_GAP_Title.Text = libLocalize.GetResourceString("BpMEGap")
+        lbl_ME_AVG_Title.Text = libLocalize.GetResourceString("BpMEAve")
+
+        For i = 0 To 2
+            Panel1.Controls("lbl_ME_" & rows(i) & "_Title").Text = libLocalize.GetResourceString("BpMEZone" & (i + 1))
+            panelMe.Controls("lbl_MESa_X" & (i + 1)).Text = libLocalize.GetResourceString("BpMEZone" & (i + 1))
+            For j = 0 To 2
+                Panel1.Controls("lbl_ME_" & rows(i) & "_" & items(j)).Text = IIf(ave(i, j) < 0, "", CStr(ave(i, j)))
+            Next
+        Next
+
+        lbl_ME_GAP.Text = ""
+        lbl_ME_AVG.Text = ""
+        lbl_ME_GAP.ForeColor = Color.Black
+        If ave(0, 0) >= 0 And ave(2, 0) >= 0 Then
+            lbl_ME_GAP.Text = ave(0, 0) - ave(2, 0)
+            lbl_ME_AVG.Text = modBpGraph1.ToHalfAdjust((ave(0, 0) + ave(2, 0)) / 2, 0)
+            If bpuserconf.me_gap >= 0 And ave(0, 0) - ave(2, 0) >= bpuserconf.me_gap Then
+                lbl_ME_GAP.ForeColor = Color.Red
+            End If
+        End If
+    End Sub
+
+    '''
+    '''   朝夕比較グラフ：PictureBoxScale_Paintと同じ枠・目盛で、朝・昼・夜の平均を1列ずつ描く
+    '''   (血圧は最高～最低の棒、脈拍は印。目盛は平均から変動グラフと同じ丸めで求める)
+    '''**************************************************************************/
+    Private Sub PictureBox_MESa_Scale_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox_MESa_Scale.Paint
+        Dim g As Graphics = e.Graphics
+        Dim ave(,) As Integer = BpGetMEAverage()
+        Dim colors() As Color = {Color.MediumTurquoise, Color.Orange, Color.BlueViolet}
+        Dim bp1 As Integer = 0, bp2 As Integer = 300, pls1 As Integer = 0, pls2 As Integer = 300
+        Dim i As Integer
+        Dim x, y, top, btm As Single
+
+        Using pen As New Pen(Color.Silver, 1)
+            For i = 0 To 5
+                g.DrawLine(pen, 3, 5 + 20 * i, 297, 5 + 20 * i)
+            Next
+            For i = 0 To 4
+                g.DrawLine(pen, 3, 121 + 20 * i, 297, 121 + 20 * i)
+            Next
+            pen.Color = Color.Black
+            g.DrawRectangle(pen, 3, 0, 294, 211)
+            g.DrawLine(pen, 100, 0, 100, 211)
+            g.DrawLine(pen, 200, 0, 200, 211)
+            pen.Width = 2
+            g.DrawLine(pen, 3, 116, 297, 116)
+        End Using
+
+        If pgw.bpalldatacnt = 0 Or ave(0, 0) + ave(1, 0) + ave(2, 0) = -3 Then
+            Exit Sub
+        End If
+
+        ' 目盛：変動グラフと同じく5の倍数に丸め、幅は血圧25・脈拍20の倍数 (血圧6本・脈拍5本)
+        For i = 0 To 2
+            If ave(i, 0) >= 0 Then
+                bp1 = Math.Max(bp1, ave(i, 0)) : bp2 = Math.Min(bp2, ave(i, 1))
+                pls1 = Math.Max(pls1, ave(i, 2)) : pls2 = Math.Min(pls2, ave(i, 2))
+            End If
+        Next
+        bp1 = Math.Ceiling(bp1 / 5) * 5 : bp2 = Int(bp2 / 5) * 5
+        bp1 = bp2 + Math.Max(1, Math.Ceiling((bp1 - bp2) / 25)) * 25
+        pls1 = Math.Ceiling(pls1 / 5) * 5 : pls2 = Int(pls2 / 5) * 5
+        pls1 = pls2 + Math.Max(1, Math.Ceiling((pls1 - pls2) / 20)) * 20
+        For i = 0 To 5
+            panelMe.Controls("lbl_MESa_BPY" & (i + 1)).Text = bp1 - (bp1 - bp2) / 5 * i
+        Next
+        For i = 0 To 4
+            panelMe.Controls("lbl_MESa_PLSY" & (i + 1)).Text = pls1 - (pls1 - pls2) / 4 * i
+        Next
+
+        For i = 0 To 2
+            If ave(i, 0) >= 0 Then
+                x = 50 + 100 * i
+                top = 5 + (bp1 - ave(i, 0)) * 100 / (bp1 - bp2)
+                btm = 5 + (bp1 - ave(i, 1)) * 100 / (bp1 - bp2)
+                y = 121 + (pls1 - ave(i, 2)) * 80 / (pls1 - pls2)
+                Using pen As New Pen(colors(i), 10)
+                    g.DrawLine(pen, x, top, x, btm)
+                    g.DrawLine(pen, x, y - 5, x, y + 5)
+                End Using
+            End If
+        Next
+    End Sub
+
+    '''
+    '''   検索範囲の一覧：カーソルのある行を行ごと選択する
+    '''**************************************************************************/
+    Private Sub bpDataList_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles bpDataList.CurrentCellChanged
+        If currentCell.RowNumber < reccnt Then
+            bpDataList.UnSelect(currentCell.RowNumber)
+        End If
+        currentCell = bpDataList.CurrentCell
+        bpDataList.Select(currentCell.RowNumber)
     End Sub
 
 End Class

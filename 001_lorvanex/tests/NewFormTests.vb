@@ -7,7 +7,7 @@ Public Class NewFormTests
     End Sub
 
     ' Raises a control's Click as a mouse click would (Labels have no PerformClick).
-    Private Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
+    Friend Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
