@@ -442,10 +442,12 @@ Partial Public Class frmGraphBP
         End If
 
         ' コメントを保存したときは印を描き直す
-        If New frmBpListData().ShowDialog() = Windows.Forms.DialogResult.OK Then
-            Call BpRefreshGraph()
-            Call BpRefreshGraph2()
-        End If
+        Using form As New frmBpListData
+            If form.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Call BpRefreshGraph()
+                Call BpRefreshGraph2()
+            End If
+        End Using
     End Sub
 
     '''

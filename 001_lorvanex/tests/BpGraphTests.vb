@@ -48,24 +48,28 @@ Public Class BpGraphTests
     End Sub
 
     ' Clicks opener, whose dialog T is then driven by act and closed if act leaves it open (the
-    ' dialog keeps the click waiting until it closes). What act throws is thrown here.
+    ' dialog keeps the click waiting until it closes). What act throws is thrown here. The dialog
+    ' is disposed: the program leaves its dialogs to the finalizer, whose Dispose on Mono lays out
+    ' the owner window, which the test has disposed by then.
     Private Shared Sub Dialog(Of T As Form)(ByVal opener As Control, ByVal act As Action(Of T))
         Dim failure As Exception = Nothing
+        Dim dlg As T = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                   If f Is Nothing Then Return
+                                   dlg = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If dlg Is Nothing Then Return
                                    timer.Stop()
                                    Try
-                                       act(f)
+                                       act(dlg)
                                    Catch ex As Exception
                                        failure = ex
                                    End Try
-                                   If f.Visible Then f.Close()
+                                   If dlg.Visible Then dlg.Close()
                                End Sub
         timer.Start()
         Click(opener)
         timer.Dispose()
+        If dlg IsNot Nothing Then dlg.Dispose()
         If failure IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, failure)
     End Sub
 
@@ -146,5 +150,152 @@ Public Class BpGraphTests
         Dim text As String = ""
         Dialog(Of frmBpListData)(Label("lbl_CMT_W" & col), Sub(f) text = f.txtComment.Text)
         Assert.Equal("Walked far", text)
+    End Sub
+
+    ' A value typed into a cell of the manual entry grid: the cursor goes to the cell and the value
+    ' into its row, which runs the form's checks; the key press re-enables Save.
+    Private Shared Sub Enter(ByVal f As frmBpEditData, ByVal row As Integer, ByVal col As Integer, ByVal value As Object)
+        f.bpDataList.CurrentCell = New DataGridCell(row, col)
+        CType(f.bpDataList.DataSource, DataView)(row)(col) = value
+        f.bpDataList.PreProcessMessage(Message.Create(IntPtr.Zero, &H100, New IntPtr(CInt(Keys.Home)), IntPtr.Zero))
+    End Sub
+
+    ' The row of the grid that holds the reading typed in by hand.
+    Private Shared Function ManualRow(ByVal f As frmBpEditData) As Integer
+        Dim v As DataView = f.bpDataList.DataSource
+        Return Enumerable.Range(0, v.Count).First(Function(i) CInt(v(i)(8)) = 1 And CInt(v(i)(7)) <> 0)
+    End Function
+
+    ' The readings typed in by hand, as stored: "time systolic/diastolic/pulse".
+    Private Shared Function Stored() As String
+        Dim db As New libDB
+        Dim rs As Object
+        Dim s As String = ""
+        db.openDB()
+        rs = db.query("SELECT * FROM BPData WHERE INPUT_TYPE = 1")
+        While Not db.nextDB(rs)
+            s &= CDate(db.result(rs, "MEASURE_TIME")).ToString("HH:mm") & " " & db.result(rs, "MAXBP") & "/" & db.result(rs, "MINBP") & "/" & db.result(rs, "PULSE")
+        End While
+        db.closeDB()
+        Return s
+    End Function
+
+    ' From the week view: a reading typed on the new-row line at 7:30 PM, then its systolic
+    ' changed, then its date cleared; each saved with Save.
+    <Fact>
+    Public Sub ManualEntryAddsEditsAndDeletesAReading()
+        Dim saved As New List(Of String)
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                Dim row As Integer = CType(f.bpDataList.DataSource, DataView).Count - 1
+                                                Enter(f, row, 0, LocalDateFormat(Ymd(today), "YMD"))
+                                                Enter(f, row, 1, "7:30")
+                                                Enter(f, row, 2, 2)
+                                                Enter(f, row, 3, "125")
+                                                Enter(f, row, 4, "82")
+                                                Enter(f, row, 5, "66")
+                                                NewFormTests.ClickOn(f.Label3)
+                                                saved.Add(Stored())
+                                                Enter(f, ManualRow(f), 3, "128")
+                                                NewFormTests.ClickOn(f.Label3)
+                                                saved.Add(Stored())
+                                                Enter(f, ManualRow(f), 0, "")
+                                                NewFormTests.ClickOn(f.Label3)
+                                                saved.Add(Stored())
+                                                NewFormTests.ClickOn(f.Label2)
+                                            End Sub)
+        Assert.Equal({"19:30 125/82/66", "19:30 128/82/66", ""}, saved.ToArray())
+    End Sub
+
+    ' Refused with a message (the count of messages so far before the cell's value): a year before
+    ' 2006 and an hour over 12 in 12-hour mode (the cell stays empty), a diastolic over the systolic
+    ' (it takes the systolic). Clamped silently: a systolic over 300, and text, which becomes 40.
+    <Fact>
+    Public Sub ManualEntryChecksAndClampsTheValues()
+        Dim results As New List(Of String)
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                Dim v As DataView = f.bpDataList.DataSource
+                                                Dim row As Integer = v.Count - 1
+                                                Dim boxes As List(Of String) = TestDialogs.CloseMessageBoxes(3)
+                                                For Each e As Object() In {New Object() {0, "1/5/2005"}, New Object() {1, "13:00"}, New Object() {3, "350"}, _
+                                                                           New Object() {3, "abc"}, New Object() {3, "120"}, New Object() {4, "130"}}
+                                                    Enter(f, row, e(0), e(1))
+                                                    Application.DoEvents()
+                                                    results.Add(boxes.Count & ":" & v(row)(e(0)))
+                                                Next
+                                            End Sub)
+        Assert.Equal({"1:", "2:", "2:300", "2:40", "2:120", "3:120"}, results.ToArray())
+    End Sub
+
+    ' The search button asks for a period (here from a week ago to today) and lists its readings;
+    ' the row of the list's cursor is selected.
+    <Fact>
+    Public Sub DateSearchListsTheReadingsOfThePeriod()
+        Dim from As Date = today.AddDays(-7)
+        Dialog(Of frmBpDateSearch)(bp.btnRange5, Sub(f)
+                                                     f.cmbFromYear.SelectedItem = from.Year
+                                                     f.cmbFromMonth.SelectedItem = from.Month
+                                                     f.cmbFromDay.SelectedItem = from.Day
+                                                     f.btnOK.PerformClick()
+                                                 End Sub)
+        Assert.True(bp.PanelIchiran.Visible)
+        Assert.Equal(4, CType(bp.bpDataList.DataSource, DataView).Count)
+        Assert.Equal(GetResourceString("BpIchiran") & " " & LocalDateFormat(Ymd(from), "YMD") & " - " & LocalDateFormat(Ymd(today), "YMD"), bp.lblMessage.Text)
+        bp.bpDataList.CurrentCell = New DataGridCell(2, 1)
+        Assert.Equal({False, False, True, False}, Enumerable.Range(0, 4).Select(Function(i) bp.bpDataList.IsSelected(i)).ToArray())
+    End Sub
+
+    ' A systolic target set in the settings widens the graph's scale to it (from 180 at the top).
+    <Fact>
+    Public Sub SettingsAreAppliedToTheGraph()
+        Assert.Equal("180", bp.lblBPY1.Text)
+        Dialog(Of frmBpConfig)(main.btnIcon3, Sub(f)
+                                                  f.txtTargetSys.Text = "200"
+                                                  f.btnOK.PerformClick()
+                                              End Sub)
+        Assert.Equal("205", bp.lblBPY1.Text)
+    End Sub
+
+    ' The application panel switches to the combined view, back to the BP view and to the
+    ' pedometer; its first icon closes the window for the user list, and the window opens on the
+    ' pedometer next time.
+    <Fact>
+    Public Sub ViewsSwitchAndReturnToTheUserList()
+        Dim views As New List(Of String)
+        Dim shown As Func(Of String) = Function() String.Join("", main.GraphPanel1.Controls.Cast(Of Form)().Select(Function(c) If(c.Visible, "1", "0")))
+        For Each icon As Control In {main.btnAppIcon4, main.btnAppIcon2, main.btnAppIcon3}
+            Click(main.btnIcon6)
+            Click(icon)
+            views.Add(shown())
+        Next
+        Assert.Equal({"001", "100", "010"}, views.ToArray())
+        Click(main.btnIcon6)
+        Click(main.btnAppIcon1)
+        Dim list As Form = Application.OpenForms.OfType(Of frmUserManagement)().Single()
+        list.Close()
+        Dim db As New libDB
+        db.openDB()
+        Assert.Equal(1, db.get_count("SELECT * FROM PersonalInfo WHERE USER_ID = ? AND FIRST_VIEW_GRAPH = 2", user))
+        db.closeDB()
+    End Sub
+
+    ' The morning/evening comparison of the week: each time of day's averages, the morning minus
+    ' evening systolic and their mean, and a bar for each time of day.
+    <Fact>
+    Public Sub ComparisonShowsTheAveragesOfEachTimeOfDay()
+        Click(bp.Label7)
+        Dim table As String = String.Join(" ", {"M", "D", "E"}.Select(Function(z) bp.Controls.Find("lbl_ME_" & z & "_MAXBP", True)(0).Text & "/" & _
+                                                                            bp.Controls.Find("lbl_ME_" & z & "_MINBP", True)(0).Text & "/" & bp.Controls.Find("lbl_ME_" & z & "_PULSE", True)(0).Text))
+        Assert.Equal("120/80/60 130/85/65 160/90/70 -40 140", table & " " & bp.lbl_ME_GAP.Text & " " & bp.lbl_ME_AVG.Text)
+        Assert.Equal("MNE", Zones(bp.PictureBox_MESa_Scale))
+    End Sub
+
+    ' The systolic frequency chart counts the readings of the chosen time of day, as the diastolic
+    ' and pulse charts do: one evening reading in the 160-169 bar.
+    <Fact>
+    Public Sub SystolicFrequencyChartDrawsTheChosenTimeOfDay()
+        Click(bp.Label8)
+        Click(bp.Label4)
+        Assert.Equal("--E", Zones(bp.PictureBoxMaxBPScale))
+        Assert.Equal("10", bp.lbl_hb_MaxBPY2.Text)
     End Sub
 End Class

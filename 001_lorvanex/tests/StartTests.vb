@@ -30,8 +30,8 @@ Public Class StartTests
 End Class
 
 Friend Module TestDialogs
-    ' Closes each message box as soon as it shows, keeping its text.
-    Friend Function CloseMessageBoxes() As List(Of String)
+    ' Closes each message box as soon as it shows, keeping its text, until count boxes are closed.
+    Friend Function CloseMessageBoxes(Optional ByVal count As Integer = 1) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New System.Windows.Forms.Timer
         t.Interval = 50
@@ -40,7 +40,7 @@ Friend Module TestDialogs
                                    If f.GetType().Name = "MessageBoxForm" Then
                                        texts.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                        f.Close()
-                                       t.Stop()
+                                       If texts.Count = count Then t.Stop()
                                        Exit For
                                    End If
                                Next
