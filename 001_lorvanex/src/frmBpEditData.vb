@@ -925,6 +925,7 @@ Public Class frmBpEditData
 
                 strMeasureDate = CStr(bpDataList.Item(lbpi, 0))
                 inp = CStr(bpDataList.Item(lbpi, 1))
+                ' The grid gives the AM/PM column's display text (BpStrAM / BpStrPM), not its 1/2 value.
                 s = CStr(bpDataList.Item(lbpi, 2))
                 strMaxBP = CStr(bpDataList.Item(lbpi, 3))
                 strMinBP = CStr(bpDataList.Item(lbpi, 4))
