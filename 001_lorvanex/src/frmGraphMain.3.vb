@@ -498,6 +498,7 @@ Partial Public Class frmGraphMain
     Public Sub PrintForm(ByVal frm As Form)
         CaptureScreen(frm) 'フォーム上の情報をキャプチャする
         printDocument.Print()
+        memoryImage.Dispose()
     End Sub
 
     Private Sub CaptureScreen(ByVal frm As Form)
@@ -512,18 +513,19 @@ Partial Public Class frmGraphMain
 
         BitBlt(dc2, 0, 0, frm.ClientRectangle.Width, frm.ClientRectangle.Height, dc1, 0, 0, 13369376)
 
-        ' Each device context is released before its Graphics is used again.
+        ' Each device context is released, then its Graphics, before the image is disposed.
         myGraphics.ReleaseHdc(dc1)
         memoryGraphics.ReleaseHdc(dc2)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
     End Sub
 
     '印刷ドキュメントのイベント
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        ' The captured image is drawn at the page origin and then disposed. This means every Print
-        ' call needs a fresh CaptureScreen first, and PrintForm does this.
+        ' The captured image is drawn at the page origin. PrintForm disposes it once the job has
+        ' ended, as the page may be rendered only then, so every Print needs a fresh CaptureScreen.
         e.Graphics.DrawImage(memoryImage, 0, 0)
-        memoryImage.Dispose()
     End Sub
 
 
@@ -549,6 +551,7 @@ Partial Public Class frmGraphMain
             Exit Sub
         End If
         Dim op_form As New frmBPCSVdataout
+        Dim exp_form As New frmCSVdataout
 
         SetFormHaltFlg(True)
         ' OutPutFormat is a shared value that is set before the export dialog opens. This handler
@@ -558,8 +561,9 @@ Partial Public Class frmGraphMain
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
         ElseIf sel_user_data.view_graph = 2 Then
-            op_form.SetUser(sel_user_data)
-            op_form.ShowDialog()
+            ' The pedometer view exports through its own dialog (NpMakeFile).
+            exp_form.SetUser(sel_user_data)
+            exp_form.ShowDialog()
         ElseIf sel_user_data.view_graph = 3 Then
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
@@ -583,8 +587,8 @@ Partial Public Class frmGraphMain
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
         ElseIf sel_user_data.view_graph = 2 Then
-            op_form.SetUser(sel_user_data)
-            op_form.ShowDialog()
+            exp_form.SetUser(sel_user_data)
+            exp_form.ShowDialog()
         ElseIf sel_user_data.view_graph = 3 Then
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
