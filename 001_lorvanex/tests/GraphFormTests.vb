@@ -201,7 +201,7 @@ Friend Module TestPrinter
         Run("lpoptions", "-d PDF")
     End Sub
 
-    Private Function Run(ByVal file As String, ByVal args As String) As String
+    Friend Function Run(ByVal file As String, ByVal args As String) As String
         Dim p As New Process
         p.StartInfo = New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         p.Start()

@@ -129,48 +129,6 @@ Public Class NewFormTests
         frm.Close()
     End Sub
 
-    ' Closes each message box as soon as it shows, keeping its text.
-    Private Shared Function CloseMessageBoxes() As List(Of String)
-        Dim texts As New List(Of String)
-        Dim t As New System.Windows.Forms.Timer
-        t.Interval = 50
-        AddHandler t.Tick, Sub()
-                               For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" Then
-                                       texts.Add(f.Text)
-                                       f.Close()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return texts
-    End Function
-
-    <Fact>
-    Public Sub BpExportWritesTheReadingsOfTheRange()
-        Dim udata As New libDefine.sUserData
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        udata.user_id = BpUser()
-        udata.user_name = "Export"
-        udata.view_graph = 1
-        modBpDefine.OutPutFormat = 1
-        Directory.CreateDirectory(dir)
-        Using frm As New frmBPCSVdataout
-            frm.SetUser(udata)
-            frm.Show()
-            Assert.Equal(#3/5/2024#, frm.dtpFrom.Value.Date)
-            frm.txtOutputFolder.Text = dir
-            frm.dtpTo.Value = #3/31/2024#
-            Dim boxes As List(Of String) = CloseMessageBoxes()
-            frm.btnCSVOutput.PerformClick()
-            Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
-            Assert.Equal(1, boxes.Count)
-        End Using
-        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "Export_BP.csv"))
-        Assert.Equal(3, lines.Count(Function(l) l.Contains("/2024")))
-    End Sub
-
     <Fact>
     Public Sub VersionShowsTheCopyright()
         Dim frm As New frmVersion

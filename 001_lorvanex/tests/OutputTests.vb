@@ -1,0 +1,247 @@
+Imports System.Linq
+Imports System.Reflection
+Imports System.Text.RegularExpressions
+Imports System.Windows.Forms
+
+' The outputs, each started as a user starts it: a user's readings as CSV or PDF from the graph
+' window's File menu, the user list's CSV of the selected users, and printing (the report, print
+' screen, print setup) to CUPS's PDF queue. A timer answers each dialog as it opens, as queued by
+' When or PressOk, and each message box with its default button, keeping its text.
+Public Class OutputTests
+    Implements IDisposable
+
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly user As Integer
+    Private main As Form
+    Private ReadOnly steps As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
+    Private ReadOnly messages As New List(Of String)
+    Private acting As Form
+    Private ReadOnly dialogs As New List(Of Form)
+    Private ReadOnly deadline As Date = Date.Now.AddSeconds(30)
+    Private WithEvents driver As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        TestPrinter.Ready()
+        TestUsers.FreshDb()
+        appConf.user_set_name1 = "Name" : appConf.user_set_name2 = "Memo 1" : appConf.user_set_name3 = "Memo 2"
+        Directory.CreateDirectory(dir)
+        modBpDB.SetDBuser(TestUsers.NewUser("Other"))
+        BpDataTests.Device("2024/03/10", "07:00:00", 180, 110, 99, 0)
+        ' March: two readings on the 5th and one at 02:30 on the 6th, which belongs to the 5th.
+        user = TestUsers.NewUser("Kestrel")
+        modBpDB.SetDBuser(user)
+        BpDataTests.Device("2024/03/05", "08:00:00", 120, 80, 70, 0)
+        BpDataTests.Device("2024/03/05", "21:00:00", 134, 86, 72, 1)
+        BpDataTests.Device("2024/03/06", "02:30:00", 128, 82, 64, 0)
+        BpDataTests.Device("2024/04/01", "08:00:00", 150, 95, 80, 0)
+        driver.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        driver.Stop()
+        If main IsNot Nothing Then main.Dispose()
+        dialogs.ForEach(Sub(f) f.Dispose())
+        Directory.Delete(dir, True)
+    End Sub
+
+    ' The next dialog of type T (or the one that matches) gets act, run after the timer's tick.
+    Private Sub [When](Of T As Form)(ByVal act As Action(Of T))
+        steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) TypeOf f Is T, Sub(f) act(f)))
+    End Sub
+
+    ' Mono's own print and page setup dialogs, by title: set is done on them, then OK.
+    Private Sub PressOk(ByVal title As String, Optional ByVal [set] As Action(Of Form) = Nothing)
+        steps.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Function(f) f.Text = title, _
+            Sub(f)
+                If [set] IsNot Nothing Then [set](f)
+                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+            End Sub))
+    End Sub
+
+    Private Sub driver_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles driver.Tick
+        If Application.OpenForms.Count = 0 Then Return
+        Dim f As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+        If f.GetType().Name = "MessageBoxForm" Then
+            messages.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+            CType(f.AcceptButton, Button).PerformClick()
+        ElseIf steps.Count > 0 AndAlso f IsNot acting AndAlso f.Visible AndAlso steps.Peek().Key(f) Then
+            Dim act As Action(Of Form) = steps.Dequeue().Value
+            acting = f
+            dialogs.Add(f)
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                act(f)
+                                                acting = Nothing
+                                            End Sub))
+        ElseIf f.Modal AndAlso Date.Now > deadline Then
+            ' A dialog that no step answers fails the test rather than hanging it.
+            f.Close()
+        End If
+    End Sub
+
+    ' The graph window for the user in view 1 (BP) or 2 (pedometer), as the user list opens it.
+    Private Function Open(ByVal view As Integer) As frmGraphMain
+        Dim u As New libDefine.sUserData
+        u.user_id = user : u.user_name = "Kestrel" : u.memo1 = "m1" : u.memo2 = "m2" : u.view_graph = view
+        Dim frm As New frmGraphMain
+        frm.SetUser(u)
+        frm.Show()
+        Application.DoEvents()
+        main = frm
+        Return frm
+    End Function
+
+    ' The BP export dialog as a user fills it in: folder, range, the output button.
+    Private Sub Export(ByVal from As Date, ByVal [to] As Date)
+        [When](Of frmBPCSVdataout)(Sub(f)
+                                       f.txtOutputFolder.Text = dir
+                                       f.dtpFrom.Value = from
+                                       f.dtpTo.Value = [to]
+                                       f.btnCSVOutput.PerformClick()
+                                   End Sub)
+    End Sub
+
+    Private Shared Function PdfText(ByVal file As String) As String
+        Return TestPrinter.Run("pdftotext", "-layout " & file & " -")
+    End Function
+
+    <Fact>
+    Public Sub BpCsvHasTheHeaderAndOneLinePerReadingOfTheRange()
+        Export(#3/1/2024#, #3/31/2024#)
+        Open(1).MenuItem23.PerformClick()
+
+        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "Kestrel_BP.csv"))
+        Assert.Equal({"Kestrel,m1,m2", ""}, lines.Take(2))
+        Assert.StartsWith(GetResourceString("BpListColTitle1") & "," & GetResourceString("BpListColTitle2") & ",", lines(2))
+        Assert.Equal({"120", "134", "128"}, lines.Skip(3).Select(Function(l) l.Split(","c)(2)))
+        Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
+    End Sub
+
+    <Fact>
+    Public Sub BpPdfHoldsTheUsersNameAndAReading()
+        Export(#3/1/2024#, #3/31/2024#)
+        Open(1).MenuItem24.PerformClick()
+
+        Dim text As String = PdfText(Path.Combine(dir, "Kestrel_BP.pdf"))
+        Assert.Contains("Kestrel", text)
+        Assert.Contains("134", text)
+        Assert.DoesNotContain("150", text)
+    End Sub
+
+    <Fact>
+    Public Sub RangeWithoutReadingsWritesNothingAndSaysSo()
+        Export(#3/7/2024#, #3/31/2024#)
+        [When](Of frmBPCSVdataout)(Sub(f) f.btnCancel.PerformClick())
+        Open(1).MenuItem23.PerformClick()
+
+        Assert.Equal({GetResourceString("ExportAbort")}, messages)
+        Assert.Empty(Directory.GetFiles(dir))
+    End Sub
+
+    ' The pedometer view exports through its own dialog, frmCSVdataout, and NpMakeFile.
+    <Fact>
+    Public Sub PedometerViewExportsTheWalkingDays()
+        Dim conf As New sNPUserConf
+        conf.user_id = user
+        GetUserConf(conf)
+        NpRegistData(NpDataTests.NpDay("2024/03/05", 4321, 1000, 30, 150, 300, 40))
+        [When](Of frmCSVdataout)(Sub(f)
+                                     f.txtOutputFolder.Text = dir
+                                     f.btnCSVOutput.PerformClick()
+                                 End Sub)
+        Open(2).MenuItem23.PerformClick()
+
+        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "Kestrel_NP.csv"))
+        Assert.Equal(4, lines.Length)
+        Assert.Contains(",4321,1000,30,150,", lines(3))
+        Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
+    End Sub
+
+    ' The user list exports the BP readings of the users highlighted in it, and of no other.
+    <Fact>
+    Public Sub UserListCsvHoldsEachSelectedUsersReadings()
+        modBpDB.SetDBuser(TestUsers.NewUser("Unseen"))
+        BpDataTests.Device("2024/03/11", "07:00:00", 111, 77, 66, 0)
+        Dim frm As New frmUserManagement
+        main = frm
+        frm.Show()
+        Application.DoEvents()
+        For i As Integer = 0 To 2
+            If frm.gridUserList.Item(i, 1) <> "Unseen" Then frm.gridUserList.Select(i)
+        Next
+        [When](Of frmUserCsvSelect)(Sub(f) f.btnOutData1.PerformClick())
+        [When](Of frmUserCsvOutput)(Sub(f)
+                                        f.txtOutputFolder.Text = dir
+                                        f.txtOutPutFileName.Text = "users"
+                                        f.btnCSVOutput.PerformClick()
+                                    End Sub)
+        frm.mnCsv.PerformClick()
+
+        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "users.csv"))
+        Assert.Equal({"Other,m1,m2", "Kestrel,m1,m2"}, lines.Where(Function(l) l.EndsWith(",m1,m2")).OrderByDescending(Function(l) l))
+        Assert.Equal({"120", "128", "134", "150", "180"}, lines.Where(Function(l) l.Contains("/2024,")).Select(Function(l) l.Split(","c)(2)).OrderBy(Function(s) s))
+        Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
+    End Sub
+
+    ' The folder where CUPS's PDF printer puts each job: its Out setting, ~/PDF unless changed.
+    Private Shared Function PrintFolder() As String
+        Dim out As String = "${HOME}/PDF"
+        For Each l As String In File.ReadAllLines("/etc/cups/cups-pdf.conf")
+            If l.StartsWith("Out ") Then out = l.Substring(4).Trim()
+        Next
+        Return out.Replace("${HOME}", Environment.GetEnvironmentVariable("HOME"))
+    End Function
+
+    Private Shared Function Printed() As String()
+        If Not Directory.Exists(PrintFolder()) Then Return New String() {}
+        Return Directory.GetFiles(PrintFolder(), "*.pdf")
+    End Function
+
+    ' The PDF file of the job printed after before was taken, once CUPS has written it.
+    Private Shared Function NewPrint(ByVal before() As String) As String
+        For i As Integer = 1 To 300
+            Dim f As String = Printed().Except(before).FirstOrDefault()
+            If f IsNot Nothing AndAlso TestPrinter.Run("pdfinfo", f).Contains("Pages:") Then Return f
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nothing printed in " & PrintFolder())
+    End Function
+
+    <Fact>
+    Public Sub PrintedReportListsTheReadingsOfTheRange()
+        Dim before() As String = Printed()
+        [When](Of frmBiPrintReport)(Sub(f)
+                                        f.cmbToMonth.Text = "3"
+                                        f.cmbToDay.Text = "31"
+                                        f.btnReportOutput.PerformClick()
+                                    End Sub)
+        PressOk("Print")
+        Open(1).MenuItem26.PerformClick()
+
+        Dim pdf As String = NewPrint(before)
+        Dim text As String = PdfText(pdf)
+        File.Delete(pdf)
+        Assert.Contains("Kestrel", text)
+        Assert.Contains("134", text)
+        Assert.DoesNotContain("150", text)
+    End Sub
+
+    ' The paper chosen in print setup is the one print screen prints on.
+    <Fact>
+    Public Sub PrintScreenPrintsOnThePaperOfPrintSetup()
+        Dim before() As String = Printed()
+        PressOk("Page Setup", Sub(f) CType(f.Controls.Find("radio_landscape", True)(0), RadioButton).Checked = True)
+        PressOk("Print")
+        Dim frm As frmGraphMain = Open(1)
+        frm.mnPrintSetup.PerformClick()
+        frm.MenuItem25.PerformClick()
+
+        Dim pdf As String = NewPrint(before)
+        Dim images As String = TestPrinter.Run("pdfimages", "-list " & pdf)
+        Dim size As Match = Regex.Match(TestPrinter.Run("pdfinfo", pdf), "Page size: +([\d.]+) x ([\d.]+)")
+        File.Delete(pdf)
+        ' The window's picture, on landscape paper.
+        Assert.Matches("image +" & frm.Width & " +" & frm.Height & " ", images)
+        Assert.True(CDbl(size.Groups(1).Value) > CDbl(size.Groups(2).Value), size.Value)
+    End Sub
+
+End Class
