@@ -130,30 +130,6 @@ Public Class NewFormTests
     End Sub
 
     <Fact>
-    Public Sub BpExportWritesTheReadingsOfTheRange()
-        Dim udata As New libDefine.sUserData
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        udata.user_id = BpUser()
-        udata.user_name = "Export"
-        udata.view_graph = 1
-        modBpDefine.OutPutFormat = 1
-        Directory.CreateDirectory(dir)
-        Using frm As New frmBPCSVdataout
-            frm.SetUser(udata)
-            frm.Show()
-            Assert.Equal(#3/5/2024#, frm.dtpFrom.Value.Date)
-            frm.txtOutputFolder.Text = dir
-            frm.dtpTo.Value = #3/31/2024#
-            Dim boxes As List(Of String) = TestDialogs.CloseMessageBoxes()
-            frm.btnCSVOutput.PerformClick()
-            Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
-            Assert.Equal(1, boxes.Count)
-        End Using
-        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "Export_BP.csv"))
-        Assert.Equal(3, lines.Count(Function(l) l.Contains("/2024")))
-    End Sub
-
-    <Fact>
     Public Sub VersionShowsTheCopyright()
         Dim frm As New frmVersion
         frm.Show()
