@@ -216,10 +216,10 @@ Partial Public Class frmGraphNP
                     pdate = LocalDateFormat(mesupper, "MD")
                 End If
 
-                ' A click on a bar in the week, month or year graph drills down: the period's date
-                ' becomes curDate and the view switches one range finer (year to month, month to
-                ' week, week to day). Other clicks only show the bar's values.
-                If posY > (targetRect.X - 14) Then
+                ' A click in the date strip, the bottom 14 pixels of the graph, drills down: the
+                ' period's date becomes curDate and the view switches one range finer (year to
+                ' month, month to week, week to day). Other clicks only show the bar's values.
+                If posY > (targetRect.Y + targetRect.Height - 14) Then
                     ' curDate has to be set before setDispInit so the new range is built around
                     ' the clicked period. Ranges other than 1 to 3 leave rangeNo at 0.
                     pgw.curDate = offsetDate
@@ -467,8 +467,10 @@ Partial Public Class frmGraphNP
 
     Private Sub setDispInit(ByVal no As Integer)
         ' The timer stays off for range 4, and targetRect is left unchanged there. Ranges 0 to 3
-        ' recompute targetRect and turn the timer back on.
+        ' recompute targetRect and turn the timer back on. GetGraphRect reads the display mode
+        ' that SetGraphConf last set, which the combined view sets to its own.
         Timer1.Enabled = False
+        Call SetGraphConf(pgw, walkListData)
         setBtnRange(no)
         setPanelDisp(no)
         If no = 1 Or no = 2 Or no = 3 Then

@@ -52,7 +52,7 @@ Partial Public Class frmNpConfig
         txtCalories.Text = CStr(sel_user_conf.target_calory)
         txtBurnedFat.Text = String.Format("{0,3:###0.0}", sel_user_conf.target_fatburn / 10)
         lblDistance.Text = String.Format("{0,3:###0.00}", sel_user_conf.target_distance / 100)
-        Select Case sel_user_conf.last_range
+        Select Case sel_user_conf.start_range
             Case 0
                 radioRange1.Checked = True
             Case 1
@@ -66,7 +66,7 @@ Partial Public Class frmNpConfig
             Case 5
                 radioRange6.Checked = True
         End Select
-        Select Case sel_user_conf.last_graph
+        Select Case sel_user_conf.start_graph
             Case 0
                 radioGraph1.Checked = True
             Case 1
@@ -96,7 +96,7 @@ Partial Public Class frmNpConfig
             Case 6
                 radioWeek7.Checked = True
         End Select
-        GrpGraphSettingEnable(sel_user_conf.last_range)
+        GrpGraphSettingEnable(sel_user_conf.start_range)
     End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         UpDateNpConfig()
