@@ -57,6 +57,7 @@ Partial Public Class frmCombBpNp
 
         'BPとNPの範囲を合わせる
         Call DataRangeSynchro(bppgw, pgw)
+        Call BiSetComboItems()
 
         Call BiRefreshGraph()
     End Sub
@@ -126,8 +127,16 @@ Partial Public Class frmCombBpNp
                 modNpDB.GetYearData(pgw, walkListData, grpData)
         End Select
         Call SetGraphData()
+        ' クリックとカーソルの範囲：GetGraphRectはSetGraphConfの表示単位(dispMode 1)で決まる
+        Call modNpGraph1.SetGraphConf(pgw, walkListData)
+        targetRect = modNpGraph1.GetGraphRect(pgw.targetRange)
 
         lblRangeName.ImageIndex = BiGraphRangeFlg
+        Call BisetBtn()
+        ' 年・月の選択を今の表示に合わせる。月を先に外すので、途中の選択では移動しない
+        ComboBox2.SelectedIndex = -1
+        ComboBox1.SelectedItem = bppgw.bpcurDate.Year
+        ComboBox2.SelectedItem = bppgw.bpcurDate.Month
         lblMessage.Text = libLocalize.LocalDateFormat(wk_Date_s.ToString("yyyy/MM/dd"), "YMD") & " - " & _
                           libLocalize.LocalDateFormat(wk_Date_e.ToString("yyyy/MM/dd"), "YMD")
         Call BiDispIrregularHeartbeatLabel()
