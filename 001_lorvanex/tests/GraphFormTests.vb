@@ -34,7 +34,7 @@ Public Class GraphFormTests
         If main IsNot Nothing Then main.Dispose()
     End Sub
 
-    Private Shared Function Ymd(ByVal d As Date) As String
+    Friend Shared Function Ymd(ByVal d As Date) As String
         Return d.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
     End Function
 
@@ -53,7 +53,7 @@ Public Class GraphFormTests
         Return main.GraphPanel1.Controls.OfType(Of T)().First()
     End Function
 
-    Private Shared Function Field(ByVal frm As Object, ByVal name As String) As Object
+    Friend Shared Function Field(ByVal frm As Object, ByVal name As String) As Object
         Return frm.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
     End Function
 
@@ -125,7 +125,7 @@ Public Class GraphFormTests
     End Sub
 
     ' The combined view's BP readings and the steps of the period at index i of its bar graph.
-    Private Shared Function Combined(ByVal bi As frmCombBpNp, ByVal i As Integer) As String
+    Friend Shared Function Combined(ByVal bi As frmCombBpNp, ByVal i As Integer) As String
         Dim pgw As sBpPgWork = Field(bi, "bppgw")
         Dim rows() As sBpDispGraph = Field(bi, "bpgrpData")
         Dim steps() As sWalkDispGraph = Field(bi, "grpData")

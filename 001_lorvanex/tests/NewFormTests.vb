@@ -7,7 +7,7 @@ Public Class NewFormTests
     End Sub
 
     ' Raises a control's Click as a mouse click would (Labels have no PerformClick).
-    Private Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
+    Friend Shared Sub ClickOn(ByVal c As System.Windows.Forms.Control)
         GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
@@ -129,21 +129,24 @@ Public Class NewFormTests
         frm.Close()
     End Sub
 
-    ' Closes each message box as soon as it shows, keeping its text.
-    Private Shared Function CloseMessageBoxes() As List(Of String)
+    ' Closes each message box as soon as it shows, keeping its title and message, until the next
+    ' call.
+    Private Shared closer As System.Windows.Forms.Timer
+    Friend Shared Function CloseMessageBoxes() As List(Of String)
         Dim texts As New List(Of String)
-        Dim t As New System.Windows.Forms.Timer
-        t.Interval = 50
-        AddHandler t.Tick, Sub()
-                               For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" Then
-                                       texts.Add(f.Text)
-                                       f.Close()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
+        If closer IsNot Nothing Then closer.Dispose()
+        closer = New System.Windows.Forms.Timer
+        closer.Interval = 50
+        AddHandler closer.Tick, Sub()
+                                    For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            texts.Add(f.Text & ": " & f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                            f.Close()
+                                            Exit For
+                                        End If
+                                    Next
+                                End Sub
+        closer.Start()
         Return texts
     End Function
 
