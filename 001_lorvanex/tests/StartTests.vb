@@ -30,10 +30,15 @@ Public Class StartTests
 End Class
 
 Friend Module TestDialogs
-    ' Closes each message box as soon as it shows, keeping its text, until count boxes are closed.
+    Private closer As System.Windows.Forms.Timer
+
+    ' Closes each message box as soon as it shows, keeping its text, until count boxes are closed
+    ' or the next call.
     Friend Function CloseMessageBoxes(Optional ByVal count As Integer = 1) As List(Of String)
         Dim texts As New List(Of String)
         Dim t As New System.Windows.Forms.Timer
+        If closer IsNot Nothing Then closer.Stop()
+        closer = t
         t.Interval = 50
         AddHandler t.Tick, Sub()
                                For Each f As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
