@@ -34,26 +34,31 @@ Public Class GraphFormTests
         If main IsNot Nothing Then main.Dispose()
     End Sub
 
-    Private Shared Function Ymd(ByVal d As Date) As String
+    Friend Shared Function Ymd(ByVal d As Date) As String
         Return d.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
     End Function
 
-    ' The graph window for the user, showing view 1 (BP), 2 (NP) or 3 (both), as the user list opens it.
     Private Function Open(ByVal view As Integer) As frmGraphMain
-        Dim u As New libDefine.sUserData
-        u.user_id = user : u.user_name = "graph" : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
-        main = New frmGraphMain
-        main.SetUser(u)
-        main.Show()
-        Application.DoEvents()
+        main = Window(user, "graph", view)
         Return main
+    End Function
+
+    ' The graph window for a user, showing view 1 (BP), 2 (NP) or 3 (both), as the user list opens it.
+    Friend Shared Function Window(ByVal user As Integer, ByVal name As String, ByVal view As Integer) As frmGraphMain
+        Dim u As New libDefine.sUserData
+        u.user_id = user : u.user_name = name : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
+        Dim frm As New frmGraphMain
+        frm.SetUser(u)
+        frm.Show()
+        Application.DoEvents()
+        Return frm
     End Function
 
     Private Function Child(Of T As Form)() As T
         Return main.GraphPanel1.Controls.OfType(Of T)().First()
     End Function
 
-    Private Shared Function Field(ByVal frm As Object, ByVal name As String) As Object
+    Friend Shared Function Field(ByVal frm As Object, ByVal name As String) As Object
         Return frm.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
     End Function
 
@@ -125,7 +130,7 @@ Public Class GraphFormTests
     End Sub
 
     ' The combined view's BP readings and the steps of the period at index i of its bar graph.
-    Private Shared Function Combined(ByVal bi As frmCombBpNp, ByVal i As Integer) As String
+    Friend Shared Function Combined(ByVal bi As frmCombBpNp, ByVal i As Integer) As String
         Dim pgw As sBpPgWork = Field(bi, "bppgw")
         Dim rows() As sBpDispGraph = Field(bi, "bpgrpData")
         Dim steps() As sWalkDispGraph = Field(bi, "grpData")
@@ -201,7 +206,7 @@ Friend Module TestPrinter
         Run("lpoptions", "-d PDF")
     End Sub
 
-    Private Function Run(ByVal file As String, ByVal args As String) As String
+    Friend Function Run(ByVal file As String, ByVal args As String) As String
         Dim p As New Process
         p.StartInfo = New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         p.Start()
