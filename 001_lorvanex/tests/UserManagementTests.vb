@@ -144,7 +144,7 @@ Public Class UserManagementTests
                                    shown = Names(f) & " " & f.lblNumberUsers.Text & " " & f.Text
                                    f.Close()
                                ElseIf ticks > 100 Then
-                                   Application.Exit()
+                                   Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(w) w.Close())
                                End If
                            End Sub
         t.Start()
