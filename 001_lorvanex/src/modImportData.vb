@@ -118,8 +118,16 @@ Module modImportData
 					bpdata.ms_number = StringToInt(f(10))
 					bpdata.bpkbn = StringToInt(f(12)) + 1
 					If f(11) = "1" Then
-						' A reading typed in by hand goes back as hand entry stores it.
-						Call BpInsertInputData(f(0), bpdata.bp_time, f(2), f(3), f(4), CStr(bpdata.fpulse_flg), "")
+						' A reading typed in by hand goes back as hand entry stores it, once: the same
+						' hand reading already stored is left as it is.
+						Dim db As New libDB
+						db.openDB()
+						Dim same As Integer = db.get_count("SELECT MEASURE_ID FROM BPData WHERE USER_ID = ? AND INPUT_TYPE = 1 AND MEASURE_DATE = ? AND MEASURE_TIME = ? AND MAXBP = ? AND MINBP = ? AND PULSE = ?", _
+										   user_id, day.Date, CDate(bpdata.bp_time), bpdata.sys, bpdata.dia, bpdata.pulse)
+						db.closeDB()
+						If same = 0 Then
+							Call BpInsertInputData(f(0), bpdata.bp_time, f(2), f(3), f(4), CStr(bpdata.fpulse_flg), "")
+						End If
 					Else
 						Call modBpDB.BpRegistData(bpdata)
 					End If

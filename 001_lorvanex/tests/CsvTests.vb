@@ -55,6 +55,9 @@ Public Class CsvTests
 
         Const sql As String = "SELECT * FROM BPData WHERE USER_ID = ? ORDER BY MEASURE_DATE, MEASURE_TIME"
         Assert.Equal(Rows(sql, BpCols, a) & vbLf & Rows(sql, BpCols, c), Rows(sql, BpCols, b))
+        ' A second import of the same file adds nothing.
+        Assert.Equal(0, ImportCSV(b, file, cnt))
+        Assert.Equal(Rows(sql, BpCols, a) & vbLf & Rows(sql, BpCols, c), Rows(sql, BpCols, b))
         ' The weekly sums of the two weeks read are built as for a monitor that keeps none.
         Assert.Equal("2" & vbLf & "1", Rows("SELECT * FROM WeeklyBPData WHERE USER_ID = ? ORDER BY WEEK_DATE", "TOTAL_MEASURE_CNT", b))
     End Sub
