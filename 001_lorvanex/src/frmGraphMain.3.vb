@@ -160,6 +160,17 @@ Partial Public Class frmGraphMain
 
 
     ''' <summary>
+    ''' Mono draws no text in a label shorter than its font's line height (the views' date and
+    ''' scale labels are sized for Windows), so such labels are made one line tall.
+    ''' </summary>
+    Private Sub FitLabelHeights(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Label AndAlso c.Height < c.Font.Height Then c.Height = c.Font.Height
+            FitLabelHeights(c)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Each child is made non-top-level so it can be added to graphPanel1 as a control. All three
     ''' start hidden until SetMdiClient picks one.
     ''' </summary>
@@ -180,6 +191,7 @@ Partial Public Class frmGraphMain
         GraphPanel1.Controls.Add(MDIChild2)
         MDIChild3.TopLevel = False
         GraphPanel1.Controls.Add(MDIChild3)
+        FitLabelHeights(GraphPanel1)
 
         MDIChild1.Hide()
         MDIChild2.Hide()

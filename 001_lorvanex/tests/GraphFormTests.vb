@@ -103,6 +103,8 @@ Public Class GraphFormTests
         Click(main.mnBPGrpW1)
         Assert.Equal(day, Readings(bp))
         Assert.Equal(1, flags(today.DayOfWeek))
+        ' The date labels are tall enough for Mono to draw their text.
+        Assert.True(bp.lblWX1.Height >= bp.lblWX1.Font.Height)
         Click(main.mnBPGrpW2)
         Assert.Equal("1:120 1:130 1:140", Sums(bp))
         Click(main.mnBPGrpW3)
