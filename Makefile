@@ -1,7 +1,7 @@
 # Builds the program, the native stand-ins and the tests, and runs the tests under Mono and Xvfb.
 OUT := 001_lorvanex/src/bin/Debug/net48
 TESTOUT := 001_lorvanex/tests/bin/Debug/net48
-RUNNER := $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net452
+RUNNER = $(shell dotnet nuget locals global-packages -l | sed "s/^global-packages: //")xunit.runner.console/2.9.3/tools/net452
 
 .PHONY: build test start
 build:
