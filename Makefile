@@ -14,8 +14,8 @@ build:
 # as it is the program's own folder when the program runs.
 test: build
 	cp $(RUNNER)/xunit.console.exe* $(RUNNER)/xunit.runner.*.dll $(TESTOUT)/
-	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow -noclass lorvanex.Tests.StartTests > test-output.txt 2>&1; \
-	MONO_IOMAP=all xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -noshadow -class lorvanex.Tests.StartTests >> test-output.txt 2>&1; \
+	MONO_IOMAP=all timeout 1200 xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -parallel none -noshadow -noclass lorvanex.Tests.StartTests > test-output.txt 2>&1; \
+	MONO_IOMAP=all timeout 600 xvfb-run -a mono $(TESTOUT)/xunit.console.exe $(TESTOUT)/lorvanex.Tests.dll -noshadow -class lorvanex.Tests.StartTests >> test-output.txt 2>&1; \
 	cat test-output.txt; \
 	python3 -c "import re,sys; t=open('test-output.txt').read(); m=re.findall(r'Total: (\d+), Errors: (\d+), Failed: (\d+), Skipped: (\d+)', t); \
 	tot=sum(int(x[0]) for x in m); err=sum(int(x[1]) for x in m); f=sum(int(x[2]) for x in m); s=sum(int(x[3]) for x in m); \

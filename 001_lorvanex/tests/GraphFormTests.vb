@@ -198,7 +198,7 @@ Friend Module TestPrinter
     Friend Sub Ready()
         If Run("lpstat", "-d").Contains("PDF") Then Return
         If Not Run("lpstat", "-r").StartsWith("scheduler is running") Then
-            Run("cupsd", "")
+            Process.Start("cupsd").WaitForExit() ' not through Run: the daemon keeps a redirected pipe open
             For i As Integer = 1 To 50
                 If Run("lpstat", "-r").StartsWith("scheduler is running") Then Exit For
                 Threading.Thread.Sleep(100)
