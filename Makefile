@@ -19,7 +19,7 @@ test: build
 	cat test-output.txt; \
 	python3 -c "import re,sys; t=open('test-output.txt').read(); m=re.findall(r'Total: (\d+), Errors: (\d+), Failed: (\d+), Skipped: (\d+)', t); \
 	tot=sum(int(x[0]) for x in m); err=sum(int(x[1]) for x in m); f=sum(int(x[2]) for x in m); s=sum(int(x[3]) for x in m); \
-	print(f'{tot-f-s} passed, {f+err} failed, {s} skipped'); sys.exit(1 if (f+err or not m) else 0)"
+	print(f'{tot-f-s} passed, {f+err} failed, {s} skipped'); sys.exit(1 if (f+err or len(m) < 2) else 0)"
 
 start: build
 	MONO_IOMAP=all mono $(OUT)/lorvanex.exe

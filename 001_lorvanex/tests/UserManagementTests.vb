@@ -14,6 +14,8 @@ Public Class UserManagementTests
 
     Public Sub New()
         TestUsers.FreshDb()
+        ' The import's file dialog opens on the desktop folder, which a Windows user always has.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         watch.Start()
     End Sub
 
