@@ -19,27 +19,18 @@ Public Class BpGraphTests
         appConf.user_set_name1 = "Name" : appConf.user_set_name2 = "Memo 1" : appConf.user_set_name3 = "Memo 2"
         user = TestUsers.NewUser("bp")
         modBpDB.SetDBuser(user)
-        BpDataTests.Device(Ymd(today), "07:00:00", 120, 80, 60, 0)
-        BpDataTests.Device(Ymd(today), "12:00:00", 130, 85, 65, 0)
-        BpDataTests.Device(Ymd(today), "21:00:00", 160, 90, 70, 0)
-        BpDataTests.Device(Ymd(today.AddDays(-7)), "07:00:00", 140, 95, 75, 0)
-        BpDataTests.Device(Ymd(today.AddYears(-1)), "07:00:00", 150, 95, 75, 0)
-        Dim u As New libDefine.sUserData
-        u.user_id = user : u.user_name = "bp" : u.memo1 = "" : u.memo2 = "" : u.view_graph = 1
-        main = New frmGraphMain
-        main.SetUser(u)
-        main.Show()
-        Application.DoEvents()
+        BpDataTests.Device(GraphFormTests.Ymd(today), "07:00:00", 120, 80, 60, 0)
+        BpDataTests.Device(GraphFormTests.Ymd(today), "12:00:00", 130, 85, 65, 0)
+        BpDataTests.Device(GraphFormTests.Ymd(today), "21:00:00", 160, 90, 70, 0)
+        BpDataTests.Device(GraphFormTests.Ymd(today.AddDays(-7)), "07:00:00", 140, 95, 75, 0)
+        BpDataTests.Device(GraphFormTests.Ymd(today.AddYears(-1)), "07:00:00", 150, 95, 75, 0)
+        main = GraphFormTests.Window(user, "bp", 1)
         bp = main.GraphPanel1.Controls.OfType(Of frmGraphBP)().First()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         main.Dispose()
     End Sub
-
-    Private Shared Function Ymd(ByVal d As Date) As String
-        Return d.ToString("yyyy/MM/dd", Globalization.CultureInfo.InvariantCulture)
-    End Function
 
     ' A click on a button, icon or label, and the repaint that follows it.
     Private Shared Sub Click(ByVal c As Control)
@@ -187,7 +178,7 @@ Public Class BpGraphTests
         Dim saved As New List(Of String)
         Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
                                                 Dim row As Integer = CType(f.bpDataList.DataSource, DataView).Count - 1
-                                                Enter(f, row, 0, LocalDateFormat(Ymd(today), "YMD"))
+                                                Enter(f, row, 0, LocalDateFormat(GraphFormTests.Ymd(today), "YMD"))
                                                 Enter(f, row, 1, "7:30")
                                                 Enter(f, row, 2, 2)
                                                 Enter(f, row, 3, "125")
@@ -239,7 +230,7 @@ Public Class BpGraphTests
                                                  End Sub)
         Assert.True(bp.PanelIchiran.Visible)
         Assert.Equal(4, CType(bp.bpDataList.DataSource, DataView).Count)
-        Assert.Equal(GetResourceString("BpIchiran") & " " & LocalDateFormat(Ymd(from), "YMD") & " - " & LocalDateFormat(Ymd(today), "YMD"), bp.lblMessage.Text)
+        Assert.Equal(GetResourceString("BpIchiran") & " " & LocalDateFormat(GraphFormTests.Ymd(from), "YMD") & " - " & LocalDateFormat(GraphFormTests.Ymd(today), "YMD"), bp.lblMessage.Text)
         bp.bpDataList.CurrentCell = New DataGridCell(2, 1)
         Assert.Equal({False, False, True, False}, Enumerable.Range(0, 4).Select(Function(i) bp.bpDataList.IsSelected(i)).ToArray())
     End Sub

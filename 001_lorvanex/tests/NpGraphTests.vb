@@ -35,13 +35,8 @@ Public Class NpGraphTests
 
     ' The graph window showing view 2 (NP) or 3 (BP+NP), and that view.
     Private Function Open(Of T As Form)(ByVal view As Integer) As T
-        Dim u As New libDefine.sUserData
-        u.user_id = user : u.user_name = "walker" : u.memo1 = "" : u.memo2 = "" : u.view_graph = view
         If main IsNot Nothing Then main.Dispose()
-        main = New frmGraphMain
-        main.SetUser(u)
-        main.Show()
-        Application.DoEvents()
+        main = GraphFormTests.Window(user, "walker", view)
         Return main.GraphPanel1.Controls.OfType(Of T)().First()
     End Function
 
