@@ -5,15 +5,17 @@
  *
  * Device file: one item a line, fields split by blanks; lines starting with '#' are comments.
  *   type bp|np             blood-pressure monitor (Occ_Init(0), the default) or pedometer (Occ_Init(1))
- *   name NAME              model name (Occ_GetDeviceList, Occ_GetConnectDeviceName); when the
- *                          program names a model (Occ_SetConnectDeviceName) it must be this one
- *   id ID                  model id: sDeviceInfo.device_name, Occ_GetConnectDeviceID (<= 9 chars)
+ *   name NAME              model name (Occ_GetDeviceList); when the program names a model
+ *                          (Occ_SetConnectDeviceName) it must be this one
+ *   id ID                  model id: sDeviceInfo.device_name (<= 9 chars)
  *   serial S, revision R   sDeviceInfo.serial (<= 15 chars) and revision (<= 9)
- *   world N, target N      sDeviceInfo.world (region) and target (the device's current user slot)
+ *   world N, target N      sDeviceInfo.world (region) and target (the device's current user slot:
+ *                          0 the first user, 1 the second, as Occ_SetUserKbn numbers them)
  *   error N                every transfer ends with OCC_STATUS N (14 = E_CLOCK, clock not set)
  *   bp DATE TIME SYS DIA PULSE SERIAL USER [FIELD=N ...]
- *                          one reading: DATE yyyy/MM/dd, TIME HH:mm:ss, USER its user slot; FIELD
- *                          any of sBpData's bpkbn fpulse_flg memo move_flg ms_number ms_cnt ms_setcnt
+ *                          one reading: DATE yyyy/MM/dd, TIME HH:mm:ss, USER its user slot (as
+ *                          target); FIELD any of sBpData's bpkbn fpulse_flg memo move_flg
+ *                          ms_number ms_cnt ms_setcnt
  *   week DATE SERIAL N*16, month DATE SERIAL N*16
  *                          weekly / monthly sums, where the model keeps them, in sBpSumData order:
  *                          morning normal night total sys, the same for dia, pulse and count
@@ -21,26 +23,23 @@
  *                          one walking day (distance in 1/100 km or mile, fat in 1/10 g); the lines
  *   steps N*24, aerobic N*24, worn N*24, event N*24   after it give its hours
  *   walkinfo SPEC1 SPEC2 HEIGHT WEIGHT STRIDE          sNpInfo
- *   info FIELD VALUE       a setting of sBpInfo by field name (arrays as numbers); an upload
- *                          (Occ_SetBpInfo, Occ_StartInfoUpload) rewrites these lines in the file
  *
  * Protocol. Occ_GetDeviceInfo answers in any state. Occ_Init(mode), Occ_SetConnectDeviceName,
  * Occ_OpenDevice: 0 = open; E_TIMEOUT no device, E_FILE bad file, E_PRODUCT other type or name.
- * Occ_StartDownload (readings or walking days: only those of the Occ_SetUserKbn slot and above the
- * Occ_SetLastDataSerial serial), Occ_StartDownload_WeekData / _MonthData, Occ_StartInfoDownload
- * and Occ_StartInfoUpload start a transfer. Each poll (Occ_GetStatus, Occ_GetDownloadStatus,
- * Occ_GetUploadStatus) moves it a quarter on: Occ_GetStatus says E_BUSY until it ends with OK or
- * the file's error (kept by Occ_GetErrStatus; Occ_Abort ends it with E_ABORT), the other two say
- * the percentage. Then Occ_GetDataCnt, Occ_SetDataCurrent(i), Occ_GetBpData or Occ_GetWalkingData
- * (and the week and month twins, Occ_GetBpInfo, Occ_GetWalkingInfo) read what came, until Occ_End
- * or the next Occ_Init. */
+ * Occ_StartDownload (readings of the Occ_SetUserKbn slot, or walking days) and
+ * Occ_StartDownload_WeekData / _MonthData start a transfer. Each poll (Occ_GetStatus,
+ * Occ_GetDownloadStatus) moves it a quarter on: Occ_GetStatus says E_BUSY until it ends with OK or
+ * the file's error (Occ_Abort ends it with E_ABORT), Occ_GetDownloadStatus says the percentage.
+ * Then Occ_GetDataCnt, Occ_SetDataCurrent(i), Occ_GetBpData or Occ_GetWalkingData (and the week
+ * and month twins; Occ_GetWalkingInfo after walking days) read what came, until Occ_End or the
+ * next Occ_Init. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
 #include <strings.h>
 
 enum { OK = 0, NG = 1, E_BUSY = 2, E_TIMEOUT = 4, E_FILE = 9, E_PRODUCT = 10, E_ABORT = 11 };
-enum { T_DATA, T_WEEK, T_MONTH, T_INFO, T_UPLOAD };
+enum { T_DATA, T_WEEK, T_MONTH };
 
 typedef struct { int sys, dia, pulse, ms_number, ms_cnt, ms_setcnt, memo, move_flg, fpulse_flg,
 	bpkbn, serial, userkbn; char bp_date[11], bp_time[9]; } sBpData;
@@ -52,27 +51,16 @@ typedef struct { unsigned char spec1, spec2; short height, weight, stride; } sNp
 _Static_assert(sizeof(sBpData) == 68 && sizeof(sBpSumData) == 80 && sizeof(sDeviceInfo) == 44
 	&& sizeof(sNpDay) == 184 && sizeof(sNpInfo) == 8, "layouts of CommonInc.vb");
 
-/* sBpInfo (144 bytes, no padding): name, offset, size, text or bytes */
-static const struct { const char *name; int off, len, text; } infof[] = {
-	{"user_name1", 0, 16, 1}, {"user_name2", 16, 16, 1}, {"user_id", 32, 14, 1},
-	{"doctor_id", 46, 10, 1}, {"machine_date", 56, 11, 1}, {"machine_time", 67, 9, 1},
-	{"sche_date", 76, 11, 1}, {"sche_time", 87, 9, 1}, {"alarm_flg", 96, 1, 0},
-	{"start_alarm_hour", 97, 1, 0}, {"start_alarm_min", 98, 1, 0}, {"end_alarm_hour", 99, 1, 0},
-	{"end_alarm_min", 100, 1, 0}, {"alarm_interval", 101, 1, 0}, {"ver", 102, 1, 0},
-	{"serial_no", 103, 16, 1}, {"add_alarm_hour", 119, 8, 0}, {"add_alarm_min", 127, 8, 0},
-	{"auto_mesure_flg", 135, 1, 0}, {"auto_measure_hour", 136, 4, 0}, {"auto_measure_min", 140, 4, 0}};
-#define NINFO (int)(sizeof infof / sizeof infof[0])
 static const char *bpflags[] = {"ms_number", "ms_cnt", "ms_setcnt", "memo", "move_flg", "fpulse_flg", "bpkbn"};
 
 static struct {
 	int np, world, target, error, nbp, nsum[2], nday;
 	char name[64], id[10], serial[16], revision[10];
-	sBpData *bp; sBpSumData *sum[2]; sNpDay *day; sNpInfo walk; unsigned char info[144];
+	sBpData *bp; sBpSumData *sum[2]; sNpDay *day; sNpInfo walk;
 } dev;
-static int mode, opened, userkbn = -1, haslast, lastserial, cur[3], xfer = -1, progress, st, err, got;
-static int nsel, *sel, hasup, conmode, comport, debug;
+static int mode, opened, userkbn = -1, cur[3], xfer = -1, progress, st, got;
+static int nsel, *sel;
 static char want[64];
-static unsigned char upinfo[144];
 
 static void text(char *dst, int size, const char *s) { snprintf(dst, size, "%s", s ? s : ""); }
 
@@ -152,18 +140,6 @@ static int parse(char *line)
 		dev.walk = (sNpInfo){v[0], v[1], v[2], v[3], v[4]};
 		return 1;
 	}
-	if (!strcmp(k, "info")) {
-		if (sscanf(r, "%15s %n", d, &n) < 1) return 0;
-		for (i = 0; i < NINFO && strcmp(d, infof[i].name); i++);
-		if (i == NINFO) return 0;
-		if (infof[i].text) {
-			text((char *)dev.info + infof[i].off, infof[i].len, r + n);
-			return 1;
-		}
-		if (ints(r + n, v, infof[i].len) < infof[i].len) return 0;
-		for (n = 0; n < infof[i].len; n++) dev.info[infof[i].off + n] = v[n];
-		return 1;
-	}
 	return 0;
 }
 
@@ -184,58 +160,32 @@ static int load(void)   /* reads the device file into dev */
 	return ok ? OK : E_FILE;
 }
 
-static int save(void)   /* writes the uploaded settings back as the file's info lines */
-{
-	const char *path = getenv("FENDARA_DEVICE");
-	char line[1024], tmp[4096], k[8];
-	FILE *in = fopen(path, "r"), *out;
-	snprintf(tmp, sizeof tmp, "%s.tmp", path);
-	if (!in || !(out = fopen(tmp, "w"))) { if (in) fclose(in); return E_FILE; }
-	while (fgets(line, sizeof line, in))
-		if (sscanf(line, "%7s", k) < 1 || strcmp(k, "info")) fputs(line, out);
-	fclose(in);
-	for (int i = 0; i < NINFO; i++) {
-		const unsigned char *p = upinfo + infof[i].off;
-		fprintf(out, "info %s", infof[i].name);
-		if (infof[i].text) fprintf(out, " %.*s", infof[i].len, (const char *)p);
-		else for (int j = 0; j < infof[i].len; j++) fprintf(out, " %d", p[j]);
-		fputc('\n', out);
-	}
-	if (fclose(out) || rename(tmp, path)) return E_FILE;
-	memcpy(dev.info, upinfo, sizeof upinfo);
-	return OK;
-}
-
 static void reset(int m)
 {
-	mode = m; opened = 0; userkbn = -1; haslast = 0; xfer = -1; progress = 0;
-	st = err = OK; got = 0; hasup = 0; nsel = 0; want[0] = 0;
+	mode = m; opened = 0; userkbn = -1; xfer = -1; progress = 0;
+	st = OK; got = 0; nsel = 0; want[0] = 0;
 	memset(cur, 0, sizeof cur);
 }
 
 static void finish(void)
 {
 	progress = 100;
-	st = err = dev.error ? dev.error : OK;
-	if (st == OK && xfer == T_DATA) {   /* picks the records of this user above the last serial */
+	st = dev.error ? dev.error : OK;
+	if (st == OK && xfer == T_DATA) {   /* picks the records of this user */
 		int n = dev.np ? dev.nday : dev.nbp;
 		sel = realloc(sel, (n + 1) * sizeof *sel);
 		nsel = 0;
-		for (int i = 0; i < n; i++) {
-			int s = dev.np ? dev.day[i].day_serial : dev.bp[i].serial;
-			if ((dev.np || userkbn < 0 || dev.bp[i].userkbn == userkbn) && (!haslast || s > lastserial))
+		for (int i = 0; i < n; i++)
+			if (dev.np || userkbn < 0 || dev.bp[i].userkbn == userkbn)
 				sel[nsel++] = i;
-		}
 	}
-	if (st == OK && xfer == T_UPLOAD) st = err = save();
 	if (st == OK) got |= 1 << xfer;
-	if (debug) fprintf(stderr, "fendaRa: transfer %d ended with %d\n", xfer, st);
 	xfer = -1;
 }
 
 static int start(int kind)
 {
-	if (!opened || xfer >= 0 || (kind == T_UPLOAD && !hasup)) return NG;
+	if (!opened || xfer >= 0) return NG;
 	xfer = kind; progress = 0; st = E_BUSY; got &= ~(1 << kind);
 	if (kind == T_DATA) cur[0] = 0;
 	return OK;
@@ -255,12 +205,8 @@ static int ready(void) { return opened ? OK : load(); }
 
 int Occ_Init(int m) { reset(m); return OK; }
 int Occ_End(void) { reset(mode); return OK; }
-int Occ_Abort(void) { if (xfer >= 0) { xfer = -1; st = err = E_ABORT; } return OK; }
+int Occ_Abort(void) { if (xfer >= 0) { xfer = -1; st = E_ABORT; } return OK; }
 int Occ_SetConnectDeviceName(char *name) { sscanf(name ? name : "", "%63s", want); return OK; }
-int Occ_SetConnectMode(int m) { conmode = m; return OK; }
-int Occ_GetConnectMode(void) { return conmode; }
-int Occ_SetComPort(int port) { comport = port; return OK; }
-int Occ_DebugMode(int m) { debug = m; return OK; }
 
 int Occ_GetDeviceList(int m, char *models, char *ids)
 {
@@ -279,8 +225,6 @@ int Occ_OpenDevice(void)
 	return r;
 }
 
-int Occ_GetConnectDeviceName(char *buf, int m) { int r = ready(); if (r == OK) put(buf, dev.name); return r; }
-int Occ_GetConnectDeviceID(char *buf, int m) { int r = ready(); if (r == OK) put(buf, dev.id); return r; }
 
 int Occ_GetDeviceInfo(sDeviceInfo *p)
 {
@@ -294,18 +238,11 @@ int Occ_GetDeviceInfo(sDeviceInfo *p)
 }
 
 int Occ_SetUserKbn(int k) { userkbn = k; return OK; }
-int Occ_SetLastDataSerial(int s) { haslast = 1; lastserial = s; return OK; }
 int Occ_StartDownload(void) { return start(T_DATA); }
 int Occ_StartDownload_WeekData(void) { return start(T_WEEK); }
 int Occ_StartDownload_MonthData(void) { return start(T_MONTH); }
-int Occ_StartInfoDownload(void) { return start(T_INFO); }
-int Occ_StartInfoUpload(void) { return start(T_UPLOAD); }
-int Occ_DataClear(void) { got = 0; nsel = 0; return OK; }
-int Occ_DataSet(void) { return opened ? OK : NG; }
 int Occ_GetStatus(void) { return poll(); }
-int Occ_GetErrStatus(void) { return err; }
 int Occ_GetDownloadStatus(void) { poll(); return progress; }
-int Occ_GetUploadStatus(void) { poll(); return progress; }
 
 static int count(int kind) { return !(got & 1 << kind) ? 0 : kind == T_DATA ? nsel : dev.nsum[kind - 1]; }
 static int pick(int kind, int no) { if (no < 0 || no >= count(kind)) return NG; cur[kind] = no; return OK; }
@@ -340,10 +277,4 @@ static int sum(int kind, sBpSumData *p)
 int Occ_GetWeekBpData(sBpSumData *p) { return sum(T_WEEK, p); }
 int Occ_GetMonthBpData(sBpSumData *p) { return sum(T_MONTH, p); }
 
-int Occ_GetBpInfo(void *p) { if (!(got & 1 << T_INFO)) return NG; memcpy(p, dev.info, 144); return OK; }
-int Occ_SetBpInfo(const void *p) { if (!opened) return NG; memcpy(upinfo, p, 144); hasup = 1; return OK; }
-int Occ_GetWalkingInfo(sNpInfo *p) { if (!(got & 1 << T_INFO)) return NG; *p = dev.walk; return OK; }
-int Occ_InitBpInfo(void *p) { memset(p, 0, 144); return OK; }
-int Occ_InitStrBpData(sBpData *p) { memset(p, 0, sizeof *p); return OK; }
-int Occ_InitStrNpData(sNpDay *p) { memset(p, 0, sizeof *p); return OK; }
-int Occ_InitStructure(void *str, int size) { return OK; }
+int Occ_GetWalkingInfo(sNpInfo *p) { if (!dev.np || !(got & 1 << T_DATA)) return NG; *p = dev.walk; return OK; }

@@ -136,6 +136,17 @@ Public Class DownloadTests
         Assert.Equal(counts, Sums())
     End Sub
 
+    ' The README's example monitor (stubs/device-example.txt): its first user's readings go to the
+    ' user who is "User 1" in the BP settings (USER_TYPE 0); its second user's stay on the monitor.
+    <Fact>
+    Public Sub ReadmeExampleGivesItsFirstUserToUser1()
+        Sql("UPDATE PersonalConfBP SET BP_TYPE = ?, USER_TYPE = ? WHERE USER_ID = ?", "BPM-20", 0, user)
+        Environment.SetEnvironmentVariable("FENDARA_DEVICE", Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "stubs", "device-example.txt"))
+        Open(1)
+        Assert.Equal({Msg("BpDataReadConfirmMsg"), Msg("BiCompletedMsg")}, Download())
+        Assert.Equal(user & ":132/86/68/0 " & user & ":124/80/64/0 " & user & ":141/91/77/1", Readings())
+    End Sub
+
     <Fact>
     Public Sub BpDownloadWithoutTheMonitorEndsWithTheCodesMessage()
         Environment.SetEnvironmentVariable("FENDARA_DEVICE", Path.Combine(dir, "none.txt"))
