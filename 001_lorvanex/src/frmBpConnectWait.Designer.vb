@@ -59,7 +59,7 @@ Partial Class frmBpConnectWait
         Me.MinimizeBox = False
         Me.Name = "frmBpConnectWait"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Connect the device"
         Me.ResumeLayout(False)
 
