@@ -249,7 +249,8 @@ Module modNpDB
 				lines(j + 2) = lines(j + 2) & sep & cells(i)(j)
 			Next
 		Next
-		System.IO.File.WriteAllLines(fname, lines, System.Text.Encoding.Default)
+		' Written as the per-day CSV is (FileOpen/PrintLine): no byte-order mark, CR LF line ends.
+		System.IO.File.WriteAllBytes(fname, System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, lines) & vbCrLf))
 	End Sub
 
 	' Sums the days of d1..d2 into wl and into wdg, by day from d1 or by month; wl gets the

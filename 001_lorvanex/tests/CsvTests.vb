@@ -106,6 +106,8 @@ Public Class CsvTests
         Assert.Equal(2 + 7 + 96, lines.Length)
         Assert.EndsWith(",8123,4000", lines(3))
         Assert.EndsWith(",5.67,2.22", lines(7))
+        ' Written as the per-day CSV is: no byte-order mark, CR LF line ends.
+        Assert.Equal(String.Join(vbCrLf, lines) & vbCrLf, Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(file)))
     End Sub
 
     <Fact>
