@@ -188,6 +188,7 @@ Partial Module modBpDB
     ''' </summary>
     Public Sub BpPrintReport(ByVal udata As sUserData, ByVal startdate As Date, ByVal enddate As Date, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByRef page As Integer)
         Dim fnt As New Font(FontFamily.GenericSansSerif, 9)
+        Dim sf As New StringFormat(StringFormatFlags.NoClip)
         Dim lh As Single = fnt.GetHeight(e.Graphics)
         Dim x As Single = e.MarginBounds.Left
         Dim y As Single = e.MarginBounds.Top
@@ -197,6 +198,15 @@ Partial Module modBpDB
         Dim rows As Integer
         Dim rs As Object
         Dim i, n As Integer
+
+        ' The report is drawn in the page's units, hundredths of an inch. Mono's print Graphics
+        ' draws them as points whatever its PageUnit (fonts to the same scale), so there the page
+        ' is scaled to 0.72 (points per hundredth of an inch) and the columns stay in the margins.
+        ' Its Graphics serves every page, so the scale is set anew, not multiplied.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            e.Graphics.ResetTransform()
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
 
         If udata.view_graph = 1 Then
             ttl = New String() {"PDF_TitleBP", "BpListColTitle1", "BpListColTitle2", "BpListColTitle3", "BpListColTitle4", "BpListColTitle5", "BpListColTitle8"}
@@ -213,10 +223,12 @@ Partial Module modBpDB
         y = y + lh
         e.Graphics.DrawString(libLocalize.LocalDateFormat(startdate.ToString("yyyy/MM/dd"), "YMD") & " - " & libLocalize.LocalDateFormat(enddate.ToString("yyyy/MM/dd"), "YMD") & "    " & page, fnt, Brushes.Black, x, y)
         y = y + lh * 2
+        ' Each column title wraps within its column, on at most two lines (NoClip: Mono's print
+        ' Graphics draws nothing of a clipped layout rectangle).
         For i = 1 To ttl.Length - 1
-            e.Graphics.DrawString(libLocalize.GetResourceString(ttl(i)), fnt, Brushes.Black, x + (i - 1) * colw, y)
+            e.Graphics.DrawString(libLocalize.GetResourceString(ttl(i)), fnt, Brushes.Black, New RectangleF(x + (i - 1) * colw, y, colw, lh * 2), sf)
         Next
-        y = y + lh * 1.5F
+        y = y + lh * 2.5F
         rows = Int((e.MarginBounds.Bottom - y) / lh)
 
         ' The reader is read to its end, which closes it, even past this page's lines.
@@ -247,6 +259,7 @@ Partial Module modBpDB
         Db.closeDB()
 
         e.HasMorePages = (n > page * rows)
+        sf.Dispose()
         fnt.Dispose()
     End Sub
 

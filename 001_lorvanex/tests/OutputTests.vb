@@ -219,10 +219,22 @@ Public Class OutputTests
 
         Dim pdf As String = NewPrint(before)
         Dim text As String = PdfText(pdf)
+        Dim words As MatchCollection = Regex.Matches(TestPrinter.Run("pdftotext", "-bbox " & pdf & " -"), "xMin=""([\d.]+)"" yMin=""[\d.]+"" xMax=""([\d.]+)"" yMax=""[\d.]+"">([^<]*)<")
+        Dim width As Double = CDbl(Regex.Match(TestPrinter.Run("pdfinfo", pdf), "Page size: +([\d.]+)").Groups(1).Value)
         File.Delete(pdf)
         Assert.Contains("Kestrel", text)
         Assert.Contains("134", text)
         Assert.DoesNotContain("150", text)
+        ' The last column too, its title and each reading's value; every word within the page's
+        ' one-inch margins (72 points).
+        Assert.Matches("120 +80 +70 +" & GetResourceString("BpListArthNo"), text)
+        Assert.Matches("134 +86 +72 +" & GetResourceString("BpListArthYes"), text)
+        Assert.Matches("128 +82 +64 +" & GetResourceString("BpListArthNo"), text)
+        Assert.Subset(words.Cast(Of Match)().Select(Function(m) m.Groups(3).Value).ToHashSet(), GetResourceString("BpListColTitle8").Split(" "c).ToHashSet())
+        For Each m As Match In words
+            Assert.InRange(CDbl(m.Groups(1).Value), 71.5, width - 72)
+            Assert.InRange(CDbl(m.Groups(2).Value), 72, width - 71.5)
+        Next
     End Sub
 
     ' The paper chosen in print setup is the one print screen prints on.
