@@ -491,6 +491,8 @@ Partial Public Class frmGraphMain
 
             'NO.3256 Start
             Me.Refresh()
+            ' The closed dialog's area is painted again before the capture copies the screen.
+            Application.DoEvents()
             Try
                 PrintForm(Me)
             Catch ex As Exception

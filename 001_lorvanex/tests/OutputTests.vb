@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Linq
 Imports System.Reflection
 Imports System.Text.RegularExpressions
@@ -254,6 +255,48 @@ Public Class OutputTests
         ' The window's picture, on landscape paper.
         Assert.Matches("image +" & frm.Width & " +" & frm.Height & " ", images)
         Assert.True(CDbl(size.Groups(1).Value) > CDbl(size.Groups(2).Value), size.Value)
+    End Sub
+
+    ' The picture print screen put on the page of the PDF, read back.
+    Private Function PrintedImage(ByVal pdf As String) As Bitmap
+        Dim prefix As String = Path.Combine(dir, Path.GetRandomFileName())
+        TestPrinter.Run("pdfimages", "-png " & pdf & " " & prefix)
+        File.Delete(pdf)
+        Return New Bitmap(prefix & "-000.png")
+    End Function
+
+    ' Print screen copies the window once the Print dialog is gone: where the dialog stood, the page
+    ' shows what a capture of the window alone (PrintForm, no dialog) shows.
+    <Fact>
+    Public Sub PrintScreenHoldsNothingOfThePrintDialog()
+        Dim frm As frmGraphMain = Open(1)
+        Dim area As Rectangle
+        Dim before() As String = Printed()
+        ' The dialog is drawn on the screen before OK is pressed, as a user sees it.
+        PressOk("Print", Sub(f)
+                             Dim origin As Point = frm.PointToScreen(Point.Empty)
+                             area = New Rectangle(f.Left - origin.X, f.Top - origin.Y, f.Width, f.Height)
+                             f.Refresh()
+                             Application.DoEvents()
+                         End Sub)
+        frm.MenuItem25.PerformClick()
+        Dim page As Bitmap = PrintedImage(NewPrint(before))
+        before = Printed()
+        Application.DoEvents()
+        frm.PrintForm(frm)
+        Dim alone As Bitmap = PrintedImage(NewPrint(before))
+
+        area.Intersect(New Rectangle(Point.Empty, alone.Size))
+        Assert.False(area.IsEmpty)
+        Dim differ As Integer = 0
+        For x As Integer = area.Left To area.Right - 1
+            For y As Integer = area.Top To area.Bottom - 1
+                If page.GetPixel(x, y) <> alone.GetPixel(x, y) Then differ = differ + 1
+            Next
+        Next
+        page.Dispose()
+        alone.Dispose()
+        Assert.Equal(0, differ)
     End Sub
 
 End Class
