@@ -246,20 +246,22 @@ Public Class BpGraphTests
         Assert.Equal("205", bp.lblBPY1.Text)
     End Sub
 
-    ' The application panel switches to the combined view, back to the BP view and to the
-    ' pedometer; its first icon closes the window for the user list, and the window opens on the
-    ' pedometer next time.
+    ' The sixth toolbar box opens the application panel, whose icons switch to the combined view,
+    ' back to the BP view and to the pedometer; its first icon closes the window for the user list,
+    ' and the window opens on the pedometer next time.
     <Fact>
     Public Sub ViewsSwitchAndReturnToTheUserList()
         Dim views As New List(Of String)
         Dim shown As Func(Of String) = Function() String.Join("", main.GraphPanel1.Controls.Cast(Of Form)().Select(Function(c) If(c.Visible, "1", "0")))
         For Each icon As Control In {main.btnAppIcon4, main.btnAppIcon2, main.btnAppIcon3}
             Click(main.btnIcon6)
+            Assert.True(icon.Visible)
             Click(icon)
             views.Add(shown())
         Next
         Assert.Equal({"001", "100", "010"}, views.ToArray())
         Click(main.btnIcon6)
+        Assert.True(main.btnAppIcon1.Visible)
         Click(main.btnAppIcon1)
         Dim list As Form = Application.OpenForms.OfType(Of frmUserManagement)().Single()
         list.Close()
