@@ -28,6 +28,15 @@ Public Class DataGridEx
         End If
     End Sub
 
+    ''' <summary>
+    ''' Drops the highlight of a listed row that has it, for the same reasons as Select.
+    ''' </summary>
+    Public Shadows Sub UnSelect(ByVal row As Integer)
+        If ListManager IsNot Nothing AndAlso row < ListManager.Count AndAlso IsSelected(row) Then
+            MyBase.UnSelect(row)
+        End If
+    End Sub
+
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False
         RaiseEvent CmdKeyEvent(keyData, cancel)

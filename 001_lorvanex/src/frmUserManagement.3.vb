@@ -516,9 +516,14 @@ Partial Public Class frmUserManagement
         Dim r As Integer
         Dim cnt As Integer
 
-        ' The stored selection is applied again on every paint, so the grid keeps showing these
-        ' rows as selected.
+        ' The stored selection is applied again on every paint, so the grid shows these rows, and
+        ' only these, as selected.
         If UserList.count <> 0 Then
+            For r = 0 To UserList.count - 1
+                If Array.IndexOf(selectrowid, r, 0, selectcount) < 0 Then
+                    gridUserList.UnSelect(r)
+                End If
+            Next
             For r = 0 To selectcount - 1
                 gridUserList.Select(selectrowid(r))
             Next

@@ -156,7 +156,8 @@ Public Class OutputTests
         Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
     End Sub
 
-    ' The user list exports the BP readings of the users highlighted in it, and of no other.
+    ' The user list exports the BP readings of the users highlighted in it (a click, then Ctrl+click),
+    ' and of no other.
     <Fact>
     Public Sub UserListCsvHoldsEachSelectedUsersReadings()
         modBpDB.SetDBuser(TestUsers.NewUser("Unseen"))
@@ -165,8 +166,12 @@ Public Class OutputTests
         main = frm
         frm.Show()
         Application.DoEvents()
+        Dim key As Keys = Keys.None
         For i As Integer = 0 To 2
-            If frm.gridUserList.Item(i, 1) <> "Unseen" Then frm.gridUserList.Select(i)
+            If frm.gridUserList.Item(i, 1) <> "Unseen" Then
+                UserManagementTests.ClickRow(frm, i, key)
+                key = Keys.Control
+            End If
         Next
         [When](Of frmUserCsvSelect)(Sub(f) f.btnOutData1.PerformClick())
         [When](Of frmUserCsvOutput)(Sub(f)

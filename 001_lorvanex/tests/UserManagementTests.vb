@@ -89,16 +89,21 @@ Public Class UserManagementTests
         table(Keys.ControlKey) = If(key = Keys.Control, &H80, 0)
     End Sub
 
-    ' A click on a row of the list as the grid takes it: it drops its own highlight and moves the
-    ' cursor there (to another column than before, so the cell changes), then the list's Paint
-    ' highlights the rows the list keeps selected.
-    Private Shared Sub ClickRow(ByVal frm As frmUserManagement, ByVal row As Integer, Optional ByVal key As Keys = Keys.None)
+    ' A mouse event raised on a control, as Windows Forms raises it for the pointer.
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
+    End Sub
+
+    ' A left click on a row of the list, pressed in the row's cell of another column than the cursor's
+    ' (so the cell changes), then the repaint in which the list highlights the rows it keeps selected.
+    Friend Shared Sub ClickRow(ByVal frm As frmUserManagement, ByVal row As Integer, Optional ByVal key As Keys = Keys.None)
         Dim g As DataGridEx = frm.gridUserList
-        For i As Integer = 0 To CType(g.DataSource, DataView).Count - 1
-            g.UnSelect(i)
-        Next
+        Dim cell As Drawing.Rectangle = g.GetCellBounds(row, 3 - g.CurrentCell.ColumnNumber Mod 2)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)
         Hold(key)
-        g.CurrentCell = New DataGridCell(row, 3 - g.CurrentCell.ColumnNumber Mod 2)
+        Raise(g, "OnMouseDown", press)
+        Raise(g, "OnClick", press)
+        Raise(g, "OnMouseUp", press)
         Hold(Keys.None)
         Application.DoEvents()
     End Sub
@@ -371,6 +376,21 @@ Public Class UserManagementTests
         frm.mnDelete.PerformClick()
         Assert.Equal("Password Confirmation for Bo", said(1))
         Assert.Equal("Al,Bo", Names(frm))
+    End Sub
+
+    ' After the list is read again, clicks on two rows leave the last one alone highlighted, and a
+    ' single highlighted user can be edited.
+    <Fact>
+    Public Sub AClickAfterAReloadHighlightsItsRowAlone()
+        Config(1, 0, 0)
+        TestUsers.NewUser("Al") : TestUsers.NewUser("Bo")
+        Dim frm As frmUserManagement = Open()
+        NewFormTests.ClickOn(frm.btnDisplayList)
+        Application.DoEvents()
+        ClickRow(frm, 0)
+        ClickRow(frm, 1)
+        Assert.Equal({False, True}, {frm.gridUserList.IsSelected(0), frm.gridUserList.IsSelected(1)})
+        Assert.True(frm.mnEdit.Enabled)
     End Sub
 
     <Fact>
