@@ -37,6 +37,23 @@ Public Class DataGridEx
         End If
     End Sub
 
+    ''' <summary>
+    ''' The cell under the cursor shows its column's TextBox, and Mono's TextBox takes both clicks of a
+    ''' double-click on it: the grid then gets the second press where it fell and its DoubleClick, as on
+    ''' a cell without the TextBox.
+    ''' </summary>
+    Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+        MyBase.OnControlAdded(e)
+        If TypeOf e.Control Is DataGridTextBox Then
+            AddHandler e.Control.MouseDoubleClick, AddressOf TextBox_MouseDoubleClick
+        End If
+    End Sub
+
+    Private Sub TextBox_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnMouseDown(New MouseEventArgs(e.Button, e.Clicks, sender.Left + e.X, sender.Top + e.Y, e.Delta))
+        OnDoubleClick(e)
+    End Sub
+
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False
         RaiseEvent CmdKeyEvent(keyData, cancel)

@@ -393,6 +393,27 @@ Public Class UserManagementTests
         Assert.True(frm.mnEdit.Enabled)
     End Sub
 
+    ' Once the list is read again, the cursor's cell shows its text box, which takes a double-click on
+    ' that row: the user's graph opens (through the view chooser) as for a double-click on the grid.
+    <Fact>
+    Public Sub DoubleClickOnARowOpensItsGraph()
+        Config(1, 0, 0)
+        TestUsers.NewUser("Al")
+        Dim frm As frmUserManagement = Open()
+        NewFormTests.ClickOn(frm.btnDisplayList)
+        Application.DoEvents()
+        Dim column As DataGridTextBoxColumn = frm.gridUserList.TableStyles(0).GridColumnStyles(frm.gridUserList.CurrentCell.ColumnNumber)
+        Dim box As TextBox = column.TextBox
+        Assert.True(box.Visible)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        Dim again As New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
+        Raise(box, "OnMouseDown", press) : Raise(box, "OnClick", press) : Raise(box, "OnMouseUp", press)
+        Raise(box, "OnMouseDown", again) : Raise(box, "OnDoubleClick", again) : Raise(box, "OnMouseDoubleClick", again) : Raise(box, "OnMouseUp", again)
+        Application.DoEvents()
+        Assert.True(frm.IsDisposed)
+        Assert.Single(Application.OpenForms.OfType(Of frmAppSelect)())
+    End Sub
+
     <Fact>
     Public Sub GraphWindowOpensThroughTheChooserOnceAndGoesBackToTheList()
         TestPrinter.Ready()
