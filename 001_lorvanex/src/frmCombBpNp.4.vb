@@ -14,6 +14,179 @@ Partial Public Class frmCombBpNp
 
 
     '-----------------------------------------------------------------------------------------------
+    '   グラフデータ血圧線描画
+    '
+    '   引数 : g : グラフィックインスタンス
+    '
+    '-----------------------------------------------------------------------------------------------
+    Private Sub BiDispBpGraphLine(ByVal g As System.Drawing.Graphics)
+        ' The twin of BiDispPulseGraphLine (same readings, columns, slots and time-zone filter),
+        ' each reading drawn as frmGraphBP draws it: a bar from the systolic to the diastolic
+        ' value, dotted when typed in by hand, the upper and the lower ends joined by gray lines.
+
+        Dim BaseDate As Date                    ' 基準日付
+        Dim GridBaseY As Integer                ' 基準グリッドY座標( pixel )
+        Dim BpMax As Integer                    ' グラフ最大値( mmHg )
+        Dim BpMin As Integer                    ' グラフ最小値( mmHg )
+        Dim BpRange As Single                   ' グラフの範囲( mmHg )
+
+        Dim PenAM As New Pen(Color.MediumTurquoise, 3)
+        Dim PenDM As New Pen(Color.Orange, 3)
+        Dim PenPM As New Pen(Color.BlueViolet, 3)
+        Dim PenPL As New Pen(Color.Plum, 3)
+        Dim PenVGR As New Pen(Color.Gray, 1)
+        Dim PenZone As Pen = Nothing
+
+        ' 接続線保存用 ( 行 : 罫線、列 : 0 朝、1 昼、2 晩 )
+        Dim X_(,) As Single                     ' 棒のX座標( pixel )
+        Dim TopY_(,) As Single                  ' 最高血圧のY座標( pixel )
+        Dim BtmY_(,) As Single                  ' 最低血圧のY座標( pixel )
+        Dim XP As Single                        ' 直前
+        Dim TopYP As Single
+        Dim BtmYP As Single
+        Dim XCur As Single                      ' 棒の描画位置( pixel )
+        Dim slot As Integer
+
+        ' lblBPY1 stands 5 px below the top of the picture box and each of the five steps down to
+        ' lblBPY6 is 14 px (rate). With labels 150 and 50 a step is 20 mmHg, so a systolic of 120 is
+        ' drawn at y = 5 + (150 - 120) * 14 / 20 = 26.
+        BpMax = CType(lblBPY1.Text, Integer)
+        BpMin = CType(lblBPY6.Text, Integer)
+        BpRange = (BpMax - BpMin) / 5
+
+        ReDim X_(93, 3)
+        ReDim TopY_(93, 3)
+        ReDim BtmY_(93, 3)
+
+        Dim itemwidth2 As Single                ' アイテム間隔の1/4
+        Dim itemwidth2x2 As Single              ' アイテム間隔の2/4
+        Dim itemwidth2x3 As Single              ' アイテム間隔の3/4
+        Dim linedist As Single                  ' 罫線間隔
+        Dim itemcount As Integer                ' アイテム数
+        Dim rate As Single                      ' グラフ高さ
+
+        GridBaseY = 5
+        rate = 14
+
+        ' 計測データがない場合は線が引かれない
+        If bppgw.bpalldatacnt = 0 Then
+            Exit Sub
+        End If
+
+        ' The bars are as wide as frmGraphBP draws them: 3 px, 2 px in the month.
+        Select Case BiGraphRangeFlg
+            Case 0
+                ' 週間
+                itemcount = 7
+                BaseDate = bppgw.bpcurDate.AddDays(-bppgw.bpcurDate.DayOfWeek)
+                BaseDate = BaseDate.AddDays(6)
+            Case 1
+                ' 月間
+                itemcount = DateTime.DaysInMonth(bppgw.bpcurDate.Year, bppgw.bpcurDate.Month)
+                BaseDate = CType(bppgw.bpcurDate.Year & "/" & bppgw.bpcurDate.Month & "/" & itemcount, Date)
+                PenAM.Width = 2
+                PenDM.Width = 2
+                PenPM.Width = 2
+                PenPL.Width = 2
+            Case 2
+                ' 年間
+                itemcount = 12
+                BaseDate = CType(bppgw.bpcurDate.Year & "/12/01", Date)
+        End Select
+
+        ' The pulse line's columns: 575 px from x = 578 leftwards.
+        linedist = (578 - 3) / itemcount
+        Dim temppoint As Single                 ' 罫線位置ワーク
+        temppoint = 578
+        itemwidth2 = linedist / 4
+        itemwidth2x2 = itemwidth2 * 2
+        itemwidth2x3 = itemwidth2 * 3
+        Dim tmpDate As Date
+
+        ' 罫線の分だけループ
+        Dim i As Integer
+        Dim col As Integer
+        For i = 0 To itemcount - 1
+
+            If BiGraphRangeFlg = 0 Or BiGraphRangeFlg = 1 Then
+                tmpDate = BaseDate.AddDays(-i)
+            ElseIf BiGraphRangeFlg = 2 Then
+                tmpDate = BaseDate.AddMonths(-i)
+            End If
+
+            ' データ数分ループしてデータ位置を決定
+            For col = 0 To bppgw.bpgraphDataCnt - 1
+                ' 計測データの終わり
+                If bpgrpData(col).display_date < tmpDate Then
+                    Exit For
+                End If
+
+                If bpgrpData(col).display_date = tmpDate Then
+                    slot = -1
+                    If bpgrpData(col).measure_type = 2 And (BiGraphTimeZoneFlg = 3 Or BiGraphTimeZoneFlg = 2) Then
+                        ' P
+                        PenZone = PenPM
+                        slot = 2
+                        XCur = temppoint - itemwidth2
+                    ElseIf bpgrpData(col).measure_type = 1 And (BiGraphTimeZoneFlg = 3 Or BiGraphTimeZoneFlg = 1) Then
+                        ' A
+                        PenZone = PenDM
+                        slot = 1
+                        XCur = temppoint - itemwidth2x2
+                    ElseIf bpgrpData(col).measure_type = 0 And (BiGraphTimeZoneFlg = 3 Or BiGraphTimeZoneFlg = 0) Then
+                        ' M
+                        PenZone = PenAM
+                        slot = 0
+                        XCur = temppoint - itemwidth2x3
+                    ElseIf bpgrpData(col).measure_type = 4 And BiGraphTimeZoneFlg = 4 Then
+                        ' T(代表頭部血圧) : 中央に描き、列0に保存する(脈と同じ)
+                        PenZone = PenPL
+                        slot = 0
+                        XCur = temppoint - itemwidth2x2
+                    End If
+
+                    If slot >= 0 Then
+                        ' 手入力は点線
+                        If bpgrpData(col).input_type = 0 Then
+                            PenZone.DashStyle = Drawing2D.DashStyle.Solid
+                        Else
+                            PenZone.DashStyle = Drawing2D.DashStyle.Dot
+                        End If
+                        X_(i, slot) = XCur
+                        TopY_(i, slot) = GridBaseY + (BpMax - bpgrpData(col).maxbp) * rate / BpRange
+                        BtmY_(i, slot) = GridBaseY + (BpMax - bpgrpData(col).minbp) * rate / BpRange
+                        g.DrawLine(PenZone, XCur, TopY_(i, slot), XCur, BtmY_(i, slot))
+                    End If
+                End If
+            Next col
+
+            temppoint = temppoint - linedist
+        Next i
+
+        ' As for the pulse: right to left, empty slots (X = 0) bridged.
+        XP = 0
+        For i = 0 To 92
+            For col = 0 To 3 - 1
+                If X_(i, 2 - col) <> 0 Then
+                    If XP <> 0 Then
+                        g.DrawLine(PenVGR, XP, TopYP, X_(i, 2 - col), TopY_(i, 2 - col))
+                        g.DrawLine(PenVGR, XP, BtmYP, X_(i, 2 - col), BtmY_(i, 2 - col))
+                    End If
+                    XP = X_(i, 2 - col)
+                    TopYP = TopY_(i, 2 - col)
+                    BtmYP = BtmY_(i, 2 - col)
+                End If
+            Next col
+        Next i
+
+        PenAM.Dispose()
+        PenDM.Dispose()
+        PenPM.Dispose()
+        PenPL.Dispose()
+        PenVGR.Dispose()
+
+    End Sub
+    '-----------------------------------------------------------------------------------------------
     '   グラフデータ点線描画
     '
     '   引数 : g : グラフィックインスタンス

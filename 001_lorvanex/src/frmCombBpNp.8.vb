@@ -124,6 +124,8 @@ Partial Public Class frmCombBpNp
 
     'PictureBoxの目盛表示
     Private Sub PictureBoxScale_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBoxScale.Paint
+        '血圧グラフの線描画
+        Call BiDispBpGraphLine(e.Graphics)
         '心拍数グラフの線描画
         Call BiDispPulseGraphLine(e.Graphics)
     End Sub

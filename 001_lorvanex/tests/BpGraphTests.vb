@@ -74,14 +74,16 @@ Public Class BpGraphTests
         Return pgw.bpcurDate
     End Function
 
-    ' Which of the morning, noon and evening colours the control paints ("MNE", "M--" ...).
-    Private Shared Function Zones(ByVal c As Control) As String
+    ' Which of the morning, noon and evening colours the control paints ("MNE", "M--" ...), in all
+    ' its rows or in rows top to bottom.
+    Friend Shared Function Zones(ByVal c As Control, Optional ByVal top As Integer = 0, Optional ByVal bottom As Integer = -1) As String
         Dim colors() As Integer = {Color.MediumTurquoise.ToArgb(), Color.Orange.ToArgb(), Color.BlueViolet.ToArgb()}
         Dim seen As String = "---"
         Using b As New Bitmap(c.Width, c.Height)
             c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+            If bottom < 0 Then bottom = b.Height - 1
             For x As Integer = 0 To b.Width - 1
-                For y As Integer = 0 To b.Height - 1
+                For y As Integer = top To bottom
                     Dim i As Integer = Array.IndexOf(colors, b.GetPixel(x, y).ToArgb())
                     If i >= 0 Then Mid(seen, i + 1, 1) = "MNE"(i)
                 Next

@@ -153,6 +153,22 @@ Public Class GraphFormTests
         Assert.Equal(LocalDateFormat(today.Year & "/01/01", "YMD") & " - " & LocalDateFormat(today.Year & "/12/31", "YMD"), bi.Controls.Find("lblMessage", True)(0).Text)
     End Sub
 
+    ' The combined view draws each reading as a bar from its systolic to its diastolic height on
+    ' the scale its BP labels show, in the colour of its time of day; a week without readings
+    ' leaves that area empty.
+    <Fact>
+    Public Sub CombinedViewDrawsTheReadingsOnTheBpScale()
+        Open(3)
+        Dim bi As frmCombBpNp = Child(Of frmCombBpNp)()
+        Dim y1 As Integer = bi.lblBPY1.Top + bi.lblBPY1.Height \ 2 - bi.PictureBoxScale.Top
+        Dim y6 As Integer = bi.lblBPY6.Top + bi.lblBPY6.Height \ 2 - bi.PictureBoxScale.Top
+        Dim at As Func(Of Integer, Integer) = Function(v) y1 + (CInt(bi.lblBPY1.Text) - v) * (y6 - y1) \ (CInt(bi.lblBPY1.Text) - CInt(bi.lblBPY6.Text))
+        ' 120/80, 130/85 and 140/90 all cross the heights of 120 to 90.
+        Assert.Equal("MNE", BpGraphTests.Zones(bi.PictureBoxScale, at(120), at(90)))
+        NewFormTests.ClickOn(bi.btnPre)
+        Assert.Equal("---", BpGraphTests.Zones(bi.PictureBoxScale, 0, y6))
+    End Sub
+
     Private WithEvents grid As DataGridEx
     Private cancelKey As Keys
     Private seenKeys As New List(Of Keys)
