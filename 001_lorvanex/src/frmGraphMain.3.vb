@@ -459,10 +459,14 @@ Partial Public Class frmGraphMain
         ",PED_LAST_TYPE = " & CStr(np_type) & _
         " WHERE USER_ID = " & CStr(np_user_id)
 
-        ' The results of both updates are not checked, and the form closes either way.
+        ' The results of both updates are not checked, and the form closes either way. The NP
+        ' period and type are written only when the NP view was shown in this window; until then
+        ' they are 0 and the stored ones stay.
         Call Db.openDB()
         rslt_first_view_start_upd = Db.execute(upd_sql)
-        rslt_first_view_np_upd = Db.execute(upd_np_sql)
+        If DispAlreadyNp <> 0 Then
+            rslt_first_view_np_upd = Db.execute(upd_np_sql)
+        End If
         Call Db.closeDB()
 
     End Sub

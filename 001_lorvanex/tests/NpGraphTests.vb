@@ -181,6 +181,27 @@ Public Class NpGraphTests
         Assert.Equal({2, 1}, {np.pgw.targetRange, np.pgw.targetGraph})
     End Sub
 
+    ' The pedometer's page and graph, stored as the window closes, are its "last viewed" start; a
+    ' session in the BP view, which never showed the pedometer, leaves them.
+    <Fact>
+    Public Sub LastViewedPageOutlivesASessionInTheBpView()
+        Dim conf As New sNPUserConf
+        conf.user_id = user
+        Dim closeWindow As Action = Sub()
+                                        main.Close()
+                                        Application.OpenForms.OfType(Of frmUserManagement)().Single().Close()
+                                        GetUserConf(conf)
+                                    End Sub
+        Dim np As frmGraphNP = Open(Of frmGraphNP)(2)
+        Click(np.btnRange4)
+        Click(np.btnGraph4)
+        closeWindow()
+        Assert.Equal({3, 3}, {conf.last_range, conf.last_graph})
+        Open(Of frmGraphBP)(1)
+        closeWindow()
+        Assert.Equal({3, 3}, {conf.last_range, conf.last_graph})
+    End Sub
+
     Private Shared Function CurDate(ByVal bi As frmCombBpNp) As Date
         Return CType(GraphFormTests.Field(bi, "bppgw"), sBpPgWork).bpcurDate
     End Function
