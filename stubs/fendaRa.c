@@ -20,7 +20,7 @@
  *   day DATE STEPS AEROBIC MINUTES KCAL DISTANCE FAT SERIAL
  *                          one walking day (distance in 1/100 km or mile, fat in 1/10 g); the lines
  *   steps N*24, aerobic N*24, worn N*24, event N*24   after it give its hours
- *   walkinfo SPEC1 SPEC2 HEIGHT WEIGHT STRIDE          sNpInfo
+ *   walkinfo SPEC1 SPEC2 HEIGHT WEIGHT STRIDE          sNpInfo (Occ_GetWalkingInfo, after the days' download)
  *   info FIELD VALUE       a setting of sBpInfo by field name (arrays as numbers); an upload
  *                          (Occ_SetBpInfo, Occ_StartInfoUpload) rewrites these lines in the file
  *
@@ -342,7 +342,7 @@ int Occ_GetMonthBpData(sBpSumData *p) { return sum(T_MONTH, p); }
 
 int Occ_GetBpInfo(void *p) { if (!(got & 1 << T_INFO)) return NG; memcpy(p, dev.info, 144); return OK; }
 int Occ_SetBpInfo(const void *p) { if (!opened) return NG; memcpy(upinfo, p, 144); hasup = 1; return OK; }
-int Occ_GetWalkingInfo(sNpInfo *p) { if (!(got & 1 << T_INFO)) return NG; *p = dev.walk; return OK; }
+int Occ_GetWalkingInfo(sNpInfo *p) { if (!(got & 1 << T_DATA)) return NG; *p = dev.walk; return OK; }
 int Occ_InitBpInfo(void *p) { memset(p, 0, 144); return OK; }
 int Occ_InitStrBpData(sBpData *p) { memset(p, 0, sizeof *p); return OK; }
 int Occ_InitStrNpData(sNpDay *p) { memset(p, 0, sizeof *p); return OK; }

@@ -1,7 +1,7 @@
 ''' <summary>
-''' Runs the download of the walking days from the opened pedometer and stores them into NPData
-''' for the user whose settings modNpDB read last (GetUserConf). OK when all are stored, Cancel
-''' when the user stopped it, Abort on a device error.
+''' Runs the download of the walking days from the opened pedometer and stores them into NPData,
+''' and its stride into PersonalConfNP, for the user whose settings modNpDB read last
+''' (GetUserConf). OK when all are stored, Cancel when the user stopped it, Abort on a device error.
 ''' </summary>
 Public Class frmProgressNp
 
@@ -16,6 +16,7 @@ Public Class frmProgressNp
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim st As Integer = fendaRa.Occ_GetStatus()
+        Dim info As sNpInfo
 
         If st = OCC_STATUS.E_BUSY Then
             ProgressBar1.Value = Math.Max(0, Math.Min(100, fendaRa.Occ_GetDownloadStatus()))
@@ -24,6 +25,10 @@ Public Class frmProgressNp
             EndDownload(DialogResult.Abort)
         Else
             StoreDays()
+            ' The pedometer's stride: the settings compute the distance target from it.
+            If fendaRa.Occ_GetWalkingInfo(info) = OCC_STATUS.OK Then
+                Call NpSetStride(info.stride)
+            End If
             EndDownload(DialogResult.OK)
         End If
     End Sub

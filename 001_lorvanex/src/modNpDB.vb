@@ -204,6 +204,13 @@ Module modNpDB
 		Db.closeDB()
 	End Sub
 
+	' Stores the pedometer's stride for the current user.
+	Public Sub NpSetStride(ByVal stride As Integer)
+		Db.openDB()
+		Db.execute("UPDATE PersonalConfNP SET STRIDE = ? WHERE USER_ID = ?", stride, npuser_id)
+		Db.closeDB()
+	End Sub
+
 	' Stores one day for the current user, replacing a stored day of the same date.
 	Public Sub NpRegistData(ByVal npday As sNpDay)
 		Dim cols As String = "USER_ID, REGIST_DATE, TOTAL_NS, TOTAL_SNS, TOTAL_TNS, TOTAL_CNS, TOTAL_DISTANCE, TOTAL_FATBURN"

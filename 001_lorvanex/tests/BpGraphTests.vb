@@ -42,7 +42,7 @@ Public Class BpGraphTests
     ' dialog keeps the click waiting until it closes). What act throws is thrown here. The dialog
     ' is disposed: the program leaves its dialogs to the finalizer, whose Dispose on Mono lays out
     ' the owner window, which the test has disposed by then.
-    Private Shared Sub Dialog(Of T As Form)(ByVal opener As Control, ByVal act As Action(Of T))
+    Friend Shared Sub Dialog(Of T As Form)(ByVal opener As Control, ByVal act As Action(Of T))
         Dim failure As Exception = Nothing
         Dim dlg As T = Nothing
         Dim timer As New Timer With {.Interval = 50}

@@ -193,6 +193,22 @@ Public Class DownloadTests
         Assert.Equal({Msg("NpDataReadConfirmMsg"), refuse, Msg("BiDataReadEndMsg")}, Download())
     End Sub
 
+    ' The pedometer's stride (its walking info) becomes the user's, from which the settings
+    ' compute the distance target of the steps target.
+    <Fact>
+    Public Sub NpDownloadGivesTheStrideToTheDistanceTarget()
+        Device("type np", "name TESTNP", "id N1", "walkinfo 0 0 170 65 700", "day 2024/05/01 8000 3000 30 250 520 150 1")
+        Open(2)
+        Assert.Equal({Msg("NpDataReadConfirmMsg"), Msg("BiCompletedMsg")}, Download())
+        Dim distance As String = ""
+        BpGraphTests.Dialog(Of frmNpConfig)(main.btnIcon3, Sub(f)
+                                                               f.txtSteps.Text = "8000"
+                                                               GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtSteps, {EventArgs.Empty})
+                                                               distance = f.lblDistance.Text
+                                                           End Sub)
+        Assert.Equal("8.84", distance)
+    End Sub
+
     <Fact>
     Public Sub NpDownloadTakesThePedometerFromItsUser()
         Dim conf As New sNPUserConf
