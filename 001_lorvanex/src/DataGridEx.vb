@@ -93,6 +93,19 @@ Public Class MyDataGridTextBoxColumn
         rows.Add(row)
     End Sub
 
+    ''' <summary>
+    ''' Writes the text box's text only while the box is shown. Mono marks its hidden box as typed
+    ''' in when a key's character reaches the box after the key (Tab) has moved the cursor on, and
+    ''' would write that old text into whichever row is current at the next move: after a save
+    ''' reloads the rows, into another reading.
+    ''' </summary>
+    Protected Overrides Function Commit(ByVal dataSource As CurrencyManager, ByVal rowNum As Integer) As Boolean
+        If Not TextBox.Visible Then
+            Return True
+        End If
+        Return MyBase.Commit(dataSource, rowNum)
+    End Function
+
     Protected Overloads Overrides Sub Paint(ByVal g As Graphics, ByVal bounds As Rectangle, ByVal source As CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As Brush, ByVal foreBrush As Brush, ByVal alignToRight As Boolean)
         If rows.Contains(rowNum) Then
             backBrush = Brushes.Honeydew
@@ -138,6 +151,9 @@ Public Class DataGridComboBoxColumn
 
     Public Sub New(ByVal dataSource As DataView, ByVal displayMember As String, ByVal valueMember As String)
         combo.DropDownStyle = ComboBoxStyle.DropDownList
+        ' A binding context of its own: Mono fills a list control from its DataSource only when it
+        ' has one as the DataSource is set, and gives none to a control added to a shown grid.
+        combo.BindingContext = New BindingContext
         combo.DataSource = dataSource
         combo.DisplayMember = displayMember
         combo.ValueMember = valueMember
