@@ -103,7 +103,7 @@ Partial Public Class frmBpListData
         Call modBpDB.BpGetIchiranData(bpgrpData, cnt)
         For i = 0 To cnt - 1
             dataTable1.Rows.Add(New Object() {LocalDateFormat(bpgrpData(i).measure_date.ToString("yyyy/MM/dd"), "YMD"), _
-                                              LocalTimeFormat(bpgrpData(i).measure_time.ToString("HH:mm:ss"), "HM"), _
+                                              LocalTimeFormat(bpgrpData(i).measure_time.ToString("HH:mm:ss"), "HMT"), _
                                               bpgrpData(i).maxbp, bpgrpData(i).minbp, bpgrpData(i).pulse, _
                                               GetResourceString(IIf(bpgrpData(i).arth_flg = 0, "BpListArthNo", "BpListArthYes"))})
         Next

@@ -414,7 +414,7 @@ Partial Public Class frmGraphBP
                 arth = libLocalize.GetResourceString("BpListArthYes")
             End If
             dataTable1.Rows.Add(New [Object]() {libLocalize.LocalDateFormat(bpgrpData(i).measure_date.ToString("yyyy/MM/dd"), "YMD"), _
-                                              libLocalize.LocalTimeFormat(bpgrpData(i).measure_time.ToString("HH:mm:ss"), "HM"), _
+                                              libLocalize.LocalTimeFormat(bpgrpData(i).measure_time.ToString("HH:mm:ss"), "HMT"), _
                                               bpgrpData(i).maxbp, bpgrpData(i).minbp, bpgrpData(i).pulse, arth})
         Next
         reccnt = dataTable1.Rows.Count
