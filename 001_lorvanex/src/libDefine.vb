@@ -79,9 +79,10 @@ Public Module libDefine
         MOUSE_DOWN = 2
         DISABLE = 3
         ''' <summary>
-        ''' The date-search bar (Label10) is live while it shows image 0; 3 is its disabled image.
+        ''' The image of a live date-search bar (Label10) when its Click arrives: MouseDown has set it
+        ''' to MOUSE_DOWN before. A disabled bar keeps image 3.
         ''' </summary>
-        RANGE_BAR = 0
+        RANGE_BAR = 2
     End Enum
 
     Public Structure sBP_MODEL_INFO
