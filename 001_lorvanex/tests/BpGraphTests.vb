@@ -34,8 +34,20 @@ Public Class BpGraphTests
 
     ' A click on a button, icon or label, and the repaint that follows it.
     Private Shared Sub Click(ByVal c As Control)
-        NewFormTests.ClickOn(c)
+        Press(c, New Point(c.Width \ 2, c.Height \ 2))
         Application.DoEvents()
+    End Sub
+
+    ' The left button pressed and let go at p on c: MouseDown, Click and MouseUp, in WinForms' order.
+    Private Shared Sub Press(ByVal c As Control, ByVal p As Point)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)
+        Raise(c, "OnMouseDown", e)
+        Raise(c, "OnClick", EventArgs.Empty)
+        Raise(c, "OnMouseUp", e)
+    End Sub
+
+    Private Shared Sub Raise(ByVal c As Control, ByVal handler As String, ByVal e As Object)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
     ' Clicks opener, whose dialog T is then driven by act and closed if act leaves it open (the
@@ -120,12 +132,15 @@ Public Class BpGraphTests
     <Fact>
     Public Sub DateLabelOpensTheListOfItsDayOrMonth()
         Dim listed As String = ""
-        Dim seen As Action(Of frmBpListData) = Sub(f) listed = CType(f.bpDataList.DataSource, DataView).Count & " " & f.PanelList.Visible
+        Dim seen As Action(Of frmBpListData) = Sub(f)
+                                                   Dim v As DataView = f.bpDataList.DataSource
+                                                   listed = v.Count & " " & f.PanelList.Visible & " " & v(v.Count - 1)(1)
+                                               End Sub
         Dialog(Label("lblWX" & (today.DayOfWeek + 1)), seen)
-        Assert.Equal("3 False", listed)
+        Assert.Equal("3 False 9:00 PM", listed)
         Click(bp.btnRange3)
         Dialog(Label("lblYX" & today.Month), seen)
-        Assert.Equal(If(today.AddDays(-7).Month = today.Month, 4, 3) & " True", listed)
+        Assert.Equal(If(today.AddDays(-7).Month = today.Month, 4, 3) & " True 9:00 PM", listed)
     End Sub
 
     ' The comment saved from a day's list marks that day in the week, and its mark opens it again.
@@ -151,13 +166,52 @@ Public Class BpGraphTests
         f.bpDataList.PreProcessMessage(Message.Create(IntPtr.Zero, &H100, New IntPtr(CInt(Keys.Home)), IntPtr.Zero))
     End Sub
 
+    ' A click on the AM/PM cell of the row, a click on the drop-down it shows, and a click on the
+    ' line of the list that opens (Mono's list box, which the drop-down keeps in listbox_ctrl,
+    ' takes the line under the mouse as the button comes up).
+    Private Shared Sub Choose(ByVal f As frmBpEditData, ByVal row As Integer, ByVal line As Integer)
+        Dim cell As Rectangle = f.bpDataList.GetCellBounds(row, 2)
+        Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+        Dim combo As ComboBox = f.bpDataList.Controls.OfType(Of ComboBox)().Single()
+        Press(combo, New Point(combo.Width - 5, combo.Height \ 2))
+        Assert.Equal({GetResourceString("BpStrAM"), GetResourceString("BpStrPM")}, combo.Items.Cast(Of Object)().Select(Function(i) combo.GetItemText(i)).ToArray())
+        Dim list As Control = GetType(ComboBox).GetField("listbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(combo)
+        Assert.True(list.Visible)
+        Raise(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, combo.ItemHeight * line + combo.ItemHeight \ 2 + 1, 0))
+    End Sub
+
+    ' Keys typed into the grid's cell being edited, as Mono hands them on: each key to the cell's
+    ' box, and where the box does not take the key first, the key and then its character to the
+    ' box's window (Tab is typed as vbTab).
+    Private Shared Sub Type(ByVal f As frmBpEditData, ByVal text As String)
+        For Each ch As Char In text
+            Dim col As DataGridColumnStyle = f.bpDataList.TableStyles(0).GridColumnStyles(f.bpDataList.CurrentCell.ColumnNumber)
+            Dim box As Control
+            If TypeOf col Is DataGridComboBoxColumn Then
+                box = f.bpDataList.Controls.OfType(Of ComboBox)().Single()
+            Else
+                box = CType(col, DataGridTextBoxColumn).TextBox
+            End If
+            Dim key As Integer = AscW(ch)
+            If ch = "/"c Then key = Keys.OemQuestion
+            If ch = ":"c Then key = Keys.OemSemicolon
+            Dim down As Message = Message.Create(box.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+            If Not box.PreProcessMessage(down) Then
+                Raise(box, "WndProc", down)
+                Dim typed As Message = Message.Create(box.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+                If Not box.PreProcessMessage(typed) Then Raise(box, "WndProc", typed)
+            End If
+            Application.DoEvents()
+        Next
+    End Sub
+
     ' The row of the grid that holds the reading typed in by hand.
     Private Shared Function ManualRow(ByVal f As frmBpEditData) As Integer
         Dim v As DataView = f.bpDataList.DataSource
         Return Enumerable.Range(0, v.Count).First(Function(i) CInt(v(i)(8)) = 1 And CInt(v(i)(7)) <> 0)
     End Function
 
-    ' The readings typed in by hand, as stored: "time systolic/diastolic/pulse".
+    ' The readings typed in by hand, as stored: "date time systolic/diastolic/pulse", split by ", ".
     Private Shared Function Stored() As String
         Dim db As New libDB
         Dim rs As Object
@@ -165,7 +219,8 @@ Public Class BpGraphTests
         db.openDB()
         rs = db.query("SELECT * FROM BPData WHERE INPUT_TYPE = 1")
         While Not db.nextDB(rs)
-            s &= CDate(db.result(rs, "MEASURE_TIME")).ToString("HH:mm") & " " & db.result(rs, "MAXBP") & "/" & db.result(rs, "MINBP") & "/" & db.result(rs, "PULSE")
+            If s <> "" Then s &= ", "
+            s &= GraphFormTests.Ymd(CDate(db.result(rs, "MEASURE_DATE"))) & " " & CDate(db.result(rs, "MEASURE_TIME")).ToString("HH:mm") & " " & db.result(rs, "MAXBP") & "/" & db.result(rs, "MINBP") & "/" & db.result(rs, "PULSE")
         End While
         db.closeDB()
         Return s
@@ -180,7 +235,7 @@ Public Class BpGraphTests
                                                 Dim row As Integer = CType(f.bpDataList.DataSource, DataView).Count - 1
                                                 Enter(f, row, 0, LocalDateFormat(GraphFormTests.Ymd(today), "YMD"))
                                                 Enter(f, row, 1, "7:30")
-                                                Enter(f, row, 2, 2)
+                                                Choose(f, row, 1)
                                                 Enter(f, row, 3, "125")
                                                 Enter(f, row, 4, "82")
                                                 Enter(f, row, 5, "66")
@@ -194,7 +249,27 @@ Public Class BpGraphTests
                                                 saved.Add(Stored())
                                                 NewFormTests.ClickOn(f.Label2)
                                             End Sub)
-        Assert.Equal({"19:30 125/82/66", "19:30 128/82/66", ""}, saved.ToArray())
+        Dim d As String = GraphFormTests.Ymd(today)
+        Assert.Equal({d & " 19:30 125/82/66", d & " 19:30 128/82/66", ""}, saved.ToArray())
+    End Sub
+
+    ' Two readings typed from the keyboard on the new-row line of the week's first day and of its
+    ' third, each saved, then the first one's pulse changed and saved: each keeps its own date.
+    <Fact>
+    Public Sub ManualEntryKeepsTheDateOfEachReading()
+        Dim first As Date = today.AddDays(-today.DayOfWeek)
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                Type(f, LocalDateFormat(GraphFormTests.Ymd(first), "YMD") & vbTab & "6:00" & vbTab & vbTab & "145" & vbTab & "95" & vbTab & "72")
+                                                Click(f.Label3)
+                                                Type(f, LocalDateFormat(GraphFormTests.Ymd(first.AddDays(2)), "YMD") & vbTab & "8:00" & vbTab & vbTab & "130" & vbTab & "85" & vbTab & "70")
+                                                Click(f.Label3)
+                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(ManualRow(f), 5)
+                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                Type(f, "75" & vbTab)
+                                                Click(f.Label3)
+                                                Click(f.Label2)
+                                            End Sub)
+        Assert.Equal(GraphFormTests.Ymd(first) & " 06:00 145/95/75, " & GraphFormTests.Ymd(first.AddDays(2)) & " 08:00 130/85/70", Stored())
     End Sub
 
     ' Refused with a message (the count of messages so far before the cell's value): a year before
@@ -231,8 +306,22 @@ Public Class BpGraphTests
         Assert.True(bp.PanelIchiran.Visible)
         Assert.Equal(4, CType(bp.bpDataList.DataSource, DataView).Count)
         Assert.Equal(GetResourceString("BpIchiran") & " " & LocalDateFormat(GraphFormTests.Ymd(from), "YMD") & " - " & LocalDateFormat(GraphFormTests.Ymd(today), "YMD"), bp.lblMessage.Text)
+        Assert.Equal("9:00 PM", CType(bp.bpDataList.DataSource, DataView)(3)(1))
         bp.bpDataList.CurrentCell = New DataGridCell(2, 1)
         Assert.Equal({False, False, True, False}, Enumerable.Range(0, 4).Select(Function(i) bp.bpDataList.IsSelected(i)).ToArray())
+    End Sub
+
+    ' The bar above a searched list opens the period dialog again; while it shows its disabled
+    ' image (3) it does nothing.
+    <Fact>
+    Public Sub DateSearchBarOpensThePeriodDialog()
+        Dim opened As Integer = 0
+        Dialog(Of frmBpDateSearch)(bp.btnRange5, Sub(f) f.btnOK.PerformClick())
+        Assert.True(bp.Label10.Visible)
+        Dialog(Of frmBpDateSearch)(bp.Label10, Sub(f) opened += 1)
+        bp.Label10.ImageIndex = 3
+        Dialog(Of frmBpDateSearch)(bp.Label10, Sub(f) opened += 1)
+        Assert.Equal(1, opened)
     End Sub
 
     ' A systolic target set in the settings widens the graph's scale to it (from 180 at the top).
