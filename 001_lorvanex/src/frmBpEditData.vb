@@ -1217,8 +1217,8 @@ Public Class frmBpEditData
                     bpDataList.CurrentCell = New DataGridCell(lret, bpDataList.CurrentCell.ColumnNumber)
                     Cancel = True
                 End If
-            ' Down moves to the next manual row, or from the last one to the row after it. A
-            ' result of 0 or -1 leaves the key to the grid.
+            ' Down moves to the next manual row. A result of 0 or -1, or the row after the last
+            ' one, leaves the key to the grid.
             Case Keys.Down
                 Dim lret As Integer
                 ' 次の行に移っていいか問い合わせをします。
@@ -1228,6 +1228,9 @@ Public Class frmBpEditData
                 Else
                     If lret = 0 Then
                         ' これは、最下行での下方向の矢印を表します。
+                    ElseIf lret = bpDataList.BindingContext(bpDataList.DataSource, bpDataList.DataMember).Count Then
+                        ' The grid moves only to a row it has: to the new-row line once the last row
+                        ' is typed in; in the empty new row the cursor stays.
                     Else
                         bpDataList.CurrentCell = New DataGridCell(lret, bpDataList.CurrentCell.ColumnNumber)
                         Cancel = True

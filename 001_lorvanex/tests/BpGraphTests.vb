@@ -294,6 +294,22 @@ Public Class BpGraphTests
         Assert.Equal({"1:", "2:", "2:300", "2:40", "2:120", "3:120"}, results.ToArray())
     End Sub
 
+    ' Down in the empty new-row line, the grid's last row, is taken and leaves the cursor there.
+    <Fact>
+    Public Sub ManualEntryDownOnTheLastRowStays()
+        Dim last As Integer, handled As Boolean
+        Dim before, after As DataGridCell
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                last = CType(f.bpDataList.DataSource, DataView).Count - 1
+                                                before = f.bpDataList.CurrentCell
+                                                handled = f.bpDataList.PreProcessMessage(Message.Create(IntPtr.Zero, &H100, New IntPtr(CInt(Keys.Down)), IntPtr.Zero))
+                                                after = f.bpDataList.CurrentCell
+                                            End Sub)
+        Assert.Equal(last, before.RowNumber)
+        Assert.True(handled)
+        Assert.Equal(before, after)
+    End Sub
+
     ' The search button asks for a period (here from a week ago to today) and lists its readings;
     ' the row of the list's cursor is selected.
     <Fact>
