@@ -85,6 +85,7 @@ Public Class frmBPCSVdataout
         Else
             Call subShowMessageBox(GetResourceString("ExportAbort"), 0, rw)
         End If
+        prg.Dispose()
     End Sub
 
     Private Sub btnOutputFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutputFolder.Click

@@ -271,6 +271,7 @@ Partial Public Class frmGraphBP
 
         ' The dialog is modal. Cancel leaves the data and graphs as they are.
         ret = form.ShowDialog()
+        form.Dispose()
 
         ' 再表示
         If ret = Windows.Forms.DialogResult.OK Then
@@ -535,6 +536,7 @@ Partial Public Class frmGraphBP
         Dim dret As System.Windows.Forms.DialogResult
 
         dret = form.ShowDialog()
+        form.Dispose()
         Dim parent As frmGraphMain
         Me.ParentForm.Refresh()
         Me.Refresh()

@@ -243,6 +243,7 @@ Partial Public Class frmGraphBP
             Dim DateChoiceBox As Form
             DateChoiceBox = New frmBpDateSearch
             Dim ret As System.Windows.Forms.DialogResult = DateChoiceBox.ShowDialog()
+            DateChoiceBox.Dispose()
 
             If ret = Windows.Forms.DialogResult.OK Then
                 'グラフ表示

@@ -566,23 +566,29 @@ Partial Public Class frmGraphMain
         If LastClick = System.Windows.Forms.MouseButtons.Right Then
             Exit Sub
         End If
-        Dim op_form As New frmBPCSVdataout
-        Dim exp_form As New frmCSVdataout
+        Dim op_form As frmBPCSVdataout
+        Dim exp_form As frmCSVdataout
 
         SetFormHaltFlg(True)
         ' OutPutFormat is a shared value that is set before the export dialog opens. This handler
         ' uses 1 and btnIcon5 uses 2.
         OutPutFormat = 1
         If sel_user_data.view_graph = 1 Then
+            op_form = New frmBPCSVdataout
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
+            op_form.Dispose()
         ElseIf sel_user_data.view_graph = 2 Then
             ' The pedometer view exports through its own dialog (NpMakeFile).
+            exp_form = New frmCSVdataout
             exp_form.SetUser(sel_user_data)
             exp_form.ShowDialog()
+            exp_form.Dispose()
         ElseIf sel_user_data.view_graph = 3 Then
+            op_form = New frmBPCSVdataout
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
+            op_form.Dispose()
         End If
         SetFormHaltFlg(False)
     End Sub
@@ -594,20 +600,26 @@ Partial Public Class frmGraphMain
         If LastClick = System.Windows.Forms.MouseButtons.Right Then
             Exit Sub
         End If
-        Dim op_form As New frmBPCSVdataout
-        Dim exp_form As New frmCSVdataout
+        Dim op_form As frmBPCSVdataout
+        Dim exp_form As frmCSVdataout
 
         OutPutFormat = 2
 
         If sel_user_data.view_graph = 1 Then
+            op_form = New frmBPCSVdataout
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
+            op_form.Dispose()
         ElseIf sel_user_data.view_graph = 2 Then
+            exp_form = New frmCSVdataout
             exp_form.SetUser(sel_user_data)
             exp_form.ShowDialog()
+            exp_form.Dispose()
         ElseIf sel_user_data.view_graph = 3 Then
+            op_form = New frmBPCSVdataout
             op_form.SetUser(sel_user_data)
             op_form.ShowDialog()
+            op_form.Dispose()
         End If
 
         SetFormHaltFlg(False)

@@ -53,6 +53,7 @@ Partial Public Class frmGraphMain
 			If bpuserconf.model_select_view_flg = 1 Or bpuserconf.bp_type = "" Or (BpModelInfo.user_cnt = 2 And bpuserconf.user_kbn = 2) Then
 				bpconffrm.SetTab(2)
 				res = bpconffrm.ShowDialog()
+				bpconffrm.Dispose()
 				Me.Refresh()
 				If res = System.Windows.Forms.DialogResult.Cancel Then
 					msg = GetResourceString("BiDataReadEndMsg")
@@ -133,7 +134,8 @@ Partial Public Class frmGraphMain
 		Me.Refresh()
 		'BPデータダウンロード準備
 		Call connectfrm.SetUser(sel_user_data)
-		res = connectfrm.ShowDialog()       '画面を表示するだけで削除しなくても大丈夫？
+		res = connectfrm.ShowDialog()
+		connectfrm.Dispose()
 		If res = Windows.Forms.DialogResult.Cancel Then
 
 			'メッセージ
@@ -232,6 +234,8 @@ LAB_BPDataErr:
 			End If
 		End If
 LAB_BpDataGetEnd:
+		prgfrm.Dispose()
+		wtfrm.Dispose()
 		Return ret
 
 
@@ -253,7 +257,8 @@ LAB_BpDataGetEnd:
 
 		Me.Refresh()
 		Call connectfrm.SetUser(sel_user_data)
-		res = connectfrm.ShowDialog()       '画面を表示するだけで削除しなくても大丈夫？
+		res = connectfrm.ShowDialog()
+		connectfrm.Dispose()
 		If res = Windows.Forms.DialogResult.Cancel Then
 
 			'メッセージ
@@ -306,6 +311,7 @@ LAB_BpDataGetEnd:
 				prgfrm.Owner = Me.Owner
 
 				res = prgfrm.ShowDialog()
+				prgfrm.Dispose()
 				OCC_End()
 				Me.Refresh()
 
@@ -357,6 +363,7 @@ LAB_NpDataGetEnd:
 		If sel_user_data.view_graph = 1 Then
 			Call bpconffrm.SetTab(opt, 0)
 			res = bpconffrm.ShowDialog()
+			bpconffrm.Dispose()
 			' BiLoadConf runs whether the dialog was confirmed or cancelled.
 			Call MDIChild3.BiLoadConf()
 			Me.Refresh()
@@ -364,6 +371,7 @@ LAB_NpDataGetEnd:
 			Call npconffrm.SetUser(sel_user_data)
 			Call npconffrm.SetTab((opt))
 			res = npconffrm.ShowDialog()
+			npconffrm.Dispose()
 			Call MDIChild3.BiLoadConf()
 
 			Me.Refresh()

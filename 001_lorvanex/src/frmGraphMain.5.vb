@@ -257,6 +257,7 @@ Partial Public Class frmGraphMain
         Dim newFrm As New frmVersion()
         ' Modal, so the main menu is blocked until the version window closes.
         newFrm.ShowDialog()
+        newFrm.Dispose()
     End Sub
 #End Region
 
@@ -308,6 +309,7 @@ Partial Public Class frmGraphMain
             '選択したファイル名
             frmImportProg.SetFileName(openFileDialog1.FileName)
             dlgImportResultCd = frmImportProg.ShowDialog()
+            frmImportProg.Dispose()
 
             '取り込み処理の結果、正常の場合
             If dlgImportResultCd = Windows.Forms.DialogResult.OK Then
@@ -376,6 +378,7 @@ Partial Public Class frmGraphMain
             newFrm.SetUser(sel_user_data)
             newFrm.ShowDialog()
         End If
+        newFrm.Dispose()
         SetFormHaltFlg(False)
     End Sub
 

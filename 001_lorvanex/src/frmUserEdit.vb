@@ -105,6 +105,7 @@ Public Class frmUserEdit
         frm.SetUser(sel_user_data)
 
         Dim rc As DialogResult = frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 

@@ -352,6 +352,7 @@ Partial Public Class frmUserManagement
         'ユーザー登録
         frm = New frmUserNew()
         ret = frm.ShowDialog()
+        frm.Dispose()
 
         If ret = System.Windows.Forms.DialogResult.OK Then
             cnt = SetUserList()
@@ -500,6 +501,7 @@ Partial Public Class frmUserManagement
         frm = New frmUserOption()
         frm.SetTab(tab)
         ret = frm.ShowDialog()
+        frm.Dispose()
 
         'DB内容の表示設定内容を再表示する。
         If ret = System.Windows.Forms.DialogResult.OK Then
@@ -634,7 +636,7 @@ Partial Public Class frmUserManagement
 
     'ユーザーを編集する
     Private Sub EditUser()
-        Dim frm As New frmUserEdit()
+        Dim frm As frmUserEdit
         Dim ret As Object
         Dim scrn_rowNo As Object
         Dim selonedata As libDefine.sUserData
@@ -646,8 +648,10 @@ Partial Public Class frmUserManagement
         If selonedata.user_id <> -1 Then
             If ConfirmPassword(GetSelectUserData()) = True Then
                 'ユーザー編集
+                frm = New frmUserEdit()
                 frm.SetUser(selonedata)
                 ret = frm.ShowDialog()
+                frm.Dispose()
 
                 If ret = System.Windows.Forms.DialogResult.OK Then
                     Call SetUserList()

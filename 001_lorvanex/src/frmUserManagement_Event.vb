@@ -397,6 +397,7 @@ Partial Public Class frmUserManagement
         Dim frmVersion As New frmVersion
 
         frmVersion.ShowDialog()
+        frmVersion.Dispose()
 
     End Sub
 
@@ -416,6 +417,7 @@ Partial Public Class frmUserManagement
 
             selectform.SetUser(udata)
             ret = selectform.ShowDialog()
+            selectform.Dispose()
 
             If ret = DialogResult.OK Then
                 Return True
@@ -692,8 +694,10 @@ Partial Public Class frmUserManagement
                 Dim output_user As String
 
                 ret_out_csvtype = csvList.ShowDialog()
+                csvList.Dispose()
                 If ret_out_csvtype = DialogResult.OK Then
                     ret_out_dir = userCsvOut.ShowDialog()
+                    userCsvOut.Dispose()
                     If ret_out_dir = DialogResult.OK Then
                         ' OutPutFileName is read after the output dialog. A name with no file part
                         ' aborts with a message.
@@ -718,6 +722,7 @@ Partial Public Class frmUserManagement
                             ' progress dialog.
                             Me.Refresh()
                             ret = csvPrg.ShowDialog()
+                            csvPrg.Dispose()
 
                             ' Only OK and Abort produce a message, and any other result ends
                             ' quietly.
@@ -777,6 +782,7 @@ Partial Public Class frmUserManagement
             impPrg.SetFileName(FileName, 0)
 
             ret = impPrg.ShowDialog()
+            impPrg.Dispose()
 
             If ret = DialogResult.OK Then
                 retStatus = 0
@@ -797,6 +803,7 @@ Partial Public Class frmUserManagement
             impPrg.SetFileName(FileName2, 1)
 
             ret = impPrg.ShowDialog()
+            impPrg.Dispose()
 
             If ret = DialogResult.OK Then
                 retStatus = 0

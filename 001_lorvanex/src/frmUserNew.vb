@@ -138,6 +138,7 @@ Public Class frmUserNew
         frmShowDialog.SetUser(sel_user_data)
 
         result = frmShowDialog.ShowDialog()
+        frmShowDialog.Dispose()
     End Sub
 
 #End Region

@@ -51,9 +51,7 @@ Public Class BpGraphTests
     End Sub
 
     ' Clicks opener, whose dialog T is then driven by act and closed if act leaves it open (the
-    ' dialog keeps the click waiting until it closes). What act throws is thrown here. The dialog
-    ' is disposed: the program leaves its dialogs to the finalizer, whose Dispose on Mono lays out
-    ' the owner window, which the test has disposed by then.
+    ' dialog keeps the click waiting until it closes). What act throws is thrown here.
     Friend Shared Sub Dialog(Of T As Form)(ByVal opener As Control, ByVal act As Action(Of T))
         Dim failure As Exception = Nothing
         Dim dlg As T = Nothing
@@ -72,7 +70,6 @@ Public Class BpGraphTests
         timer.Start()
         Click(opener)
         timer.Dispose()
-        If dlg IsNot Nothing Then dlg.Dispose()
         If failure IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, failure)
     End Sub
 

@@ -154,6 +154,12 @@ Public Class OutputTests
         Assert.Equal(4, lines.Length)
         Assert.Contains(",4321,1000,30,150,", lines(3))
         Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
+        ' The dialog is disposed once closed: left to Mono's finalizer, it would be disposed after
+        ' the graph window and end the program.
+        Assert.True(dialogs.Single().IsDisposed)
+        main.Dispose()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ' The user list exports the BP readings of the users highlighted in it (a click, then Ctrl+click),

@@ -307,6 +307,13 @@ Public Class UserManagementTests
         frm.mnEdit.PerformClick()
         Assert.Equal("The password is not correct.", said(6))
         Assert.Equal(1, Count("select * from PersonalInfo where USER_ID = ? and PASSWORD_CODE = ?", pat, ""))
+
+        ' Each of the program's dialogs is disposed once closed: left to Mono's finalizer, a dialog
+        ' is disposed after its owner window and that ends the program.
+        Assert.Empty(seen.Where(Function(f) f.GetType().Assembly Is frm.GetType().Assembly And Not f.IsDisposed))
+        frm.Close()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ' A user's rows in each table a delete empties.
