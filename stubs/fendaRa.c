@@ -22,7 +22,7 @@
  *   day DATE STEPS AEROBIC MINUTES KCAL DISTANCE FAT SERIAL
  *                          one walking day (distance in 1/100 km or mile, fat in 1/10 g); the lines
  *   steps N*24, aerobic N*24, worn N*24, event N*24   after it give its hours
- *   walkinfo SPEC1 SPEC2 HEIGHT WEIGHT STRIDE          sNpInfo
+ *   walkinfo SPEC1 SPEC2 HEIGHT WEIGHT STRIDE          sNpInfo (Occ_GetWalkingInfo, after the days' download)
  *
  * Protocol. Occ_GetDeviceInfo answers in any state. Occ_Init(mode), Occ_SetConnectDeviceName,
  * Occ_OpenDevice: 0 = open; E_TIMEOUT no device, E_FILE bad file, E_PRODUCT other type or name.
@@ -277,4 +277,4 @@ static int sum(int kind, sBpSumData *p)
 int Occ_GetWeekBpData(sBpSumData *p) { return sum(T_WEEK, p); }
 int Occ_GetMonthBpData(sBpSumData *p) { return sum(T_MONTH, p); }
 
-int Occ_GetWalkingInfo(sNpInfo *p) { if (!dev.np || !(got & 1 << T_DATA)) return NG; *p = dev.walk; return OK; }
+int Occ_GetWalkingInfo(sNpInfo *p) { if (!(got & 1 << T_DATA)) return NG; *p = dev.walk; return OK; }

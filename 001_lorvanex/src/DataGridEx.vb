@@ -28,6 +28,32 @@ Public Class DataGridEx
         End If
     End Sub
 
+    ''' <summary>
+    ''' Drops the highlight of a listed row that has it, for the same reasons as Select.
+    ''' </summary>
+    Public Shadows Sub UnSelect(ByVal row As Integer)
+        If ListManager IsNot Nothing AndAlso row < ListManager.Count AndAlso IsSelected(row) Then
+            MyBase.UnSelect(row)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The cell under the cursor shows its column's TextBox, and Mono's TextBox takes both clicks of a
+    ''' double-click on it: the grid then gets the second press where it fell and its DoubleClick, as on
+    ''' a cell without the TextBox.
+    ''' </summary>
+    Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
+        MyBase.OnControlAdded(e)
+        If TypeOf e.Control Is DataGridTextBox Then
+            AddHandler e.Control.MouseDoubleClick, AddressOf TextBox_MouseDoubleClick
+        End If
+    End Sub
+
+    Private Sub TextBox_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+        OnMouseDown(New MouseEventArgs(e.Button, e.Clicks, sender.Left + e.X, sender.Top + e.Y, e.Delta))
+        OnDoubleClick(e)
+    End Sub
+
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False
         RaiseEvent CmdKeyEvent(keyData, cancel)
@@ -93,6 +119,19 @@ Public Class MyDataGridTextBoxColumn
         rows.Add(row)
     End Sub
 
+    ''' <summary>
+    ''' Writes the text box's text only while the box is shown. Mono marks its hidden box as typed
+    ''' in when a key's character reaches the box after the key (Tab) has moved the cursor on, and
+    ''' would write that old text into whichever row is current at the next move: after a save
+    ''' reloads the rows, into another reading.
+    ''' </summary>
+    Protected Overrides Function Commit(ByVal dataSource As CurrencyManager, ByVal rowNum As Integer) As Boolean
+        If Not TextBox.Visible Then
+            Return True
+        End If
+        Return MyBase.Commit(dataSource, rowNum)
+    End Function
+
     Protected Overloads Overrides Sub Paint(ByVal g As Graphics, ByVal bounds As Rectangle, ByVal source As CurrencyManager, ByVal rowNum As Integer, ByVal backBrush As Brush, ByVal foreBrush As Brush, ByVal alignToRight As Boolean)
         If rows.Contains(rowNum) Then
             backBrush = Brushes.Honeydew
@@ -138,6 +177,9 @@ Public Class DataGridComboBoxColumn
 
     Public Sub New(ByVal dataSource As DataView, ByVal displayMember As String, ByVal valueMember As String)
         combo.DropDownStyle = ComboBoxStyle.DropDownList
+        ' A binding context of its own: Mono fills a list control from its DataSource only when it
+        ' has one as the DataSource is set, and gives none to a control added to a shown grid.
+        combo.BindingContext = New BindingContext
         combo.DataSource = dataSource
         combo.DisplayMember = displayMember
         combo.ValueMember = valueMember
