@@ -31,10 +31,8 @@ Public Class frmBPCSVdataout
         lblOutputFolder.Text = GetResourceString("BiSetCSVOutPutTitle3")
         btnCancel.Text = GetResourceString("BiCancelTitle")
         txtOutputFolder.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        ' BpMakeFile writes what the user's view shows: 1 BP, 2 pedometer, 3 both.
+        ' BpMakeFile writes what the user's view shows: 1 BP, 3 both.
         Select Case sel_user_data.view_graph
-            Case 2
-                txtOutPutFileName.Text = sel_user_data.user_name & "_NP"
             Case 3
                 txtOutPutFileName.Text = sel_user_data.user_name & "_BPNP"
             Case Else

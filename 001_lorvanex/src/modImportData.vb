@@ -9,16 +9,11 @@ Option Explicit On
 ''' </summary>
 Module modImportData
 
-	Dim parent_form As frmImportProgress
 	' 0 while no row has been read, 1 blood pressure, 2 pedometer (the titles ImportMes1 to 3).
 	Dim import_mode As Integer
 	Dim import_cnt As Integer
 	Dim cur_import_cnt As Integer
 	Dim abort_flg As Boolean
-
-	Public Sub ImportSetParentForm(ByVal frm As frmImportProgress)
-		parent_form = frm
-	End Sub
 
 	Public Sub ImportAbort()
 		abort_flg = True
