@@ -281,6 +281,7 @@ Partial Class frmBpConfig
         'cmbUserType
         '
         Me.cmbUserType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbUserType.Items.AddRange(New Object() {"User 1", "User 2"})
         Me.cmbUserType.Location = New System.Drawing.Point(170, 52)
         Me.cmbUserType.Name = "cmbUserType"
         Me.cmbUserType.Size = New System.Drawing.Size(120, 22)

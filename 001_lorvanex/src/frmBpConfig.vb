@@ -34,8 +34,6 @@ Public Class frmBpConfig
         txtBirth.Text = birth
         txtHeight.Text = height
         txtWeight.Text = weight
-        lblHeight.Text = lblHeight.Text & IIf(GetDistanceType() = libLocalize.DISTANCE_TYPE.MILE, " (in)", " (cm)")
-        lblWeight.Text = lblWeight.Text & IIf(GetWeightType() = libLocalize.WEIGHT_TYPE.LBS, " (lb)", " (kg)")
 
         ' The models offered are the stored one and the one connected now; another can be typed.
         If conf.bp_type <> "" Then
@@ -46,8 +44,6 @@ Public Class frmBpConfig
             cmbModel.Items.Add(device)
         End If
         cmbModel.Text = IIf(conf.bp_type = "", device, conf.bp_type)
-        cmbUserType.Items.Add("User 1")
-        cmbUserType.Items.Add("User 2")
         ' Slot 2 of a two-user model means no user chosen yet (frmGraphMain.DataDownload).
         cmbUserType.SelectedIndex = IIf(conf.user_kbn = 1, 1, 0)
         chkDialogView.Checked = (conf.model_select_view_flg = 1)

@@ -30,6 +30,7 @@ Partial Class frmBpConnectWait
         Me.lblMes.Name = "lblMes"
         Me.lblMes.Size = New System.Drawing.Size(368, 60)
         Me.lblMes.TabIndex = 0
+        Me.lblMes.Text = "Connect the device of "
         Me.lblMes.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'btnCancel

@@ -11,12 +11,7 @@ Public Class frmBpConnectWait
     End Sub
 
     Private Sub form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' view_graph 1 downloads from the blood-pressure monitor, 2 from the pedometer.
-        If sel_user_data.view_graph = 1 Then
-            lblMes.Text = "Connect the blood pressure monitor of " & sel_user_data.user_name & "."
-        Else
-            lblMes.Text = "Connect the pedometer of " & sel_user_data.user_name & "."
-        End If
+        lblMes.Text = lblMes.Text & sel_user_data.user_name
         btnCancel.Text = GetResourceString("BiCancelTitle")
         Timer1.Enabled = True
     End Sub

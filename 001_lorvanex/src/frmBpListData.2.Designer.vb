@@ -729,6 +729,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_PLS_Dev_Title.Name = "lbl_List_PLS_Dev_Title"
         Me.lbl_List_PLS_Dev_Title.Size = New System.Drawing.Size(70, 26)
         Me.lbl_List_PLS_Dev_Title.TabIndex = 17
+        Me.lbl_List_PLS_Dev_Title.Text = "SD"
         Me.lbl_List_PLS_Dev_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_PLS_Avg_Title
@@ -741,6 +742,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_PLS_Avg_Title.Name = "lbl_List_PLS_Avg_Title"
         Me.lbl_List_PLS_Avg_Title.Size = New System.Drawing.Size(60, 26)
         Me.lbl_List_PLS_Avg_Title.TabIndex = 16
+        Me.lbl_List_PLS_Avg_Title.Text = "Avg"
         Me.lbl_List_PLS_Avg_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_DIA_Dev_Title
@@ -753,6 +755,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_DIA_Dev_Title.Name = "lbl_List_DIA_Dev_Title"
         Me.lbl_List_DIA_Dev_Title.Size = New System.Drawing.Size(70, 26)
         Me.lbl_List_DIA_Dev_Title.TabIndex = 15
+        Me.lbl_List_DIA_Dev_Title.Text = "SD"
         Me.lbl_List_DIA_Dev_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_DIA_Avg_Title
@@ -765,6 +768,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_DIA_Avg_Title.Name = "lbl_List_DIA_Avg_Title"
         Me.lbl_List_DIA_Avg_Title.Size = New System.Drawing.Size(60, 26)
         Me.lbl_List_DIA_Avg_Title.TabIndex = 14
+        Me.lbl_List_DIA_Avg_Title.Text = "Avg"
         Me.lbl_List_DIA_Avg_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_DIA_Min_Title
@@ -777,6 +781,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_DIA_Min_Title.Name = "lbl_List_DIA_Min_Title"
         Me.lbl_List_DIA_Min_Title.Size = New System.Drawing.Size(42, 26)
         Me.lbl_List_DIA_Min_Title.TabIndex = 13
+        Me.lbl_List_DIA_Min_Title.Text = "Min"
         Me.lbl_List_DIA_Min_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_DIA_Max_Title
@@ -789,6 +794,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_DIA_Max_Title.Name = "lbl_List_DIA_Max_Title"
         Me.lbl_List_DIA_Max_Title.Size = New System.Drawing.Size(42, 26)
         Me.lbl_List_DIA_Max_Title.TabIndex = 12
+        Me.lbl_List_DIA_Max_Title.Text = "Max"
         Me.lbl_List_DIA_Max_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_PLS_Title
@@ -825,6 +831,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_SYS_Dev_Title.Name = "lbl_List_SYS_Dev_Title"
         Me.lbl_List_SYS_Dev_Title.Size = New System.Drawing.Size(70, 26)
         Me.lbl_List_SYS_Dev_Title.TabIndex = 9
+        Me.lbl_List_SYS_Dev_Title.Text = "SD"
         Me.lbl_List_SYS_Dev_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_SYS_Avg_Title
@@ -837,6 +844,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_SYS_Avg_Title.Name = "lbl_List_SYS_Avg_Title"
         Me.lbl_List_SYS_Avg_Title.Size = New System.Drawing.Size(60, 26)
         Me.lbl_List_SYS_Avg_Title.TabIndex = 8
+        Me.lbl_List_SYS_Avg_Title.Text = "Avg"
         Me.lbl_List_SYS_Avg_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_SYS_Min_Title
@@ -849,6 +857,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_SYS_Min_Title.Name = "lbl_List_SYS_Min_Title"
         Me.lbl_List_SYS_Min_Title.Size = New System.Drawing.Size(42, 26)
         Me.lbl_List_SYS_Min_Title.TabIndex = 7
+        Me.lbl_List_SYS_Min_Title.Text = "Min"
         Me.lbl_List_SYS_Min_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_SYS_Max_Title
@@ -861,6 +870,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_SYS_Max_Title.Name = "lbl_List_SYS_Max_Title"
         Me.lbl_List_SYS_Max_Title.Size = New System.Drawing.Size(42, 26)
         Me.lbl_List_SYS_Max_Title.TabIndex = 6
+        Me.lbl_List_SYS_Max_Title.Text = "Max"
         Me.lbl_List_SYS_Max_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_A_Title
@@ -873,6 +883,7 @@ Partial Public Class frmBpListData
         Me.lbl_List_A_Title.Name = "lbl_List_A_Title"
         Me.lbl_List_A_Title.Size = New System.Drawing.Size(66, 20)
         Me.lbl_List_A_Title.TabIndex = 5
+        Me.lbl_List_A_Title.Text = "Total"
         Me.lbl_List_A_Title.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lbl_List_E_Title

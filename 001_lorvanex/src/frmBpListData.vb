@@ -121,20 +121,9 @@ Partial Public Class frmBpListData
             lbl_List_SYS_Title.Text = GetResourceString("BpListColTitle3")
             lbl_List_DIA_Title.Text = GetResourceString("BpListColTitle4")
             lbl_List_PLS_Title.Text = GetResourceString("BpListColTitle5")
-            lbl_List_SYS_Max_Title.Text = "Max"
-            lbl_List_SYS_Min_Title.Text = "Min"
-            lbl_List_SYS_Avg_Title.Text = "Avg"
-            lbl_List_SYS_Dev_Title.Text = "SD"
-            lbl_List_DIA_Max_Title.Text = "Max"
-            lbl_List_DIA_Min_Title.Text = "Min"
-            lbl_List_DIA_Avg_Title.Text = "Avg"
-            lbl_List_DIA_Dev_Title.Text = "SD"
-            lbl_List_PLS_Avg_Title.Text = "Avg"
-            lbl_List_PLS_Dev_Title.Text = "SD"
-            lbl_List_M_Title.Text = "Morning"
-            lbl_List_D_Title.Text = "Daytime"
-            lbl_List_E_Title.Text = "Evening"
-            lbl_List_A_Title.Text = "Total"
+            lbl_List_M_Title.Text = GetResourceString("BpMEZone1")
+            lbl_List_D_Title.Text = GetResourceString("BpMEZone2")
+            lbl_List_E_Title.Text = GetResourceString("BpMEZone3")
             SetAveRow("M", avg.wake_bpmax_cnt, avg.wake_bpmax_high, avg.wake_bpmax_low, avg.wake_bpmax_avg, avg.wake_bpmax_dev, _
                       avg.wake_bpmin_high, avg.wake_bpmin_low, avg.wake_bpmin_avg, avg.wake_bpmin_dev, avg.wake_pulse_avg, avg.wake_pulse_dev)
             SetAveRow("D", avg.usual_bpmax_cnt, avg.usual_bpmax_high, avg.usual_bpmax_low, avg.usual_bpmax_avg, avg.usual_bpmax_dev, _

@@ -147,6 +147,7 @@ Partial Class frmUserOption
         'cmbSort1
         '
         Me.cmbSort1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSort1.Items.AddRange(New Object() {" (ascending)", " (ascending)", " (ascending)", " (ascending)", " (descending)", " (descending)", " (descending)", " (descending)"})
         Me.cmbSort1.Location = New System.Drawing.Point(140, 16)
         Me.cmbSort1.Name = "cmbSort1"
         Me.cmbSort1.Size = New System.Drawing.Size(220, 22)

@@ -27,7 +27,7 @@ Public Class frmUserOption
         ' (frmUserManagement_Event SetUserList).
         keys = New String() {GetResourceString("UmTitle1"), appConf.user_set_name1, appConf.user_set_name2, appConf.user_set_name3}
         For i = 0 To 7
-            cmbSort1.Items.Add(keys(i Mod 4) & IIf(i < 4, " (ascending)", " (descending)"))
+            cmbSort1.Items(i) = keys(i Mod 4) & cmbSort1.Items(i)
             cmbSort2.Items.Add(cmbSort1.Items(i))
         Next
         cmbSort1.SelectedIndex = appConf.user_sort1

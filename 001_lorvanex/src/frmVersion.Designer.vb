@@ -40,6 +40,7 @@ Partial Class frmVersion
         Me.lblVersion.Name = "lblVersion"
         Me.lblVersion.Size = New System.Drawing.Size(368, 20)
         Me.lblVersion.TabIndex = 1
+        Me.lblVersion.Text = "Version "
         Me.lblVersion.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'lblCopyright

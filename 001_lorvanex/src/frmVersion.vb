@@ -10,7 +10,7 @@ Public Class frmVersion
         Else
             lblTitle.Text = GetResourceString("AppTitle")
         End If
-        lblVersion.Text = "Version " & System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
+        lblVersion.Text = lblVersion.Text & System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
         lblCopyright.Text = VerCopyright
     End Sub
 
