@@ -36,10 +36,13 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Friend Sub Run(ByVal sql As String)
-            Using c As SqliteCommand = con.CreateCommand()
+            Dim c As SqliteCommand = con.CreateCommand()
+            Try
                 c.CommandText = sql
                 c.ExecuteNonQuery()
-            End Using
+            Finally
+                c.Dispose()
+            End Try
         End Sub
 
         Public Function CreateCommand() As OleDbCommand
@@ -103,15 +106,21 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteNonQuery() As Integer
-            Using c As SqliteCommand = Prepare()
+            Dim c As SqliteCommand = Prepare()
+            Try
                 Return c.ExecuteNonQuery()
-            End Using
+            Finally
+                c.Dispose()
+            End Try
         End Function
 
         Public Function ExecuteScalar() As Object
-            Using c As SqliteCommand = Prepare()
+            Dim c As SqliteCommand = Prepare()
+            Try
                 Return c.ExecuteScalar()
-            End Using
+            Finally
+                c.Dispose()
+            End Try
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
@@ -257,7 +266,8 @@ Namespace Global.System.Data.OleDb
         End Sub
         Public Overrides Function Final(ByVal contextData As Object) As Object
             Dim v As List(Of Double) = contextData
-            If v Is Nothing OrElse v.Count < 2 Then Return DBNull.Value
+            If v Is Nothing Then Return DBNull.Value
+            If v.Count < 2 Then Return DBNull.Value
             Dim avg As Double = v.Average()
             Return Math.Sqrt(v.Sum(Function(x) (x - avg) ^ 2) / (v.Count - 1))
         End Function
@@ -269,7 +279,7 @@ Namespace Global.System.Data.OleDb
     Friend Class JetLike
         Inherits SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
-            If IsDBNull(args(0)) OrElse IsDBNull(args(1)) Then Return DBNull.Value
+            If IsDBNull(args(0)) Or IsDBNull(args(1)) Then Return DBNull.Value
             Dim re As String = Regex.Replace(CStr(args(0)), "\[(!?)([^\]]*)\]|.",
                 Function(m)
                     If m.Value = "%" Then Return ".*"

@@ -25,9 +25,15 @@ Public Class frmBpConfig
         btnCancel.Text = GetResourceString("BiCancelTitle")
         Call modBpDB.BpGetConf(conf)
         ' Negative values mean no alert and no target line; they show as empty boxes.
-        txtMeGap.Text = IIf(conf.me_gap < 0, "", CStr(conf.me_gap))
-        txtTargetSys.Text = IIf(conf.max_sys < 0, "", CStr(conf.max_sys))
-        txtTargetDia.Text = IIf(conf.max_dia < 0, "", CStr(conf.max_dia))
+        If conf.me_gap >= 0 Then
+            txtMeGap.Text = CStr(conf.me_gap)
+        End If
+        If conf.max_sys >= 0 Then
+            txtTargetSys.Text = CStr(conf.max_sys)
+        End If
+        If conf.max_dia >= 0 Then
+            txtTargetDia.Text = CStr(conf.max_dia)
+        End If
 
         Call modBpDB.BpGetPersonalInfoTabSetValue(name, birth, height, weight)
         txtName.Text = name
@@ -43,14 +49,23 @@ Public Class frmBpConfig
         If device <> "" And device <> conf.bp_type Then
             cmbModel.Items.Add(device)
         End If
-        cmbModel.Text = IIf(conf.bp_type = "", device, conf.bp_type)
+        If conf.bp_type = "" Then
+            cmbModel.Text = device
+        Else
+            cmbModel.Text = conf.bp_type
+        End If
         ' Slot 2 of a two-user model means no user chosen yet (frmGraphMain.DataDownload).
-        cmbUserType.SelectedIndex = IIf(conf.user_kbn = 1, 1, 0)
+        If conf.user_kbn = 1 Then
+            cmbUserType.SelectedIndex = 1
+        Else
+            cmbUserType.SelectedIndex = 0
+        End If
         chkDialogView.Checked = (conf.model_select_view_flg = 1)
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim typeid As String = conf.bp_type_id
+        Dim flg As Integer = 0
 
         Call modBpDB.BpSetMESaTargetValue(TargetValue(txtMeGap.Text))
         Call modBpDB.BpSetTargetValue(TargetValue(txtTargetSys.Text), TargetValue(txtTargetDia.Text))
@@ -60,7 +75,10 @@ Public Class frmBpConfig
         If cmbModel.Text <> conf.bp_type Then
             typeid = ""
         End If
-        Call modBpDB.BpSetTypeSelectTabSetValue(cmbModel.Text, typeid, IIf(chkDialogView.Checked, 1, 0), cmbUserType.SelectedIndex)
+        If chkDialogView.Checked Then
+            flg = 1
+        End If
+        Call modBpDB.BpSetTypeSelectTabSetValue(cmbModel.Text, typeid, flg, cmbUserType.SelectedIndex)
 
         Me.DialogResult = DialogResult.OK
         Me.Close()

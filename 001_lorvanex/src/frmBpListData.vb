@@ -73,6 +73,7 @@ Partial Public Class frmBpListData
         Dim i As Integer
         Dim cnt As Integer
         Dim txt As String = ""
+        Dim arth As String
         Dim avg As sBpAveList
 
         If modBpDefine.BpSerchRangeFlg = 2 Then
@@ -102,10 +103,15 @@ Partial Public Class frmBpListData
 
         Call modBpDB.BpGetIchiranData(bpgrpData, cnt)
         For i = 0 To cnt - 1
+            If bpgrpData(i).arth_flg = 0 Then
+                arth = GetResourceString("BpListArthNo")
+            Else
+                arth = GetResourceString("BpListArthYes")
+            End If
             dataTable1.Rows.Add(New Object() {LocalDateFormat(bpgrpData(i).measure_date.ToString("yyyy/MM/dd"), "YMD"), _
                                               LocalTimeFormat(bpgrpData(i).measure_time.ToString("HH:mm:ss"), "HM"), _
                                               bpgrpData(i).maxbp, bpgrpData(i).minbp, bpgrpData(i).pulse, _
-                                              GetResourceString(IIf(bpgrpData(i).arth_flg = 0, "BpListArthNo", "BpListArthYes"))})
+                                              arth})
         Next
         dataTable1.DefaultView.AllowNew = False
         bpDataList.SetDataBinding(dataTable1.DefaultView, "")
@@ -154,7 +160,9 @@ Partial Public Class frmBpListData
         Dim i As Integer
 
         For i = 0 To names.Length - 1
-            PanelList.Controls("lbl_List_" & names(i).Replace("?", row)).Text = IIf(cnt = 0, "", CStr(values(i)))
+            If cnt <> 0 Then
+                PanelList.Controls("lbl_List_" & names(i).Replace("?", row)).Text = CStr(values(i))
+            End If
         Next
     End Sub
 

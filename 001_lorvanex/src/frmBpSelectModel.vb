@@ -16,13 +16,22 @@ Public Class frmBpSelectModel
         If device <> "" And device <> BpModelInfo.bp_name Then
             cmbModel.Items.Add(device)
         End If
-        cmbModel.Text = IIf(BpModelInfo.bp_name = "", device, BpModelInfo.bp_name)
+        If BpModelInfo.bp_name = "" Then
+            cmbModel.Text = device
+        Else
+            cmbModel.Text = BpModelInfo.bp_name
+        End If
         Call modBpDB.BpGetSelectDialogViewFlg(flg)
         chkDialogView.Checked = (flg = 1)
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Call modBpDB.BpSetSelectModelDialogViewValue(IIf(chkDialogView.Checked, 1, 0))
+        Dim flg As Integer = 0
+
+        If chkDialogView.Checked Then
+            flg = 1
+        End If
+        Call modBpDB.BpSetSelectModelDialogViewValue(flg)
         If cmbModel.Text <> BpModelInfo.bp_name Then
             Call modBpDB.GetBpModelInfo(cmbModel.Text, "", BpModelInfo)
         End If

@@ -22,18 +22,40 @@ Partial Public Class frmCombBpNp
         Dim i As Integer
 
         For i = 0 To 2
-            ranges(i).ImageIndex = IIf(i = BiGraphRangeFlg, libDefine.ICON_TYPE.MOUSE_DOWN, libDefine.ICON_TYPE.NORMAL)
-            ranges(i).Cursor = IIf(i = BiGraphRangeFlg, Cursors.Default, Cursors.Hand)
+            If i = BiGraphRangeFlg Then
+                ranges(i).ImageIndex = libDefine.ICON_TYPE.MOUSE_DOWN
+                ranges(i).Cursor = Cursors.Default
+            Else
+                ranges(i).ImageIndex = libDefine.ICON_TYPE.NORMAL
+                ranges(i).Cursor = Cursors.Hand
+            End If
         Next
         For i = 0 To 4
-            zones(i).ImageIndex = IIf(i = BiGraphTimeZoneFlg, 1, 0)
-            zones(i).Cursor = IIf(i = BiGraphTimeZoneFlg, Cursors.Default, Cursors.Hand)
+            If i = BiGraphTimeZoneFlg Then
+                zones(i).ImageIndex = 1
+                zones(i).Cursor = Cursors.Default
+            Else
+                zones(i).ImageIndex = 0
+                zones(i).Cursor = Cursors.Hand
+            End If
         Next
-        btnPre.ImageIndex = IIf(BiCheckPrevPoint() = 1, libDefine.ICON_TYPE.NORMAL, libDefine.ICON_TYPE.DISABLE)
-        btnNext.ImageIndex = IIf(BiCheckNextPoint() = 1, libDefine.ICON_TYPE.NORMAL, libDefine.ICON_TYPE.DISABLE)
+        If BiCheckPrevPoint() = 1 Then
+            btnPre.ImageIndex = libDefine.ICON_TYPE.NORMAL
+        Else
+            btnPre.ImageIndex = libDefine.ICON_TYPE.DISABLE
+        End If
+        If BiCheckNextPoint() = 1 Then
+            btnNext.ImageIndex = libDefine.ICON_TYPE.NORMAL
+        Else
+            btnNext.ImageIndex = libDefine.ICON_TYPE.DISABLE
+        End If
         btnMost.ImageIndex = btnNext.ImageIndex
         For Each btn As Label In New Label() {btnPre, btnNext, btnMost}
-            btn.Cursor = IIf(btn.ImageIndex = libDefine.ICON_TYPE.DISABLE, Cursors.Default, Cursors.Hand)
+            If btn.ImageIndex = libDefine.ICON_TYPE.DISABLE Then
+                btn.Cursor = Cursors.Default
+            Else
+                btn.Cursor = Cursors.Hand
+            End If
         Next
     End Sub
 
@@ -136,9 +158,11 @@ Partial Public Class frmCombBpNp
         Dim index, g As Integer
         Dim day As Date
         Dim keys() As String = {"NpMsgSteps2", "NpMsgStime2", "NpMsgCalorie2", "NpMsgDistance2", "NpMsgBurnedFat2"}
-        Dim units() As String = {"NpStepCntName", "NpMinutesName2", "NpCalName", IIf(libLocalize.GetDistanceType() = 1, "NpDistanceName", "NpDistanceName2"), "NpFatBurnName"}
+        Dim units() As String = {"NpStepCntName", "NpMinutesName2", "NpCalName", "NpDistanceName2", "NpFatBurnName"}
         Dim fmts() As String = {"{0:#,##0}", "{0:#,##0}", "{0:#,##0}", "{0:#,##0.00} ", "{0:#,##0.0}"}
         Dim vals() As Object
+        Dim datefmt As String = "YMD"
+        Dim title As String = "NpMsgTitle2"
 
         ' The hand cursor, set by Timer1_Tick inside targetRect, marks a click on the graph;
         ' mouseX and mouseY are the position of the last tick.
@@ -165,9 +189,16 @@ Partial Public Class frmCombBpNp
         vals = New Object() {grpData(index).walk, grpData(index).swalk_time, grpData(index).calory, grpData(index).distance / 100, grpData(index).fatburn / 10}
         Timer1.Enabled = False
         panelGraph.Cursor = Cursors.Default
-        MessageBox.Show(libLocalize.LocalDateFormat(day.ToString("yyyy/MM/dd"), IIf(BiGraphRangeFlg = 2, "YM", "YMD")) & vbCr & vbCr & _
+        If libLocalize.GetDistanceType() = 1 Then
+            units(3) = "NpDistanceName"
+        End If
+        If BiGraphRangeFlg = 2 Then
+            datefmt = "YM"
+            title = "NpMsgTitle3"
+        End If
+        MessageBox.Show(libLocalize.LocalDateFormat(day.ToString("yyyy/MM/dd"), datefmt) & vbCr & vbCr & _
                         GetResourceString(keys(g)) & ": " & String.Format(fmts(g), vals(g)) & GetResourceString(units(g)), _
-                        GetResourceString(IIf(BiGraphRangeFlg = 2, "NpMsgTitle3", "NpMsgTitle2")) & GetResourceString(keys(g)))
+                        GetResourceString(title) & GetResourceString(keys(g)))
         Timer1.Enabled = True
     End Sub
 

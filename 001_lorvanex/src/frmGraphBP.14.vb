@@ -442,12 +442,12 @@ Partial Public Class frmGraphBP
         End If
 
         ' コメントを保存したときは印を描き直す
-        Using form As New frmBpListData
-            If form.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Call BpRefreshGraph()
-                Call BpRefreshGraph2()
-            End If
-        End Using
+        Dim form As New frmBpListData
+        If form.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Call BpRefreshGraph()
+            Call BpRefreshGraph2()
+        End If
+        form.Dispose()
     End Sub
 
     '''
@@ -492,17 +492,17 @@ Partial Public Class frmGraphBP
         half = max / 2
 
         ' 棒の上端: 0～max/2 は y 200～112、max/2～max は y 112～20。棒は x 8～120 に16ドット間隔
-        Using pen As New Pen(colors(BpGraphTimeZoneFlg), 13)
-            For i = 0 To 7
-                cnt = BpHindoHighCnt(BpGraphTimeZoneFlg, i)
-                If cnt < half Then
-                    top = 112 + (half - cnt) * 88 / half
-                Else
-                    top = 20 + (max - cnt) * 92 / half
-                End If
-                e.Graphics.DrawLine(pen, 8 + i * 16, top, 8 + i * 16, 200)
-            Next
-        End Using
+        Dim pen As New Pen(colors(BpGraphTimeZoneFlg), 13)
+        For i = 0 To 7
+            cnt = BpHindoHighCnt(BpGraphTimeZoneFlg, i)
+            If cnt < half Then
+                top = 112 + (half - cnt) * 88 / half
+            Else
+                top = 20 + (max - cnt) * 92 / half
+            End If
+            e.Graphics.DrawLine(pen, 8 + i * 16, top, 8 + i * 16, 200)
+        Next
+        pen.Dispose()
     End Sub
 
     '''
@@ -555,7 +555,11 @@ Partial Public Class frmGraphBP
             Panel1.Controls("lbl_ME_" & rows(i) & "_Title").Text = libLocalize.GetResourceString("BpMEZone" & (i + 1))
             panelMe.Controls("lbl_MESa_X" & (i + 1)).Text = libLocalize.GetResourceString("BpMEZone" & (i + 1))
             For j = 0 To 2
-                Panel1.Controls("lbl_ME_" & rows(i) & "_" & items(j)).Text = IIf(ave(i, j) < 0, "", CStr(ave(i, j)))
+                If ave(i, j) < 0 Then
+                    Panel1.Controls("lbl_ME_" & rows(i) & "_" & items(j)).Text = ""
+                Else
+                    Panel1.Controls("lbl_ME_" & rows(i) & "_" & items(j)).Text = CStr(ave(i, j))
+                End If
             Next
         Next
 
@@ -583,20 +587,20 @@ Partial Public Class frmGraphBP
         Dim i As Integer
         Dim x, y, top, btm As Single
 
-        Using pen As New Pen(Color.Silver, 1)
-            For i = 0 To 5
-                g.DrawLine(pen, 3, 5 + 20 * i, 297, 5 + 20 * i)
-            Next
-            For i = 0 To 4
-                g.DrawLine(pen, 3, 121 + 20 * i, 297, 121 + 20 * i)
-            Next
-            pen.Color = Color.Black
-            g.DrawRectangle(pen, 3, 0, 294, 211)
-            g.DrawLine(pen, 100, 0, 100, 211)
-            g.DrawLine(pen, 200, 0, 200, 211)
-            pen.Width = 2
-            g.DrawLine(pen, 3, 116, 297, 116)
-        End Using
+        Dim pen As New Pen(Color.Silver, 1)
+        For i = 0 To 5
+            g.DrawLine(pen, 3, 5 + 20 * i, 297, 5 + 20 * i)
+        Next
+        For i = 0 To 4
+            g.DrawLine(pen, 3, 121 + 20 * i, 297, 121 + 20 * i)
+        Next
+        pen.Color = Color.Black
+        g.DrawRectangle(pen, 3, 0, 294, 211)
+        g.DrawLine(pen, 100, 0, 100, 211)
+        g.DrawLine(pen, 200, 0, 200, 211)
+        pen.Width = 2
+        g.DrawLine(pen, 3, 116, 297, 116)
+        pen.Dispose()
 
         If pgw.bpalldatacnt = 0 Or ave(0, 0) + ave(1, 0) + ave(2, 0) = -3 Then
             Exit Sub
@@ -626,10 +630,10 @@ Partial Public Class frmGraphBP
                 top = 5 + (bp1 - ave(i, 0)) * 100 / (bp1 - bp2)
                 btm = 5 + (bp1 - ave(i, 1)) * 100 / (bp1 - bp2)
                 y = 121 + (pls1 - ave(i, 2)) * 80 / (pls1 - pls2)
-                Using pen As New Pen(colors(i), 10)
-                    g.DrawLine(pen, x, top, x, btm)
-                    g.DrawLine(pen, x, y - 5, x, y + 5)
-                End Using
+                pen = New Pen(colors(i), 10)
+                g.DrawLine(pen, x, top, x, btm)
+                g.DrawLine(pen, x, y - 5, x, y + 5)
+                pen.Dispose()
             End If
         Next
     End Sub

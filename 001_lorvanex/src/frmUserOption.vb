@@ -44,7 +44,11 @@ Public Class frmUserOption
         appConf.user_set_name3 = txtSetName3.Text
         appConf.user_sort1 = cmbSort1.SelectedIndex
         appConf.user_sort2 = cmbSort2.SelectedIndex
-        appConf.user_list_view = IIf(chkListView.Checked, 0, 1)
+        If chkListView.Checked Then
+            appConf.user_list_view = 0
+        Else
+            appConf.user_list_view = 1
+        End If
 
         Db.openDB()
         Db.execute("UPDATE ConfigTbl SET USER_SET_NAME1 = ?, USER_SET_NAME2 = ?, USER_SET_NAME3 = ?, USER_SORT1 = ?, USER_SORT2 = ?, USER_LIST_VIEW = ? WHERE CONFIG_ID = 1", _

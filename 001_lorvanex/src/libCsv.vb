@@ -13,8 +13,13 @@ Module libCsv
 		Dim Db As New libDB
 		Dim rs As Object
 		Dim cnt As Long = 0
-		Dim tbl As String = IIf(mode = 1, "BPData", "NPData")
+		Dim tbl As String
 
+		If mode = 1 Then
+			tbl = "BPData"
+		Else
+			tbl = "NPData"
+		End If
 		Db.openDB()
 		For Each id As String In user_list.Split(","c)
 			rs = Db.query("SELECT COUNT(*) AS CNT FROM " & tbl & " WHERE USER_ID = ?", CInt(id))
@@ -32,6 +37,7 @@ Module libCsv
 		Dim udata As sUserData
 		Dim err_flg As Integer
 		Dim part() As Byte
+		Dim f As System.IO.FileStream
 		Dim tmp As String = System.IO.Path.GetTempFileName()
 
 		System.IO.File.WriteAllBytes(outputfilename, New Byte() {})
@@ -51,9 +57,9 @@ Module libCsv
 			Call modBpDB.SetDBuser(udata.user_id)
 			Call modBpDB.BpMakeFile(udata, tmp, err_flg, #1/1/1900#, #12/31/9999#)
 			part = System.IO.File.ReadAllBytes(tmp)
-			Using f As New System.IO.FileStream(outputfilename, System.IO.FileMode.Append)
-				f.Write(part, 0, part.Length)
-			End Using
+			f = New System.IO.FileStream(outputfilename, System.IO.FileMode.Append)
+			f.Write(part, 0, part.Length)
+			f.Close()
 		Next
 		System.IO.File.Delete(tmp)
 	End Sub

@@ -193,6 +193,7 @@ Partial Module modBpDB
         Dim y As Single = e.MarginBounds.Top
         Dim ttl() As String
         Dim vals() As String
+        Dim arth As String
         Dim colw As Single
         Dim rows As Integer
         Dim rs As Object
@@ -226,9 +227,14 @@ Partial Module modBpDB
         While Not Db.nextDB(rs)
             If n >= (page - 1) * rows And n < page * rows Then
                 If udata.view_graph = 1 Then
+                    If Db.result(rs, "ARTH_FLG") = "1" Then
+                        arth = "BpListArthYes"
+                    Else
+                        arth = "BpListArthNo"
+                    End If
                     vals = New String() {libLocalize.LocalDateFormat3(Db.result(rs, "MEASURE_DATE"), "YMD"), libLocalize.LocalTimeFormat(Db.result(rs, "MEASURE_TIME"), ""), _
                                          Db.result(rs, "MAXBP"), Db.result(rs, "MINBP"), Db.result(rs, "PULSE"), _
-                                         libLocalize.GetResourceString(IIf(Db.result(rs, "ARTH_FLG") = "1", "BpListArthYes", "BpListArthNo"))}
+                                         libLocalize.GetResourceString(arth)}
                 ElseIf udata.view_graph = 2 Then
                     vals = New String() {libLocalize.LocalDateFormat3(Db.result(rs, "REGIST_DATE"), "YMD"), Db.result(rs, "TOTAL_NS"), Db.result(rs, "TOTAL_SNS"), _
                                          Db.result(rs, "TOTAL_TNS"), Db.result(rs, "TOTAL_CNS"), Format(CSng(Db.result(rs, "TOTAL_DISTANCE")) / 100, "#0.00"), _

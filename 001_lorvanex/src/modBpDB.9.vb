@@ -194,7 +194,7 @@ Partial Module modBpDB
         Dim wret As Object
         Dim i As Integer
         Dim st, ed As Date
-        Dim d As Date
+        Dim d, last As Date
         Dim bpmax, bpmin, pulse, cnt As Integer
 
         BpInitMEDispGraph(wdg)
@@ -209,10 +209,12 @@ Partial Module modBpDB
         i = -1
         While Not Db.nextDB(wret)
             d = BpPeriodDate(Db.result(wret, "DISPLAY_KEY"), range)
-            If i < 0 OrElse wdg(i).target_date <> d Then
+            ' last starts as no period's date, so the first row opens period 0.
+            If d <> last Then
                 i = i + 1
                 wdg(i).target_date = d
                 wdg(i).input_type = 1
+                last = d
             End If
             bpmax = Db.result(wret, "BPMAX_SUM")
             bpmin = Db.result(wret, "BPMIN_SUM")

@@ -49,6 +49,7 @@ Module modImportData
 		Dim sdate As Date
 		Dim day As Date
 		Dim i, h As Integer
+		Dim is_date As Boolean
 
 		data_cnt = 0
 		import_mode = 0
@@ -73,11 +74,12 @@ Module modImportData
 				f = lines(i).Split(sep)
 				Try
 					day = libLocalize.ChangeDateFormat(f(0))
+					is_date = True
 				Catch ex As Exception
-					Continue For
+					is_date = False
 				End Try
 
-				If f.Length = 7 + 4 * 24 Then
+				If is_date And f.Length = 7 + 4 * 24 Then
 					import_mode = 2
 					npday.ndate = day.ToString("yyyy/MM/dd")
 					npday.nwalk = StringToInt(f(1))
@@ -97,7 +99,8 @@ Module modImportData
 						npday.eventflg(h) = StringToInt(f(79 + h))
 					Next
 					Call NpRegistData(npday)
-				ElseIf f.Length >= 14 Then
+					data_cnt = data_cnt + 1
+				ElseIf is_date And f.Length >= 14 Then
 					' The comment in the last column is not read.
 					import_mode = 1
 					bpdata.bp_date = day.ToString("yyyy/MM/dd")
@@ -105,9 +108,21 @@ Module modImportData
 					bpdata.sys = StringToInt(f(2))
 					bpdata.dia = StringToInt(f(3))
 					bpdata.pulse = StringToInt(f(4))
-					bpdata.fpulse_flg = IIf(f(5) = yes_text, 1, 0)
-					bpdata.move_flg = IIf(f(6) = yes_text, 1, 0)
-					bpdata.memo = IIf(f(7) = yes_text, 1, 0)
+					If f(5) = yes_text Then
+						bpdata.fpulse_flg = 1
+					Else
+						bpdata.fpulse_flg = 0
+					End If
+					If f(6) = yes_text Then
+						bpdata.move_flg = 1
+					Else
+						bpdata.move_flg = 0
+					End If
+					If f(7) = yes_text Then
+						bpdata.memo = 1
+					Else
+						bpdata.memo = 0
+					End If
 					bpdata.ms_setcnt = StringToInt(f(8))
 					bpdata.ms_cnt = StringToInt(f(9))
 					bpdata.ms_number = StringToInt(f(10))
@@ -128,10 +143,8 @@ Module modImportData
 					End If
 					Call BpMakeWsdate(weekly_data, bpdata)
 					Call BpMakeMsdate(monthly_data, bpdata)
-				Else
-					Continue For
+					data_cnt = data_cnt + 1
 				End If
-				data_cnt = data_cnt + 1
 			Next
 
 			' The weekly and monthly sums of the weeks and months read, built from BPData the way
