@@ -8,6 +8,7 @@ Option Explicit On
 ''' titles and the rows.
 ''' </summary>
 Module libCsv
+	'CSV output of the user list
 
 	Public Function muGetDataCnt(ByVal user_list As String, ByVal mode As Integer) As Long
 		Dim Db As New libDB

@@ -6,6 +6,7 @@ Option Explicit On
 ''' caller has opened and leaves closing (and so committing) to the caller.
 ''' </summary>
 Module libMasterTable
+	'Database access for the user table
 
 	' The USER_ID of the user with this name, or -1 when no user has it.
 	Public Function SearchUser(ByVal db As libDB, ByVal user_name As String) As Integer

@@ -8,6 +8,7 @@ Option Explicit On
 ''' column titles are passed over. Every row goes to the user given to ImportCSV.
 ''' </summary>
 Module modImportData
+	'CSV import
 
 	' 0 while no row has been read, 1 blood pressure, 2 pedometer (the titles ImportMes1 to 3).
 	Dim import_mode As Integer

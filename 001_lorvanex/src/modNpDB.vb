@@ -6,6 +6,7 @@ Option Explicit On
 ''' is limited to the user whose settings GetUserConf or GetNpConfigData read last.
 ''' </summary>
 Module modNpDB
+	'Database access for the pedometer data
 
 	Dim npuser_id As Integer
 	Dim Db As New libDB
