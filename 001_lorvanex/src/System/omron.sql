@@ -11,27 +11,27 @@ PRAGMA foreign_keys = OFF;
 
 -- ---------------------------------------------------------------- users
 CREATE TABLE PersonalInfo (
-    USER_ID          INTEGER PRIMARY KEY AUTOINCREMENT, -- 0 is reserved/hidden (list uses USER_ID <> 0); explicit ids allowed
-    SEI              TEXT COLLATE NOCASE NOT NULL DEFAULT '', -- user name (Text(255)?)
+    USER_ID          INTEGER PRIMARY KEY AUTOINCREMENT, -- the user's number; 0 is no user (the list reads USER_ID <> 0)
+    SEI              TEXT COLLATE NOCASE NOT NULL DEFAULT '', -- user name
     MEMO1            TEXT COLLATE NOCASE DEFAULT '',
     MEMO2            TEXT COLLATE NOCASE DEFAULT '',
-    PASSWORD_CODE    TEXT COLLATE NOCASE DEFAULT '',          -- plain text, max 16 chars in the UI
+    PASSWORD_CODE    TEXT COLLATE NOCASE DEFAULT '',          -- the password as typed; '' = none
     FIRST_VIEW_GRAPH INTEGER DEFAULT 0,  -- 0 = app-select dialog, 1 = BP, 2 = NP, 3 = BP+NP
-    USE_LANGUAGE     INTEGER DEFAULT 0,  -- read only by the code shown
-    BIRTH            INTEGER DEFAULT 0,  -- written via CStr(Integer), e.g. yyyymmdd
+    USE_LANGUAGE     INTEGER DEFAULT 0,  -- the user's language
+    BIRTH            INTEGER DEFAULT 0,  -- year of birth
     HEIGHT           INTEGER DEFAULT 0,
     WEIGHT           INTEGER DEFAULT 0
 );
 
 CREATE TABLE PersonalConfBP (
-    USER_ID             INTEGER PRIMARY KEY,   -- one row per user; every access is UPDATE/SELECT ... WHERE USER_ID=
+    USER_ID             INTEGER PRIMARY KEY,   -- one row per user
     BP_TYPE             TEXT COLLATE NOCASE DEFAULT '',  -- 'model' or 'model:id'
     BP_TYPE_DIALOG_VIEW INTEGER DEFAULT 0,
     USER_TYPE           INTEGER DEFAULT 0,     -- device user slot (user_kbn)
-    LAST_PROFILE        TEXT COLLATE NOCASE DEFAULT '',  -- written as quoted text '<world number>'
-    ME_GAP              REAL DEFAULT -1,       -- Single; negative = not set (frmCombBpNp.6.vb:424)
-    MAX_SYS             REAL DEFAULT -1,       -- Single; negative = not set (frmGraphBP.11.vb:478)
-    MAX_DIA             REAL DEFAULT -1
+    LAST_PROFILE        TEXT COLLATE NOCASE DEFAULT '',  -- region number of the monitor last downloaded from
+    ME_GAP              REAL DEFAULT -1,       -- morning/evening difference alert (mmHg); negative = none
+    MAX_SYS             REAL DEFAULT -1,       -- target systolic (mmHg); negative = none
+    MAX_DIA             REAL DEFAULT -1        -- target diastolic (mmHg); negative = none
 );
 
 CREATE TABLE PersonalConfNP (
@@ -45,7 +45,7 @@ CREATE TABLE PersonalConfNP (
     TARGET_SNS        INTEGER DEFAULT 0,   -- aerobic steps
     TARGET_TNS        INTEGER DEFAULT 0,   -- aerobic minutes
     TARGET_CNS        INTEGER DEFAULT 0,   -- kcal
-    TARGET_DISTANCE   INTEGER DEFAULT 0,   -- distance * 100 (written as CStr(CDbl(..)*100))
+    TARGET_DISTANCE   INTEGER DEFAULT 0,   -- distance * 100
     TARGET_FATBURN    INTEGER DEFAULT 0,   -- grams * 10
     STRIDE            INTEGER DEFAULT 0,   -- sNPUserConf.Stride
     CONNECT_MODEL     TEXT COLLATE NOCASE DEFAULT '',  -- the pedometer this user downloads from
@@ -53,7 +53,7 @@ CREATE TABLE PersonalConfNP (
 );
 
 CREATE TABLE ConfigTbl (
-    CONFIG_ID      INTEGER PRIMARY KEY,    -- only row 1 is used; inserted by ChkConfDB when missing
+    CONFIG_ID      INTEGER PRIMARY KEY,    -- only row 1 is used
     USER_SET_NAME1 TEXT COLLATE NOCASE DEFAULT '',
     USER_SET_NAME2 TEXT COLLATE NOCASE DEFAULT '',
     USER_SET_NAME3 TEXT COLLATE NOCASE DEFAULT '',
@@ -64,15 +64,15 @@ CREATE TABLE ConfigTbl (
 
 -- ---------------------------------------------------------------- blood pressure
 CREATE TABLE BPData (
-    MEASURE_ID     INTEGER PRIMARY KEY AUTOINCREMENT,  -- AutoNumber; new id found by before/after lookups
+    MEASURE_ID     INTEGER PRIMARY KEY AUTOINCREMENT,  -- AutoNumber
     USER_ID        INTEGER NOT NULL DEFAULT 0,
     MAXBP          INTEGER DEFAULT 0,      -- systolic
     MINBP          INTEGER DEFAULT 0,      -- diastolic
     PULSE          INTEGER DEFAULT 0,
-    MEASURE_DATE   DATETIME,               -- real date, 00:00:00
+    MEASURE_DATE   DATETIME,               -- day of the measurement, 00:00:00
     MEASURE_TIME   DATETIME,               -- time only: '1899-12-30 HH:mm:ss'
     INPUT_TYPE     INTEGER DEFAULT 0,      -- 0 device, 1 typed in
-    ARTH_FLG       INTEGER DEFAULT 0,      -- irregular heartbeat 0/1 (numeric, NOT Yes/No)
+    ARTH_FLG       INTEGER DEFAULT 0,      -- irregular heartbeat 0/1
     MEASURE_TYPE   INTEGER DEFAULT 0,      -- 0 morning, 1 day, 2 night (4 = total in reports)
     DISPLAY_DATE   DATETIME,               -- MEASURE_DATE shifted back a day before 04:00, 00:00:00
     DISPLAY_TIME   INTEGER DEFAULT 0,      -- HHMMSS, +240000 before 04:00
@@ -81,8 +81,8 @@ CREATE TABLE BPData (
     MES_SET_CNT    INTEGER DEFAULT 0,
     MEMO_FLG       INTEGER DEFAULT 0,
     MOVE_FLG       INTEGER DEFAULT 0,
-    MEASURE_NUMBER INTEGER DEFAULT 0,      -- device serial
-    OUT_FLG        INTEGER NOT NULL DEFAULT 0  -- never written; every graph query filters OUT_FLG = 0
+    MEASURE_NUMBER INTEGER DEFAULT 0,      -- the reading's number on the device
+    OUT_FLG        INTEGER NOT NULL DEFAULT 0  -- 0 = shown in the graphs
 );
 CREATE INDEX IX_BPData_User_Display ON BPData (USER_ID, DISPLAY_DATE);
 CREATE INDEX IX_BPData_User_Measure ON BPData (USER_ID, MEASURE_DATE, MEASURE_TIME);
@@ -108,7 +108,7 @@ CREATE TABLE WeeklyBPData (
     TOTAL_PULSE_SUM   INTEGER DEFAULT 0,
     TOTAL_MEASURE_CNT INTEGER DEFAULT 0,
     INPUT_TYPE        INTEGER DEFAULT 0,   -- 0 = device summary, 1 = computed from BPData
-    MEASURE_NUMBER    INTEGER DEFAULT 0    -- serial, extended by 65536 blocks
+    MEASURE_NUMBER    INTEGER DEFAULT 0    -- the device's serial of the week sum, counted on past its wrap at 65536
 );
 CREATE INDEX IX_WeeklyBPData_User_Week ON WeeklyBPData (USER_ID, WEEK_DATE);
 
@@ -142,7 +142,7 @@ CREATE TABLE CommentTbl (
     USER_ID      INTEGER NOT NULL DEFAULT 0,
     COMMENT_DATE INTEGER NOT NULL DEFAULT 0,  -- yyyymmdd (KBN 2) or yyyymm (KBN 1)
     COMMENT_KBN  INTEGER NOT NULL DEFAULT 0,  -- 1 = month comment, 2 = day comment
-    COMMENT      TEXT                         -- Memo (UI allows 65535 chars)
+    COMMENT      TEXT                         -- the comment text
 );
 CREATE INDEX IX_CommentTbl_Key ON CommentTbl (USER_ID, COMMENT_KBN, COMMENT_DATE);
 
@@ -183,7 +183,6 @@ CREATE TABLE NPData (
 );
 CREATE INDEX IX_NPData_User_Date ON NPData (USER_ID, REGIST_DATE);
 
--- Only "delete from DrugTbl where USER_ID = n" exists in the code; no other column is known.
 CREATE TABLE DrugTbl (
     USER_ID INTEGER NOT NULL DEFAULT 0
 );
