@@ -17,7 +17,7 @@ Public Class CsvTests
     Private Const BpCols As String = "MAXBP, MINBP, PULSE, MEASURE_DATE, MEASURE_TIME, INPUT_TYPE, ARTH_FLG, MEASURE_TYPE, DISPLAY_DATE, DISPLAY_TIME, MES_NO, MES_CNT, MES_SET_CNT, MEMO_FLG, MOVE_FLG, MEASURE_NUMBER"
 
     ' The columns of a user's rows, one line a row.
-    Private Shared Function Rows(ByVal sql As String, ByVal cols As String, ByVal user_id As Integer) As String
+    Friend Shared Function Rows(ByVal sql As String, ByVal cols As String, ByVal user_id As Integer) As String
         Dim db As New libDB
         Dim s As New List(Of String)
         db.openDB()
@@ -60,31 +60,6 @@ Public Class CsvTests
         Assert.Equal(Rows(sql, BpCols, a) & vbLf & Rows(sql, BpCols, c), Rows(sql, BpCols, b))
         ' The weekly sums of the two weeks read are built as for a monitor that keeps none.
         Assert.Equal("2" & vbLf & "1", Rows("SELECT * FROM WeeklyBPData WHERE USER_ID = ? ORDER BY WEEK_DATE", "TOTAL_MEASURE_CNT", b))
-    End Sub
-
-    <Fact>
-    Public Sub NpDaysComeBackIntoAnotherUserThroughTheImportDialog()
-        Dim conf As New sNPUserConf
-        conf.user_id = TestUsers.NewUser("csv np a")
-        GetUserConf(conf)
-        NpRegistData(NpDataTests.NpDay("2024/06/01", 8123, 2100, 31, 250, 567, 123, 6, 1200, 300, 23, 15, 0))
-        NpRegistData(NpDataTests.NpDay("2024/06/03", 10, 0, 0, 1, 1, 0))
-        Dim a As Integer = conf.user_id
-        Dim b As Integer = TestUsers.NewUser("csv np b")
-
-        modBpDefine.OutPutFormat = 1
-        muMakeBpCSV(file, CStr(a), 2)
-        ' As the user list runs it: the dialog runs ImportCSV on its worker thread.
-        Dim frm As New frmImportProgress
-        frm.SetUserID(b)
-        frm.SetFileName(file, 1)
-        Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.ShowDialog())
-        Dim cols As String = "REGIST_DATE, TOTAL_NS, TOTAL_SNS, TOTAL_TNS, TOTAL_CNS, TOTAL_DISTANCE, TOTAL_FATBURN"
-        For h As Integer = 0 To 23
-            cols &= ", NS" & h & ", SNS" & h & ", EQUIP" & h & ", EVENT" & h
-        Next
-        Const sql As String = "SELECT * FROM NPData WHERE USER_ID = ? ORDER BY REGIST_DATE"
-        Assert.Equal(Rows(sql, cols, a), Rows(sql, cols, b))
     End Sub
 
     ' tp 1 ("one row per item") turns the table of NpMakeFile's CSV: each column becomes a row.

@@ -2,6 +2,29 @@ Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 
+' The program's own database is System\omron.mdb in the tests' folder; FreshDb makes it anew from
+' the schema beside it. Other tests set other languages; these work in US formats (M/dd/yyyy,
+' 12-hour, ",").
+Friend Module TestUsers
+    Friend Sub FreshDb()
+        File.Delete(Path.Combine(System.Windows.Forms.Application.StartupPath, "System", "omron.mdb"))
+        libLocalize.InitLanguage(1)
+    End Sub
+
+    Friend Function NewUser(ByVal name As String, Optional ByVal memo1 As String = "m1", Optional ByVal pass As String = "") As Integer
+        Dim db As New libDB
+        Dim udata As libDefine.sUserData
+        udata.user_name = name
+        udata.memo1 = memo1
+        udata.memo2 = "m2"
+        udata.pass = pass
+        db.openDB()
+        Dim id As Integer = AddUserInfo(db, udata)
+        db.closeDB()
+        Return id
+    End Function
+End Module
+
 ' The user list window (frmUserManagement) and the dialogs it opens, driven through its menus,
 ' buttons and keys as a user runs them, on the program's database (TestUsers).
 Public Class UserManagementTests
@@ -226,12 +249,15 @@ Public Class UserManagementTests
                    d.txtUserName.Text = "AnnLee"
                    d.btnOK.PerformClick()
                    state = "open " & d.Visible
-                   d.btnCancel.PerformClick()
+                   ' A name that only begins as another does is no duplicate.
+                   d.txtUserName.Text = "Ann"
+                   d.btnOK.PerformClick()
                End Sub, Reply(DialogResult.OK))
         frm.mnAdd.PerformClick()
         Assert.Equal("open True", state)
         Assert.Equal("AnnLee is already registered.    ", said.Last())
         Assert.Equal(1, Count("select * from PersonalInfo where SEI = ?", "AnnLee"))
+        Assert.Equal("AnnLee,Ann", Names(frm))
     End Sub
 
     <Fact>
@@ -328,7 +354,7 @@ Public Class UserManagementTests
         db.closeDB()
         conf.user_id = id
         GetUserConf(conf)
-        NpRegistData(NpDataTests.NpDay("2024/03/05", 5000, 1000, 20, 100, 300, 40))
+        NpRegistData(NpDataTests.NpDay("2024/03/05", 5000, 1000, 20, 100, 567, 123, 7, 1200, 300))
         Return id
     End Function
 
@@ -405,17 +431,22 @@ Public Class UserManagementTests
         Config(0, 1, 0)
         TestUsers.NewUser("Al", "2") : TestUsers.NewUser("Bo", "3") : TestUsers.NewUser("Cy", "1")
         Dim frm As frmUserManagement = Open()
+        Dim sort As String = ""
         Answer(Sub(f)
                    Dim o As frmUserOption = f
+                   sort = o.cmbSort1.Items(6)
                    o.txtSetName1.Text = "Patient"
+                   o.txtSetName2.Text = "Doctor's ward"
                    o.cmbSort1.SelectedIndex = 6
+                   o.chkListView.Checked = False
                    o.btnOK.PerformClick()
                End Sub)
         frm.MenuItem5.PerformClick()
+        Assert.Equal("Memo 1 (descending)", sort)
         Assert.Equal("Bo,Al,Cy", Names(frm))
         Assert.Equal("Patient", frm.gridUserList.TableStyles(0).GridColumnStyles(1).HeaderText)
         Assert.Equal("Patient", frm.lblSearchUser.Text)
-        Assert.Equal(1, Count("select * from ConfigTbl where USER_SET_NAME1 = ? and USER_SORT1 = ?", "Patient", 6))
+        Assert.Equal(1, Count("select * from ConfigTbl where USER_SET_NAME1 = ? and USER_SET_NAME2 = ? and USER_SORT1 = ? and USER_LIST_VIEW = ?", "Patient", "Doctor's ward", 6, 1))
         ' Cancel changes nothing.
         Answer(Sub(f)
                    CType(f, frmUserOption).cmbSort1.SelectedIndex = 0
@@ -484,6 +515,12 @@ Public Class UserManagementTests
         Assert.Equal("The import is complete.", said.Last())
         Assert.Equal("1 0 0 1 1 1 1 1 1", Rows(cy))
         Assert.Equal("0 0 0 0 0 1 1 1 0", Rows(bo))
+        ' The pedometer day comes back in every column.
+        Dim cols As String = "REGIST_DATE, TOTAL_NS, TOTAL_SNS, TOTAL_TNS, TOTAL_CNS, TOTAL_DISTANCE, TOTAL_FATBURN"
+        For h As Integer = 0 To 23
+            cols &= ", NS" & h & ", SNS" & h & ", EQUIP" & h & ", EVENT" & h
+        Next
+        Assert.Equal(CsvTests.Rows("SELECT * FROM NPData WHERE USER_ID = ?", cols, al), CsvTests.Rows("SELECT * FROM NPData WHERE USER_ID = ?", cols, cy))
         Assert.Equal(2, frm.gridUserList.CurrentRowIndex)
     End Sub
 
