@@ -247,14 +247,16 @@ Public Class BpDataTests
         Dim u As New sUserData
         u.view_graph = 1
         u.user_name = "A"
-        Using bmp As New Bitmap(800, 400), g As Graphics = Graphics.FromImage(bmp)
-            ' Room for the headings and about four lines: the six March readings take two pages.
-            Dim margin As New Rectangle(10, 10, 700, CInt(g.MeasureString("X", New Font(FontFamily.GenericSansSerif, 9)).Height * 10))
-            Dim e As New System.Drawing.Printing.PrintPageEventArgs(g, margin, New Rectangle(0, 0, 800, 400), Nothing)
-            modBpDB.BpPrintReport(u, #3/1/2024#, #3/31/2024#, e, 1)
-            Assert.True(e.HasMorePages)
-            modBpDB.BpPrintReport(u, #3/1/2024#, #3/31/2024#, e, 2)
-            Assert.False(e.HasMorePages)
-        End Using
+        Dim bmp As New Bitmap(800, 400)
+        Dim g As Graphics = Graphics.FromImage(bmp)
+        ' Room for the headings and about four lines: the six March readings take two pages.
+        Dim margin As New Rectangle(10, 10, 700, CInt(g.MeasureString("X", New Font(FontFamily.GenericSansSerif, 9)).Height * 10))
+        Dim e As New System.Drawing.Printing.PrintPageEventArgs(g, margin, New Rectangle(0, 0, 800, 400), Nothing)
+        modBpDB.BpPrintReport(u, #3/1/2024#, #3/31/2024#, e, 1)
+        Assert.True(e.HasMorePages)
+        modBpDB.BpPrintReport(u, #3/1/2024#, #3/31/2024#, e, 2)
+        Assert.False(e.HasMorePages)
+        g.Dispose()
+        bmp.Dispose()
     End Sub
 End Class

@@ -78,15 +78,15 @@ Public Class BpGraphTests
     Private Shared Function Zones(ByVal c As Control) As String
         Dim colors() As Integer = {Color.MediumTurquoise.ToArgb(), Color.Orange.ToArgb(), Color.BlueViolet.ToArgb()}
         Dim seen As String = "---"
-        Using b As New Bitmap(c.Width, c.Height)
-            c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
-            For x As Integer = 0 To b.Width - 1
-                For y As Integer = 0 To b.Height - 1
-                    Dim i As Integer = Array.IndexOf(colors, b.GetPixel(x, y).ToArgb())
-                    If i >= 0 Then Mid(seen, i + 1, 1) = "MNE"(i)
-                Next
+        Dim b As New Bitmap(c.Width, c.Height)
+        c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+        For x As Integer = 0 To b.Width - 1
+            For y As Integer = 0 To b.Height - 1
+                Dim i As Integer = Array.IndexOf(colors, b.GetPixel(x, y).ToArgb())
+                If i >= 0 Then Mid(seen, i + 1, 1) = "MNE"(i)
             Next
-        End Using
+        Next
+        b.Dispose()
         Return seen
     End Function
 

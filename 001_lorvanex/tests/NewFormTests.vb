@@ -72,13 +72,13 @@ Public Class NewFormTests
         frm.Close()
         Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
 
-        Using frm2 As New frmBpListData
-            frm2.Show()
-            Assert.Equal("Walked 'far'", frm2.txtComment.Text)
-            ' An emptied comment is deleted.
-            frm2.txtComment.Text = ""
-            ClickOn(frm2.lblSave)
-        End Using
+        Dim frm2 As New frmBpListData
+        frm2.Show()
+        Assert.Equal("Walked 'far'", frm2.txtComment.Text)
+        ' An emptied comment is deleted.
+        frm2.txtComment.Text = ""
+        ClickOn(frm2.lblSave)
+        frm2.Dispose()
         Dim txt As String = "", flg As Integer
         modBpDB.BpGetIchiranComment(txt, flg)
         Assert.Equal(0, flg)

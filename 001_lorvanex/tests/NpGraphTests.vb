@@ -149,7 +149,8 @@ Public Class NpGraphTests
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim dlg As frmNpConfig = Application.OpenForms.OfType(Of frmNpConfig)().FirstOrDefault()
-                               If dlg Is Nothing OrElse Not dlg.Visible Then Return
+                               If dlg Is Nothing Then Return
+                               If Not dlg.Visible Then Return
                                t.Stop()
                                seen = dlg.radioRange4.Checked & " " & dlg.radioGraph3.Checked
                                GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg.txtSteps, New Object() {typed})
