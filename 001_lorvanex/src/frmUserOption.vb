@@ -27,7 +27,7 @@ Public Class frmUserOption
         ' (frmUserManagement_Event SetUserList).
         keys = New String() {GetResourceString("UmTitle1"), appConf.user_set_name1, appConf.user_set_name2, appConf.user_set_name3}
         For i = 0 To 7
-            cmbSort1.Items.Add(keys(i Mod 4) & IIf(i < 4, " (ascending)", " (descending)"))
+            cmbSort1.Items(i) = keys(i Mod 4) & cmbSort1.Items(i)
             cmbSort2.Items.Add(cmbSort1.Items(i))
         Next
         cmbSort1.SelectedIndex = appConf.user_sort1
@@ -44,7 +44,11 @@ Public Class frmUserOption
         appConf.user_set_name3 = txtSetName3.Text
         appConf.user_sort1 = cmbSort1.SelectedIndex
         appConf.user_sort2 = cmbSort2.SelectedIndex
-        appConf.user_list_view = IIf(chkListView.Checked, 0, 1)
+        If chkListView.Checked Then
+            appConf.user_list_view = 0
+        Else
+            appConf.user_list_view = 1
+        End If
 
         Db.openDB()
         Db.execute("UPDATE ConfigTbl SET USER_SET_NAME1 = ?, USER_SET_NAME2 = ?, USER_SET_NAME3 = ?, USER_SORT1 = ?, USER_SORT2 = ?, USER_LIST_VIEW = ? WHERE CONFIG_ID = 1", _
