@@ -50,7 +50,7 @@ Partial Class frmBpConnectWait
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.btnCancel
-        Me.ClientSize = New System.Drawing.Size(400, 128)
+        Me.ClientSize = New System.Drawing.Size(400, 140)
         Me.ControlBox = False
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.lblMes)
