@@ -54,6 +54,38 @@ Public Class DataGridEx
         OnDoubleClick(e)
     End Sub
 
+    ''' <summary>
+    ''' Draws the grid again once the form has taken the new current cell. Mono's grid paints while it
+    ''' moves the cursor, before CurrentCellChanged, when the user list still keeps its old selection.
+    ''' </summary>
+    Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
+        MyBase.OnCurrentCellChanged(e)
+        Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' The second press of a double-click drops the rows' highlight in Mono's grid; the paint in which
+    ''' the user list highlights them again comes first, as on Windows.
+    ''' </summary>
+    Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+        Update()
+        MyBase.OnDoubleClick(e)
+    End Sub
+
+    ''' <summary>
+    ''' Ends the edit with every column's edit box or drop-down hidden. Mono hides only the box of the
+    ''' current cell, which it has already moved to the first cell when a list read again was emptied,
+    ''' and no drop-down: the grid would keep showing the old value over the new rows.
+    ''' </summary>
+    Protected Overrides Sub CancelEditing()
+        MyBase.CancelEditing()
+        For Each c As Control In Controls
+            If TypeOf c Is TextBox Or TypeOf c Is ComboBox Then
+                c.Visible = False
+            End If
+        Next
+    End Sub
+
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False
         RaiseEvent CmdKeyEvent(keyData, cancel)

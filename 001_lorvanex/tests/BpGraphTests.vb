@@ -252,6 +252,33 @@ Public Class BpGraphTests
         Assert.Equal({d & " 19:30 125/82/66", d & " 19:30 128/82/66", ""}, saved.ToArray())
     End Sub
 
+    ' In an empty week, two readings typed and saved; AM/PM of the second chosen with the mouse
+    ' and saved at once; then the first deleted (its date cleared) and saved. The rows read again
+    ' show no drop-down or box of old values over them.
+    <Fact>
+    Public Sub ManualEntryShowsTheStoredRowsAfterASave()
+        Dim first As Date = today.AddDays(-14 - today.DayOfWeek)
+        Dim stale As String = Nothing
+        Click(bp.btnPre)
+        Click(bp.btnPre)
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                Type(f, LocalDateFormat(GraphFormTests.Ymd(first), "YMD") & vbTab & "6:00" & vbTab & vbTab & "120" & vbTab & "80" & vbTab & "60")
+                                                Click(f.Label3)
+                                                Type(f, LocalDateFormat(GraphFormTests.Ymd(first.AddDays(1)), "YMD") & vbTab & "8:00" & vbTab & vbTab & "130" & vbTab & "85" & vbTab & "65")
+                                                Click(f.Label3)
+                                                Choose(f, 1, 1)
+                                                Click(f.Label3)
+                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(0, 0)
+                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                Type(f, vbBack)
+                                                Click(f.Label3)
+                                                stale = UserManagementTests.StaleEdits(f.bpDataList)
+                                                Click(f.Label2)
+                                            End Sub)
+        Assert.Equal(GraphFormTests.Ymd(first.AddDays(1)) & " 20:00 130/85/65", Stored())
+        Assert.Equal("", stale)
+    End Sub
+
     ' Two readings typed from the keyboard on the new-row line of the week's first day and of its
     ' third, each saved, then the first one's pulse changed and saved: each keeps its own date.
     <Fact>

@@ -112,8 +112,8 @@ Public Class UserManagementTests
         table(Keys.ControlKey) = If(key = Keys.Control, &H80, 0)
     End Sub
 
-    ' A mouse event raised on a control, as Windows Forms raises it for the pointer.
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
+    ' A mouse event (or a window message) raised on a control, as Windows Forms raises it.
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As Object)
         GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
 
@@ -395,6 +395,27 @@ Public Class UserManagementTests
         Assert.Equal(full, Rows(cy))
     End Sub
 
+    ' A search into a shorter list highlights the user the cursor stands on, and Delete counts and
+    ' deletes that user alone.
+    <Fact>
+    Public Sub ASearchHighlightsTheUserThatDeleteRemoves()
+        Config(1, 0, 0)
+        For Each n As String In {"Al", "Bo", "Cy", "Di", "Ed", "Zed", "Zoe"}
+            TestUsers.NewUser(n)
+        Next
+        Dim frm As frmUserManagement = Open()
+        ClickRow(frm, 6)
+        frm.txtUserName.Text = "Z"
+        NewFormTests.ClickOn(frm.btnStartSearch)
+        Application.DoEvents()
+        Assert.Equal({True, False}, {frm.gridUserList.IsSelected(0), frm.gridUserList.IsSelected(1)})
+        Answer(Reply(DialogResult.Yes))
+        frm.mnDelete.PerformClick()
+        Assert.Equal("The selected 1 user(s) will be deleted with all their data." & vbCr & "Are you sure?", said.Single())
+        Assert.Equal("Zoe", Names(frm))
+        Assert.Equal(6, Count("select * from PersonalInfo"))
+    End Sub
+
     ' Ctrl+clicks can leave the cursor on one row and the highlight on another: the password asked
     ' for is the one of the row that would be deleted.
     <Fact>
@@ -445,6 +466,75 @@ Public Class UserManagementTests
         Application.DoEvents()
         Assert.True(frm.IsDisposed)
         Assert.Single(Application.OpenForms.OfType(Of frmAppSelect)())
+    End Sub
+
+    ' A double-click where a user points on a cell of a row of any column: each press goes to the
+    ' control shown there (the grid or its cell's text box), the list repainting between the clicks.
+    <Fact>
+    Public Sub DoubleClickOnANameOpensItsGraph()
+        Config(1, 0, 0)
+        TestUsers.NewUser("Al") : TestUsers.NewUser("Bo")
+        Dim frm As frmUserManagement = Open()
+        Dim g As DataGridEx = frm.gridUserList
+        Dim cell As Drawing.Rectangle = g.GetCellBounds(1, 1)
+        Dim p As New Drawing.Point(cell.X + 5, cell.Y + 5)
+        For clicks As Integer = 1 To 2
+            Dim c As Control = g
+            Dim e As New MouseEventArgs(MouseButtons.Left, clicks, p.X, p.Y, 0)
+            For Each box As Control In g.Controls
+                If box.Visible And box.Bounds.Contains(p) Then
+                    c = box
+                    e = New MouseEventArgs(MouseButtons.Left, clicks, p.X - box.Left, p.Y - box.Top, 0)
+                End If
+            Next
+            Raise(c, "OnMouseDown", e)
+            If clicks = 1 Then
+                Raise(c, "OnClick", e)
+            Else
+                Raise(c, "OnDoubleClick", e) : Raise(c, "OnMouseDoubleClick", e)
+            End If
+            Raise(c, "OnMouseUp", e)
+            Application.DoEvents()
+        Next
+        Assert.True(frm.IsDisposed)
+        Assert.Single(Application.OpenForms.OfType(Of frmAppSelect)())
+    End Sub
+
+    ' Each edit box or drop-down a grid shows, as "shown=value of the cell under it", where the two differ.
+    Friend Shared Function StaleEdits(ByVal g As DataGrid) As String
+        Dim s As String = ""
+        For Each c As Control In g.Controls
+            If c.Visible And (TypeOf c Is TextBox Or TypeOf c Is ComboBox) Then
+                Dim hit As DataGrid.HitTestInfo = g.HitTest(c.Left + 1, c.Top + 1)
+                Dim value As String = Convert.ToString(g.Item(hit.Row, hit.Column))
+                If c.Text <> value Then s &= c.Text & "=" & value & " "
+            End If
+        Next
+        Return s
+    End Function
+
+    ' A user added while the cursor's Name cell shows its box (a key typed in the list shows it): the
+    ' list read again shows no old name over the new first row.
+    <Fact>
+    Public Sub NewUserLeavesNoOldNameOverTheList()
+        Config(1, 0, 0)
+        TestUsers.NewUser("Yan")
+        Dim frm As frmUserManagement = Open()
+        Dim cell As Drawing.Rectangle = frm.gridUserList.GetCellBounds(0, 1)
+        Dim press As New MouseEventArgs(MouseButtons.Left, 1, cell.X + 5, cell.Y + 5, 0)
+        Raise(frm.gridUserList, "OnMouseDown", press) : Raise(frm.gridUserList, "OnClick", press) : Raise(frm.gridUserList, "OnMouseUp", press)
+        Application.DoEvents()
+        Dim box As TextBox = CType(frm.gridUserList.TableStyles(0).GridColumnStyles(1), DataGridTextBoxColumn).TextBox
+        Raise(box, "WndProc", Message.Create(box.Handle, &H100, New IntPtr(CInt(Keys.ControlKey)), IntPtr.Zero))
+        Assert.True(box.Visible)
+        Answer(Sub(f)
+                   CType(f, frmUserNew).txtUserName.Text = "Abe"
+                   CType(f, frmUserNew).btnOK.PerformClick()
+               End Sub)
+        frm.mnAdd.PerformClick()
+        Application.DoEvents()
+        Assert.Equal("Abe,Yan", Names(frm))
+        Assert.Equal("", StaleEdits(frm.gridUserList))
     End Sub
 
     <Fact>
