@@ -159,6 +159,8 @@ Public Class frmImportProgress
         Dim res As Integer
         Dim data_cnt As Integer
 
+        Call modImportData.ImportSetParentForm(Me)
+
         res = CInt(modImportData.ImportCSV(user_id, file_name, data_cnt))
 
         ' -1 means a read error. Any other nonzero value is a general error. Success with zero

@@ -10,11 +10,16 @@ Option Explicit On
 Module modImportData
 	'CSV import
 
+	Dim parent_form As frmImportProgress
 	' 0 while no row has been read, 1 blood pressure, 2 pedometer (the titles ImportMes1 to 3).
 	Dim import_mode As Integer
 	Dim import_cnt As Integer
 	Dim cur_import_cnt As Integer
 	Dim abort_flg As Boolean
+
+	Public Sub ImportSetParentForm(ByVal frm As frmImportProgress)
+		parent_form = frm
+	End Sub
 
 	Public Sub ImportAbort()
 		abort_flg = True
@@ -51,6 +56,7 @@ Module modImportData
 		Dim day As Date
 		Dim i, h As Integer
 		Dim is_date As Boolean
+		Dim result As Integer = 0
 
 		data_cnt = 0
 		import_mode = 0
@@ -147,7 +153,13 @@ Module modImportData
 					data_cnt = data_cnt + 1
 				End If
 			Next
+		Catch ex As Exception
+			' A line that can't be read ends the import; the readings stored before it still get
+			' their sums below.
+			result = 1
+		End Try
 
+		Try
 			' The weekly and monthly sums of the weeks and months read, built from BPData the way
 			' SetDataList builds them for a monitor that keeps none.
 			If weekly_data(0) <> "" Then
@@ -165,7 +177,7 @@ Module modImportData
 		Catch ex As Exception
 			Return 1
 		End Try
-		Return 0
+		Return result
 	End Function
 
 End Module

@@ -662,4 +662,29 @@ Public Class UserManagementTests
         Assert.Equal(2, frm.gridUserList.CurrentRowIndex)
     End Sub
 
+    ' A blood-pressure file whose second line has a time that can't be read: the import says it
+    ' failed and ended with errors, and the reading of the first line keeps its week's and month's sums.
+    <Fact>
+    Public Sub ImportStoppedByABadLineKeepsTheSumsOfTheReadingsBeforeIt()
+        Config(1, 0, 0)
+        Dim al As Integer = TestUsers.NewUser("Al")
+        Dim src As Integer = TestUsers.NewUser("Src")
+        Dim bp As String = Path.GetTempFileName()
+        modBpDB.SetDBuser(src)
+        BpDataTests.Device("2024/03/05", "07:00:00", 120, 80, 60, 0)
+        modBpDefine.OutPutFormat = 1
+        muMakeBpCSV(bp, CStr(src), 1)
+        Dim lines As List(Of String) = IO.File.ReadAllLines(bp).ToList()
+        Dim bad() As String = lines.Last().Split(","c)
+        bad(1) = "25:99"
+        lines.Add(String.Join(",", bad))
+        IO.File.WriteAllLines(bp, lines)
+        Dim frm As frmUserManagement = Open()
+
+        Answer(Choose(bp), Reply(DialogResult.Cancel), Untouched, Reply(DialogResult.OK), Reply(DialogResult.OK))
+        frm.mnCsvImport.PerformClick()
+        Assert.Equal({"The import failed.", "The import ended with errors."}, said.Skip(3))
+        Assert.Equal("1 0 0 1 0 1 1 1 1", Rows(al))
+    End Sub
+
 End Class
