@@ -48,8 +48,8 @@ Partial Public Class frmCombBpNp
         Dim slot As Integer
 
         ' lblBPY1 stands 5 px below the top of the picture box and each of the five steps down to
-        ' lblBPY6 is 14 px (rate). With labels 150 and 50 a step is 20 mmHg, so a systolic of 120 is
-        ' drawn at y = 5 + (150 - 120) * 14 / 20 = 26.
+        ' lblBPY6 is 14 px (rate). With labels 200 and 50 a step is 30 mmHg, so a systolic of 170 is
+        ' drawn at y = 5 + (200 - 170) * 14 / 30 = 19.
         BpMax = CType(lblBPY1.Text, Integer)
         BpMin = CType(lblBPY6.Text, Integer)
         BpRange = (BpMax - BpMin) / 5

@@ -153,20 +153,33 @@ Public Class GraphFormTests
         Assert.Equal(LocalDateFormat(today.Year & "/01/01", "YMD") & " - " & LocalDateFormat(today.Year & "/12/31", "YMD"), bi.Controls.Find("lblMessage", True)(0).Text)
     End Sub
 
-    ' The combined view draws each reading as a bar from its systolic to its diastolic height on
-    ' the scale its BP labels show, in the colour of its time of day; a week without readings
-    ' leaves that area empty.
+    ' The combined view draws each reading as a bar from its systolic to its diastolic height and
+    ' its pulse as a tick, inside its box at the heights its labels give, in the colour of its time
+    ' of day; a week without readings leaves the box empty.
     <Fact>
-    Public Sub CombinedViewDrawsTheReadingsOnTheBpScale()
+    Public Sub CombinedViewDrawsTheReadingsOnTheScalesOfItsLabels()
+        BpDataTests.Device(Ymd(today.AddDays(-14)), "07:00:00", 172, 104, 40, 0)
         Open(3)
         Dim bi As frmCombBpNp = Child(Of frmCombBpNp)()
-        Dim y1 As Integer = bi.lblBPY1.Top + bi.lblBPY1.Height \ 2 - bi.PictureBoxScale.Top
-        Dim y6 As Integer = bi.lblBPY6.Top + bi.lblBPY6.Height \ 2 - bi.PictureBoxScale.Top
-        Dim at As Func(Of Integer, Integer) = Function(v) y1 + (CInt(bi.lblBPY1.Text) - v) * (y6 - y1) \ (CInt(bi.lblBPY1.Text) - CInt(bi.lblBPY6.Text))
+        Dim box As PictureBox = bi.PictureBoxScale
+        ' The height of value v on the scale from label a (top) to label b (bottom).
+        Dim at As Func(Of Label, Label, Integer, Integer) = Function(a, b, v)
+                                                                 Dim ya As Integer = a.Top + a.Height \ 2 - box.Top
+                                                                 Dim yb As Integer = b.Top + b.Height \ 2 - box.Top
+                                                                 Return ya + (CInt(a.Text) - v) * (yb - ya) \ (CInt(a.Text) - CInt(b.Text))
+                                                             End Function
         ' 120/80, 130/85 and 140/90 all cross the heights of 120 to 90.
-        Assert.Equal("MNE", BpGraphTests.Zones(bi.PictureBoxScale, at(120), at(90)))
+        Assert.Equal("MNE", BpGraphTests.Zones(box, at(bi.lblBPY1, bi.lblBPY6, 120), at(bi.lblBPY1, bi.lblBPY6, 90)))
         NewFormTests.ClickOn(bi.btnPre)
-        Assert.Equal("---", BpGraphTests.Zones(bi.PictureBoxScale, 0, y6))
+        Assert.Equal("---", BpGraphTests.Zones(box))
+
+        NewFormTests.ClickOn(bi.btnPre)
+        Dim sys As Integer = at(bi.lblBPY1, bi.lblBPY6, 172), dia As Integer = at(bi.lblBPY1, bi.lblBPY6, 104)
+        Dim pulse As Integer = at(bi.lblPLSY1, bi.lblPLSY5, 40)
+        Assert.InRange(sys, 3, dia - 3)
+        Assert.InRange(pulse, dia + 6, box.Height - 4)
+        Assert.Equal({"---", "M--", "---", "M--"}, {BpGraphTests.Zones(box, 0, sys - 3), BpGraphTests.Zones(box, sys + 1, dia - 1), _
+                                                     BpGraphTests.Zones(box, dia + 3, pulse - 4), BpGraphTests.Zones(box, pulse - 1, pulse + 1)})
     End Sub
 
     Private WithEvents grid As DataGridEx
