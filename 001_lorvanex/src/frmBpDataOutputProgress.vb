@@ -114,9 +114,9 @@ Public Class frmBpDataOutputProgress
             Case 0
                 'スレッドの設定
                 thread = New Threading.Thread(AddressOf StartBpMakeFile)
-                thread.Start()
-
+                ' proc is 1 before the thread starts, so a thread that ends at once leaves its 2 or 9.
                 proc = 1
+                thread.Start()
 
             Case 1
                 ' AllDataCnt is above zero here because the timer only starts when Load found

@@ -76,8 +76,9 @@ Public Class frmImportProgress
         Select Case proc
             Case 0  'CSV読込み
                 thread = New System.Threading.Thread(AddressOf StartCsvImport)
-                thread.Start()
+                ' proc is 1 before the thread starts, so a thread that ends at once leaves its result.
                 proc = 1
+                thread.Start()
             Case 1  'プログレスバー表示
                 Dim data_cnt As Integer
                 Dim data_step As Integer
