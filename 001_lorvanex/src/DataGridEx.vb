@@ -23,6 +23,9 @@ Public Class DataGridEx
     ''' Paint highlights may be gone.
     ''' </summary>
     Public Shadows Sub [Select](ByVal row As Integer)
+        If keySelected IsNot Nothing Then
+            keySelected.Add(row)
+        End If
         If ListManager IsNot Nothing AndAlso row < ListManager.Count AndAlso Not IsSelected(row) Then
             MyBase.Select(row)
         End If
@@ -85,6 +88,63 @@ Public Class DataGridEx
             End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The list manager of the listed rows. It stays set while the grid has let go of an emptied list.
+    ''' </summary>
+    Private WithEvents rowList As CurrencyManager
+    Private emptiedSource As Object
+    Private emptiedMember As String
+
+    Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+        MyBase.OnDataSourceChanged(e)
+        If DataSource IsNot Nothing Then
+            emptiedSource = Nothing
+            rowList = ListManager
+        ElseIf emptiedSource Is Nothing Then
+            rowList = Nothing
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A list emptied while bound, to be filled again. Mono's grid keeps its old scroll position, and
+    ''' moves its cursor to the first row added before it has a row for it; that throw leaves it
+    ''' ignoring every later move of the cursor. The grid lets go of the emptied list and takes it again
+    ''' from the top: at once where it shows a new-row line, otherwise once the first row is in.
+    ''' </summary>
+    Private Sub rowList_ItemChanged(ByVal sender As Object, ByVal e As ItemChangedEventArgs) Handles rowList.ItemChanged
+        If e.Index <> -1 Then
+            Return
+        End If
+        If rowList.Count = 0 And emptiedSource Is Nothing Then
+            emptiedSource = DataSource
+            emptiedMember = DataMember
+            MyBase.SetDataBinding(Nothing, "")
+        End If
+        If emptiedSource IsNot Nothing And (rowList.Count > 0 Or Not [ReadOnly]) Then
+            MyBase.SetDataBinding(emptiedSource, emptiedMember)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Rows the form highlights while the grid handles a key.
+    ''' </summary>
+    Private keySelected As ArrayList
+
+    ''' <summary>
+    ''' A key that moves the cursor: Mono's grid drops every highlight after CurrentCellChanged, so the
+    ''' rows the form highlighted there are highlighted again.
+    ''' </summary>
+    Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+        keySelected = New ArrayList
+        Dim done As Boolean = MyBase.ProcessKeyPreview(m)
+        Dim rows As ArrayList = keySelected
+        keySelected = Nothing
+        For Each row As Integer In rows
+            [Select](row)
+        Next
+        Return done
+    End Function
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
         Dim cancel As Boolean = False

@@ -318,6 +318,28 @@ Public Class BpGraphTests
         Assert.Equal({"1:", "2:", "2:300", "2:40", "2:120", "3:120"}, results.ToArray())
     End Sub
 
+    ' In a week whose list scrolls (22 readings), a reading typed and saved: a click on a row of the
+    ' rows read again makes it the current row.
+    <Fact>
+    Public Sub ManualEntryInAWeekThatScrollsAnswersAClickAfterASave()
+        Dim first As Date = today.AddDays(-7 - today.AddDays(-7).DayOfWeek)
+        For i As Integer = 0 To 20
+            BpDataTests.Device(GraphFormTests.Ymd(first.AddDays(i \ 3)), (6 + i Mod 3 * 6).ToString("00") & ":00:00", 120 + i, 80, 60, 0)
+        Next
+        Dim target As Integer, clicked As Integer
+        Click(bp.btnPre)
+        Dialog(Of frmBpEditData)(bp.Label9, Sub(f)
+                                                Type(f, LocalDateFormat(GraphFormTests.Ymd(first.AddDays(5)), "YMD") & vbTab & "9:05" & vbTab & vbTab & "127" & vbTab & "83" & vbTab & "64")
+                                                Click(f.Label3)
+                                                target = CType(f.bpDataList.DataSource, DataView).Count - 3
+                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(target, 3)
+                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                clicked = f.bpDataList.CurrentCell.RowNumber
+                                                Click(f.Label2)
+                                            End Sub)
+        Assert.Equal(target, clicked)
+    End Sub
+
     ' Down in the empty new-row line, the grid's last row, is taken and leaves the cursor there.
     <Fact>
     Public Sub ManualEntryDownOnTheLastRowStays()
@@ -334,23 +356,48 @@ Public Class BpGraphTests
         Assert.Equal(before, after)
     End Sub
 
+    ' The period dialog that opener opens, set to start at from (up to today) and confirmed.
+    Private Shared Sub Search(ByVal opener As Control, ByVal from As Date)
+        Dialog(Of frmBpDateSearch)(opener, Sub(f)
+                                               f.cmbFromYear.SelectedItem = from.Year
+                                               f.cmbFromMonth.SelectedItem = from.Month
+                                               f.cmbFromDay.SelectedItem = from.Day
+                                               f.btnOK.PerformClick()
+                                           End Sub)
+    End Sub
+
     ' The search button asks for a period (here from a week ago to today) and lists its readings;
     ' the row of the list's cursor is selected.
     <Fact>
     Public Sub DateSearchListsTheReadingsOfThePeriod()
         Dim from As Date = today.AddDays(-7)
-        Dialog(Of frmBpDateSearch)(bp.btnRange5, Sub(f)
-                                                     f.cmbFromYear.SelectedItem = from.Year
-                                                     f.cmbFromMonth.SelectedItem = from.Month
-                                                     f.cmbFromDay.SelectedItem = from.Day
-                                                     f.btnOK.PerformClick()
-                                                 End Sub)
+        Search(bp.btnRange5, from)
         Assert.True(bp.PanelIchiran.Visible)
         Assert.Equal(4, CType(bp.bpDataList.DataSource, DataView).Count)
         Assert.Equal(GetResourceString("BpIchiran") & " " & LocalDateFormat(GraphFormTests.Ymd(from), "YMD") & " - " & LocalDateFormat(GraphFormTests.Ymd(today), "YMD"), bp.lblMessage.Text)
         Assert.Equal("9:00 PM", CType(bp.bpDataList.DataSource, DataView)(3)(1))
         bp.bpDataList.CurrentCell = New DataGridCell(2, 1)
         Assert.Equal({False, False, True, False}, Enumerable.Range(0, 4).Select(Function(i) bp.bpDataList.IsSelected(i)).ToArray())
+    End Sub
+
+    ' A second search from the bar above the list (today only) lists its rows from the top: a click on
+    ' the second row highlights it, and Down, typed into the cell's box, highlights the third instead.
+    <Fact>
+    Public Sub ASecondDateSearchAnswersClicksAndKeys()
+        Dim g As DataGridEx = bp.bpDataList
+        Dim highlighted As Func(Of String) = Function() g.CurrentCell.RowNumber & " " & String.Join("", Enumerable.Range(0, 3).Select(Function(i) If(g.IsSelected(i), "X", "-")))
+        Dim seen As New List(Of String)
+        Dialog(Of frmBpDateSearch)(bp.btnRange5, Sub(f) f.btnOK.PerformClick())
+        Search(bp.Label10, today)
+        Assert.Equal(3, CType(g.DataSource, DataView).Count)
+        Dim cell As Rectangle = g.GetCellBounds(1, 1)
+        Press(g, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+        seen.Add(highlighted())
+        Dim box As Control = g.Controls.OfType(Of DataGridTextBox)().First(Function(t) t.Visible)
+        Dim down As Message = Message.Create(box.Handle, &H100, New IntPtr(CInt(Keys.Down)), IntPtr.Zero)
+        If Not box.PreProcessMessage(down) Then Raise(box, "WndProc", down)
+        seen.Add(highlighted())
+        Assert.Equal({"1 -X-", "2 --X"}, seen.ToArray())
     End Sub
 
     ' The bar above a searched list opens the period dialog again; while it shows its disabled
