@@ -46,6 +46,12 @@ Public Class BpGraphTests
         Raise(c, "OnMouseUp", e)
     End Sub
 
+    ' A press in the middle of the grid's cell at row, col.
+    Private Shared Sub PressCell(ByVal g As DataGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim cell As Rectangle = g.GetCellBounds(row, col)
+        Press(g, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+    End Sub
+
     Private Shared Sub Raise(ByVal c As Control, ByVal handler As String, ByVal e As Object)
         GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {e})
     End Sub
@@ -169,8 +175,7 @@ Public Class BpGraphTests
     ' line of the list that opens (Mono's list box, which the drop-down keeps in listbox_ctrl,
     ' takes the line under the mouse as the button comes up).
     Private Shared Sub Choose(ByVal f As frmBpEditData, ByVal row As Integer, ByVal line As Integer)
-        Dim cell As Rectangle = f.bpDataList.GetCellBounds(row, 2)
-        Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+        PressCell(f.bpDataList, row, 2)
         Dim combo As ComboBox = f.bpDataList.Controls.OfType(Of ComboBox)().Single()
         Press(combo, New Point(combo.Width - 5, combo.Height \ 2))
         Assert.Equal({GetResourceString("BpStrAM"), GetResourceString("BpStrPM")}, combo.Items.Cast(Of Object)().Select(Function(i) combo.GetItemText(i)).ToArray())
@@ -268,8 +273,7 @@ Public Class BpGraphTests
                                                 Click(f.Label3)
                                                 Choose(f, 1, 1)
                                                 Click(f.Label3)
-                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(0, 0)
-                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                PressCell(f.bpDataList, 0, 0)
                                                 Type(f, vbBack)
                                                 Click(f.Label3)
                                                 stale = UserManagementTests.StaleEdits(f.bpDataList)
@@ -289,8 +293,7 @@ Public Class BpGraphTests
                                                 Click(f.Label3)
                                                 Type(f, LocalDateFormat(GraphFormTests.Ymd(first.AddDays(2)), "YMD") & vbTab & "8:00" & vbTab & vbTab & "130" & vbTab & "85" & vbTab & "70")
                                                 Click(f.Label3)
-                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(ManualRow(f), 5)
-                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                PressCell(f.bpDataList, ManualRow(f), 5)
                                                 Type(f, "75" & vbTab)
                                                 Click(f.Label3)
                                                 Click(f.Label2)
@@ -332,8 +335,7 @@ Public Class BpGraphTests
                                                 Type(f, LocalDateFormat(GraphFormTests.Ymd(first.AddDays(5)), "YMD") & vbTab & "9:05" & vbTab & vbTab & "127" & vbTab & "83" & vbTab & "64")
                                                 Click(f.Label3)
                                                 target = CType(f.bpDataList.DataSource, DataView).Count - 3
-                                                Dim cell As Rectangle = f.bpDataList.GetCellBounds(target, 3)
-                                                Press(f.bpDataList, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+                                                PressCell(f.bpDataList, target, 3)
                                                 clicked = f.bpDataList.CurrentCell.RowNumber
                                                 Click(f.Label2)
                                             End Sub)
@@ -390,8 +392,7 @@ Public Class BpGraphTests
         Dialog(Of frmBpDateSearch)(bp.btnRange5, Sub(f) f.btnOK.PerformClick())
         Search(bp.Label10, today)
         Assert.Equal(3, CType(g.DataSource, DataView).Count)
-        Dim cell As Rectangle = g.GetCellBounds(1, 1)
-        Press(g, New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+        PressCell(g, 1, 1)
         seen.Add(highlighted())
         Dim box As Control = g.Controls.OfType(Of DataGridTextBox)().First(Function(t) t.Visible)
         Dim down As Message = Message.Create(box.Handle, &H100, New IntPtr(CInt(Keys.Down)), IntPtr.Zero)
