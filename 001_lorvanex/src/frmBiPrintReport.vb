@@ -286,6 +286,7 @@ Public Class frmBiPrintReport
         End If
         ' Runs on every path: after printing, after the error message, after cancelling, or when
         ' there are no records.
+        pd.Dispose()
         Close()
     End Sub
 

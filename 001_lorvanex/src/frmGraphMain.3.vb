@@ -510,6 +510,7 @@ Partial Public Class frmGraphMain
         Else
             pDlg.Dispose()
         End If
+        pDlg.Dispose()
         SetFormHaltFlg(False)
     End Sub
 
