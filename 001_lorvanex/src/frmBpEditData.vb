@@ -1197,9 +1197,12 @@ Public Class frmBpEditData
         Select Case tmp
             ' Letters, space and minus are re-sent as narrow characters through SendKeys and
             ' the original key is cancelled, so the cell receives the narrow form.
-            Case 65 To 90, Keys.Space, Keys.Subtract, Keys.OemMinus
+            Case 65 To 90, Keys.Space
                 Dim Hankaku As String = strconv(Chr(keyData And &HFF&), VbStrConv.Narrow)
                 Windows.Forms.SendKeys.Send(Hankaku)
+                Cancel = True
+            Case Keys.Subtract, Keys.OemMinus
+                Windows.Forms.SendKeys.Send("-")
                 Cancel = True
             Case Keys.Home
                 Cancel = True
