@@ -312,6 +312,7 @@ Partial Public Class frmGraphBP
 		bPen = New System.Drawing.Pen(System.Drawing.Color.LavenderBlush, 1)
 		' 平均の場合は無視
 		If modBpDefine.BpGraphTypeFlg = 3 Then
+			bPen.Dispose()
 			Exit Sub
 		End If
 		
