@@ -70,6 +70,11 @@ Partial Public Class frmCombBpNp
 
         ' 計測データがない場合は線が引かれない
         If bppgw.bpalldatacnt = 0 Then
+            PenAM.Dispose()
+            PenDM.Dispose()
+            PenPM.Dispose()
+            PenPL.Dispose()
+            PenVGR.Dispose()
             Exit Sub
         End If
 
@@ -260,6 +265,12 @@ Partial Public Class frmCombBpNp
 
         ' 計測データがない場合は線が引かれない
         If bppgw.bpalldatacnt = 0 Then
+            PenAM.Dispose()
+            PenDM.Dispose()
+            PenPM.Dispose()
+            PenVG.Dispose()
+            PenVGR.Dispose()
+            PenPL.Dispose()
             Exit Sub
         End If
 

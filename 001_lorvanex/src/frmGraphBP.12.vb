@@ -101,6 +101,12 @@ Partial Public Class frmGraphBP
         '****************
         '描画データがなければ処理抜け
         If pgw.bpalldatacnt = 0 Then
+            BpUworkZone1.Dispose()
+            BpMworkZone1.Dispose()
+            BpYworkZone1.Dispose()
+            BpSworkZone1.Dispose()
+            BpAworkZone1.Dispose()
+            BpLineColor.Dispose()
             Exit Sub
         End If
 
@@ -532,6 +538,12 @@ Partial Public Class frmGraphBP
         '****************
         '描画データがなければ処理抜け
         If pgw.bpalldatacnt = 0 Then
+            BpUworkZone1.Dispose()
+            BpMworkZone1.Dispose()
+            BpYworkZone1.Dispose()
+            BpSworkZone1.Dispose()
+            BpAworkZone1.Dispose()
+            BpLineColor.Dispose()
             Exit Sub
         End If
 
