@@ -46,6 +46,7 @@ Partial Public Class frmGraphBP
         If pgw.bpalldatacnt = 0 Then
             ' Leaving here happens before the panel check, so the scale labels keep whatever text
             ' they had from the last paint.
+            drawcolor.Dispose()
             Exit Sub
         End If
 
@@ -61,6 +62,7 @@ Partial Public Class frmGraphBP
                 '最大データが0の場合、目盛に05, 10をセットして終了
                 lbl_hb_MinBPY2.Text = 10
                 lbl_hb_MinBPY1.Text = 5
+                drawcolor.Dispose()
                 Exit Sub
             End If
 
@@ -420,6 +422,7 @@ Partial Public Class frmGraphBP
 
         'データが１件もないときは、ここで終了
         If pgw.bpalldatacnt = 0 Then
+            drawcolor.Dispose()
             Exit Sub
         End If
 
@@ -433,6 +436,7 @@ Partial Public Class frmGraphBP
                 '最大データが0の場合、目盛に05, 10をセットして終了
                 lbl_hb_PulseY2.Text = 10
                 lbl_hb_PulseY1.Text = 5
+                drawcolor.Dispose()
                 Exit Sub
             End If
 
