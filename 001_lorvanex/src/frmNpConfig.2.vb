@@ -126,7 +126,7 @@ Partial Public Class frmNpConfig
         End If
         '------------------------------------To Calculate Distance
         If sel_user_conf.Stride <> 0 Then
-            Dim DistanceDoc As Decimal = CDec(CDbl(txtSteps.Text) * sel_user_conf.Stride)
+            Dim DistanceDoc As Decimal = CDec(CDbl(CountBase) * sel_user_conf.Stride)
 
             If libLocalize.GetDistanceType() = libLocalize.DISTANCE_TYPE.MILE Then
                 lblDistance.Text = String.Format("{0:##0.00}", CDec(DistanceDoc / 633600))
@@ -302,8 +302,8 @@ Partial Public Class frmNpConfig
                             ",TARGET_SNS = " & CStr(StringToInt(txtAerobicSteps.Text)) & _
                             ",TARGET_TNS = " & CStr(StringToInt(txtWalkingTime.Text)) & _
                             ",TARGET_CNS = " & CStr(StringToInt(txtCalories.Text)) & _
-                            ",TARGET_DISTANCE = " & CStr(CDbl(lblDistance.Text) * 100) & _
-                            ",TARGET_FATBURN = " & CStr(CDbl(txtBurnedFat.Text) * 10) & _
+                            ",TARGET_DISTANCE = " & CStr(CLng(CDbl(lblDistance.Text) * 100)) & _
+                            ",TARGET_FATBURN = " & CStr(CLng(CDbl(txtBurnedFat.Text) * 10)) & _
                             ",PED_START_PERIOD = " & CStr(grp) & _
                             ",PED_START_TYPE = " & CStr(type) & _
                             ",PED_START_DAYWEEK = " & CStr(dayweek) & _

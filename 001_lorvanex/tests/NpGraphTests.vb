@@ -154,6 +154,9 @@ Public Class NpGraphTests
                                t.Stop()
                                seen = dlg.radioRange4.Checked & " " & dlg.radioGraph3.Checked
                                GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg.txtSteps, New Object() {typed})
+                               dlg.txtSteps.Text = "150000"
+                               GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dlg.txtSteps, New Object() {EventArgs.Empty})
+                               seen &= " " & dlg.txtSteps.Text & " " & dlg.lblDistance.Text
                                dlg.txtSteps.Text = "8000"
                                dlg.txtAerobicSteps.Text = "9000"
                                dlg.txtBurnedFat.Text = "250"
@@ -170,7 +173,7 @@ Public Class NpGraphTests
         main.mnOpNp1.PerformClick()
 
         Assert.True(typed.Handled)
-        Assert.Equal("True True 8000 199.9 8.84", seen)
+        Assert.Equal("True True 99999 110.48 8000 199.9 8.84", seen)
         Dim conf As New sNPUserConf
         conf.user_id = user
         GetUserConf(conf)
