@@ -290,6 +290,7 @@ Public Class frmCSVdataout
             Me.txtOutputFolder.Text = fb2.SelectedPath
 
         End If
+        fb2.Dispose()
     End Sub
 
     ''' <summary>

@@ -140,7 +140,7 @@ Public Class frmUserCsvOutput
     Private Sub btnOutputFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOutputFolder.Click
         Dim returnDialog As DialogResult
 
-        Dim selectDlg As New System.Windows.Forms.FolderBrowserDialog()
+        Using selectDlg As New System.Windows.Forms.FolderBrowserDialog()
         selectDlg.ShowNewFolderButton = True 'ディレクトリ作成ボタンを表示します
 
         selectDlg.SelectedPath = Me.txtOutputFolder.Text '初期表示するフォルダ選択
@@ -148,6 +148,7 @@ Public Class frmUserCsvOutput
         If returnDialog = DialogResult.OK Then
             Me.txtOutputFolder.Text = selectDlg.SelectedPath
         End If
+        End Using
     End Sub
 
     'テキストボックスのマルチバイトチェック　Key Press
