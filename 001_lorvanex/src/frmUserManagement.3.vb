@@ -722,10 +722,12 @@ Partial Public Class frmUserManagement
                 End If
             End If
 
+        Else
+            Return (False)
         End If
 
-        ' True is also returned when the answer is No. Only a failed password check gives False,
-        ' so callers reset the selection to row 0 in every other case.
+        ' True is returned only after a delete. A No answer or a failed password check gives False,
+        ' so callers reset the selection to row 0 only after a delete.
         Return (True)
     End Function
 

@@ -395,6 +395,20 @@ Public Class UserManagementTests
         Assert.Equal(full, Rows(cy))
     End Sub
 
+    ' A No to the question leaves the highlight where it was: the next delete removes that user
+    ' alone.
+    <Fact>
+    Public Sub DeleteAfterANoRemovesOnlyTheHighlightedUser()
+        Config(1, 0, 0)
+        TestUsers.NewUser("Al") : TestUsers.NewUser("Bo")
+        Dim frm As frmUserManagement = Open()
+        ClickRow(frm, 1)
+        Answer(Reply(DialogResult.No), Reply(DialogResult.Yes))
+        frm.mnDelete.PerformClick()
+        frm.mnDelete.PerformClick()
+        Assert.Equal("Al", Names(frm))
+    End Sub
+
     ' A search into a shorter list highlights the user the cursor stands on, and Delete counts and
     ' deletes that user alone.
     <Fact>
