@@ -233,9 +233,10 @@ Partial Public Class frmUserManagement
                     Db.execute(delQeury9)
                 End If
             Next
-            Db.closeDB()
         Catch ex As Exception
 
+        Finally
+            Db.closeDB()
         End Try
 
     End Sub
