@@ -55,7 +55,10 @@ Public Class frmUserEdit
     End Sub
     Private Sub txt_MemoChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMemo1.TextChanged, txtMemo2.TextChanged
         '禁止文字削除
-        sender.Text = Regex.Replace(sender.Text, DisWord2, "")
+        If Regex.IsMatch(sender.Text, DisWord2) Then
+            sender.Text = Regex.Replace(sender.Text, DisWord2, "")
+            sender.SelectionStart = sender.TextLength
+        End If
 
     End Sub
     Private Sub txt_KeyDownobject(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUserName.KeyDown, txtMemo1.KeyDown, txtMemo2.KeyDown

@@ -62,7 +62,10 @@ Public Class frmUserNew
         End If
     End Sub
     Private Sub txt_MemoChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemo2.TextChanged, txtMemo1.TextChanged
-        sender.Text = Regex.Replace(sender.Text, DisWord2, "")
+        If Regex.IsMatch(sender.Text, DisWord2) Then
+            sender.Text = Regex.Replace(sender.Text, DisWord2, "")
+            sender.SelectionStart = sender.TextLength
+        End If
     End Sub
 
     Private Sub txt_KeyDownobject(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
