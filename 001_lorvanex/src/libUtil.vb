@@ -24,7 +24,7 @@ Module libUtil
         lng = 1
 
         Try
-            Dim setxml As New System.Xml.XmlTextReader(fname)
+            Using setxml As New System.Xml.XmlTextReader(fname)
             ' External references in the settings file are not resolved.
             setxml.XmlResolver = Nothing
             While (setxml.Read)
@@ -55,6 +55,7 @@ Module libUtil
                     Case Xml.XmlNodeType.EndElement
                 End Select
             End While
+            End Using
         Catch err As Exception
             ' 読めない時は初期設定
             lng = 1
@@ -67,8 +68,9 @@ Module libUtil
 
     '----- 数字文字列を数字に変換
     Public Function StringToInt(ByVal str As String) As Integer
-        If Char.IsDigit(str) Then
-            Return Integer.Parse(str)
+        Dim val As Integer
+        If Char.IsDigit(str) AndAlso Integer.TryParse(str, val) Then
+            Return val
         Else
             Return 0
         End If
@@ -171,7 +173,7 @@ Module libUtil
 
         w_num = CheckNumeric(wtime)
 
-        If w_num = False Then
+        If w_num = True Then
             If wtime.Length = 6 Then    ' 6桁
 
                 hour = Integer.Parse(Left(wtime, 2))
