@@ -44,6 +44,7 @@ Partial Module modBpDB
 		Dim val_ns, val_sns, val_tns, val_cns, val_distance, val_fatburn As String
 		Dim app_title, pdf_author, pdf_doctitle, pdf_title As String
 		Dim pdf_kind As Integer
+		Dim db_open As Boolean
 		
 		' The bounds are fixed to yyyy/MM/dd before SqlDateChange builds the #...# date literals,
 		' so the text does not depend on the current culture's date format.
@@ -92,6 +93,7 @@ Partial Module modBpDB
 			
 			'開く
 			Call Db.openDB()
+			db_open = True
 			
 			'ＳＱＬ設定
 			dbStr = Db.query(sql)
@@ -263,7 +265,7 @@ Partial Module modBpDB
 						valname(5) = Db.result(dbStr, "INPUT_TYPE")
 						valname(6) = Db.result(dbStr, "MEASURE_TYPE")
 						val_comment = Db.result(dbStr, "COMMENT")
-						unit_name = libLocalize.LocalDateFormat(val_date, "YMD") & listsep & val_time & listsep & val_max & listsep & val_min & listsep & val_pulse & listsep & val_arth & listsep & valname(0) & listsep & valname(1) & listsep & valname(2) & listsep & valname(3) & listsep & valname(4) & listsep & valname(5) & listsep & valname(6) & listsep & val_comment
+						unit_name = libLocalize.LocalDateFormat(val_date, "YMD") & listsep & val_time & listsep & val_max & listsep & val_min & listsep & val_pulse & listsep & val_arth & listsep & valname(0) & listsep & valname(1) & listsep & valname(2) & listsep & valname(3) & listsep & valname(4) & listsep & valname(5) & listsep & valname(6) & listsep & CsvQuote(val_comment, listsep)
 						
 					ElseIf (sel_user_data.view_graph = 2) Then 
 						val_date = Db.result(dbStr, "REGIST_DATE")
@@ -480,10 +482,12 @@ Partial Module modBpDB
 				nCount = pdfLib.PDF_CreateFile(filename)
 			End If
 			
+			db_open = False
 			Call Db.closeDB()
 			
 		Catch excep As System.Exception
 			
+			If db_open Then Call Db.closeDB()
 			err_flg = 1
 			BpMakeFile = -1
 			Exit Function
@@ -509,6 +513,15 @@ Partial Module modBpDB
 		
 		BpMakeFile = ret
 		
+	End Function
+	
+	' Wraps a CSV field in double quotes when it holds the separator, a quote or a line break.
+	Private Function CsvQuote(ByVal s As String, ByVal sep As String) As String
+		If String.IsNullOrEmpty(s) Then Return s
+		If (sep <> "" AndAlso s.Contains(sep)) OrElse s.Contains("""") OrElse s.Contains(vbCr) OrElse s.Contains(vbLf) Then
+			Return """" & s.Replace("""", """""") & """"
+		End If
+		Return s
 	End Function
 	
 End Module

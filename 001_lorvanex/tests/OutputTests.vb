@@ -107,6 +107,10 @@ Public Class OutputTests
 
     <Fact>
     Public Sub BpCsvHasTheHeaderAndOneLinePerReadingOfTheRange()
+        Dim db As New libDB
+        db.openDB()
+        db.execute("insert into CommentTbl (USER_ID, COMMENT_DATE, COMMENT_KBN, COMMENT) values (?, ?, ?, ?)", user, 20240305, 2, "Walked, far")
+        db.closeDB()
         Export(#3/1/2024#, #3/31/2024#)
         Open(1).MenuItem23.PerformClick()
 
@@ -114,6 +118,8 @@ Public Class OutputTests
         Assert.Equal({"Kestrel,m1,m2", ""}, lines.Take(2))
         Assert.StartsWith(GetResourceString("BpListColTitle1") & "," & GetResourceString("BpListColTitle2") & ",", lines(2))
         Assert.Equal({"120", "134", "128"}, lines.Skip(3).Select(Function(l) l.Split(","c)(2)))
+        ' A comment that holds the separator stays one field.
+        Assert.EndsWith(",""Walked, far""", lines(3))
         Assert.Equal({GetResourceString("BiCompletedMsg")}, messages)
     End Sub
 
