@@ -50,13 +50,13 @@ Partial Module modBpDB
                 weekly_id = Db.result(result, "WEEKLY_ID")
             Loop
 
-            ' Second attempt. This compares only the low 15 bits of the stored number, but it also
+            ' Second attempt. This compares only the low 16 bits of the stored number, but it also
             ' requires all four totals to match. A record stored under a different upper block is
             ' still found when its sums are identical.
             If weekly_id = "" Then
                 sqlstr = "SELECT WEEKLY_ID FROM WeeklyBPData  WHERE USER_ID=" & dbuser_id & _
                         " AND WEEK_DATE = #" & _
-                        SqlDateChange(bpwdata.bp_date) & "# AND (MEASURE_NUMBER mod 32768) = " & bpwdata.serial & _
+                        SqlDateChange(bpwdata.bp_date) & "# AND (MEASURE_NUMBER mod 65536) = " & bpwdata.serial & _
                         " AND TOTAL_BPMAX_SUM = " & bpwdata.total_sys & _
                         " AND TOTAL_BPMIN_SUM = " & bpwdata.total_dia & _
                         " AND TOTAL_PULSE_SUM = " & bpwdata.total_pulse & _
