@@ -193,7 +193,7 @@ Partial Module modBpDB
 		' Without GROUP BY the aggregate returns a single row.
 		wsql = "SELECT MAX(MEASURE_ID) AS MAX_MEASURE_ID" & _
 			   " FROM BPData WHERE BPData.USER_ID=" & CStr(dbuser_id) & _
-			   "AND DISPLAY_DATE <= #" & SqlDateChange(pw.bpcurDate.ToString("yyyy/MM/dd")) & _
+			   " AND DISPLAY_DATE <= #" & SqlDateChange(pw.bpcurDate.ToString("yyyy/MM/dd")) & _
 			   "#"
 
 		Db.openDB()
@@ -271,7 +271,7 @@ Partial Module modBpDB
 		' inclusive. id is left unchanged when no rows match.
 		wsql = "SELECT TOP 1 * FROM (SELECT TOP 9 * FROM WeeklyBPData WHERE WeeklyBPData.USER_ID=" & CStr(dbuser_id) & _
 				" AND WeeklyBPData.MEASURE_NUMBER >= " & CStr(BpHEM7080ITWeekAVGBaseSerial) & _
-				" ORDER BY WeeklyBPData.MEASURE_NUMBER ASC ) ORDER BY WeeklyBPData.MEASURE_NUMBER DESC"
+				" ORDER BY WeeklyBPData.MEASURE_NUMBER ASC ) ORDER BY MEASURE_NUMBER DESC"
 
 		Db.openDB()
 		wret = Db.query(wsql)
