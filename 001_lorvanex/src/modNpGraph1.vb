@@ -306,6 +306,7 @@ Module modNpGraph1
 		' Width is clamped to 0..70. A dcol outside 0 to 5 leaves tcolor at its default value.
 		If dw > 70 Then dw = 70
 		If dw < 0 Then dw = 0
+		If dw = 0 Then Exit Sub
 		
 		Select Case dcol
 			Case 0
@@ -324,6 +325,7 @@ Module modNpGraph1
 		Dim rect As New Rectangle(dx, dy, dw, dh)
 		lgBrush = New System.Drawing.Drawing2D.LinearGradientBrush(rect, Color.White, tcolor, System.Drawing.Drawing2D.LinearGradientMode.Vertical)
 		g.FillRectangle(lgBrush, dx, dy, dw, dh)
+		lgBrush.Dispose()
 		
 	End Sub
 	
@@ -507,6 +509,9 @@ Module modNpGraph1
 		
 		' 外枠線の描画
 		g.DrawRectangle(pen, targY, targX, dw, dh)
+		pen.Dispose()
+		pen2.Dispose()
+		pen3.Dispose()
 		
 	End Sub
 	
