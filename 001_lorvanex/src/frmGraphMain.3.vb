@@ -493,7 +493,6 @@ Partial Public Class frmGraphMain
         If pDlg.ShowDialog() = DialogResult.OK Then
             'フォームをキャプチャして印刷する
 
-            'NO.3256 Start
             Me.Refresh()
             ' The closed dialog's area is painted again before the capture copies the screen.
             Application.DoEvents()
@@ -506,7 +505,6 @@ Partial Public Class frmGraphMain
                 fncShowMessageBox(msgstr, 5)
                 pDlg.Dispose()
             End Try
-            'NO.3256 End
         Else
             pDlg.Dispose()
         End If
