@@ -276,12 +276,9 @@ Public Class frmBiPrintReport
                 Catch ex
                     errorstr = libLocalize.GetResourceString("Error_006")
                     libmsgbox.fncShowMessageBox(errorstr, 5)
-                    pd.Dispose()
 
                 End Try
 
-            Else
-                pd.Dispose()
             End If
         End If
         ' Runs on every path: after printing, after the error message, after cancelling, or when

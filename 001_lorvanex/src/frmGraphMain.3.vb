@@ -503,10 +503,7 @@ Partial Public Class frmGraphMain
 
                 msgstr = libLocalize.GetResourceString("Error_006")
                 fncShowMessageBox(msgstr, 5)
-                pDlg.Dispose()
             End Try
-        Else
-            pDlg.Dispose()
         End If
         pDlg.Dispose()
         SetFormHaltFlg(False)

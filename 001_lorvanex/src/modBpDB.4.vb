@@ -44,7 +44,6 @@ Partial Module modBpDB
 		Dim val_ns, val_sns, val_tns, val_cns, val_distance, val_fatburn As String
 		Dim app_title, pdf_author, pdf_doctitle, pdf_title As String
 		Dim pdf_kind As Integer
-		Dim db_open As Boolean
 		
 		' The bounds are fixed to yyyy/MM/dd before SqlDateChange builds the #...# date literals,
 		' so the text does not depend on the current culture's date format.
@@ -93,7 +92,6 @@ Partial Module modBpDB
 			
 			'開く
 			Call Db.openDB()
-			db_open = True
 			
 			'ＳＱＬ設定
 			dbStr = Db.query(sql)
@@ -482,12 +480,11 @@ Partial Module modBpDB
 				nCount = pdfLib.PDF_CreateFile(filename)
 			End If
 			
-			db_open = False
 			Call Db.closeDB()
 			
 		Catch excep As System.Exception
 			
-			If db_open Then Call Db.closeDB()
+			Call Db.closeDB()
 			err_flg = 1
 			BpMakeFile = -1
 			Exit Function
