@@ -234,7 +234,9 @@ Partial Public Class frmUserManagement
                 End If
             Next
         Catch ex As Exception
-
+            ' A failed delete is undone in every table and told, so no user is left half deleted.
+            Db.rollBack()
+            fncShowMessageBox(GetResourceString("UmAlert_UserDeleteError"), 5)
         Finally
             Db.closeDB()
         End Try

@@ -393,6 +393,18 @@ Public Class UserManagementTests
         Assert.Equal("0 0 0 0 0 0 0 0 0", Rows(al))
         Assert.Equal("0 0 0 0 0 0 0 0 0", Rows(bo))
         Assert.Equal(full, Rows(cy))
+
+        ' A delete that fails part way, here at a table the database lacks, is undone and told.
+        Dim db As New libDB
+        db.openDB()
+        db.execute("drop table MonthlyBPData")
+        db.closeDB()
+        full = Rows(cy)
+        Answer(Reply(DialogResult.Yes))
+        frm.mnDelete.PerformClick()
+        Assert.Equal("The user(s) could not be deleted.", said.Last())
+        Assert.Equal("Cy", Names(frm))
+        Assert.Equal(full, Rows(cy))
     End Sub
 
     ' A No to the question leaves the highlight where it was: the next delete removes that user
